@@ -40,7 +40,7 @@ Partial Class CompanyInfo
         '
         'PictureBox1
         '
-        Me.PictureBox1.Image = My.Resources.Resources.Luca482
+        Me.PictureBox1.Image = My.Resources.Resources.Garbebex482
         Me.PictureBox1.Location = New System.Drawing.Point(3, 3)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(48, 48)

@@ -22,7 +22,7 @@ Public Class ErrorDetailDiscription
     Private Sub GetConstrainDetails(msg As String)
         ' The second line of the message (index 1) must read "<constraint text>: <table>.<field>".
         ' A one-line message throws IndexOutOfRangeException here.
-        Dim div As String() = msg.Split(ControlChars.CrLf)
+        Dim div As String() = msg.Split(ControlChars.Lf)
         Dim cm As String = div(1).Split(":")(1).Trim
         Dim constm As String = div(1).Split(":")(0).Trim
         Me.constraint = GetConstraintCode(constm)
@@ -257,26 +257,26 @@ Public Class gbReport
         _ActiveFY = ActiveFY
     End Sub
     Public Sub SetDefault()
-        Me.ReportPeriod = ReportPeriodEnum.ToDay
+        Me.ReportPeriod = ReportPeriodEnum.Daily
         Me.ProcessStatus = 1
         Me.AccountID = -1
         Me.Prioirty = 0
-        Me.DelSatus = DeliveryStatusEnum.All
-        Me.DateLoockUp = LookUpDateEnum.FinYear
-        Me.JobCardStatus = JobCardStatusEnum.NA
-        Me.TrialSatus = TrialStatusEmum.All
+        Me.DelSatus = DeliveryStatusEnum.Any
+        Me.DateLoockUp = LookUpDateEnum.InvoiceDate
+        Me.JobCardStatus = JobCardStatusEnum.Any
+        Me.TrialSatus = TrialStatusEmum.Any
     End Sub
     Public Sub New(ByRef MCC As ActvieCompany)
         MC = MCC
         Me.ActiveFY = MC.ActiveFY
-        Me.ReportPeriod = ReportPeriodEnum.ToDay
-        Me.ProcessStatus = ProcessStatusEnum.Active
+        Me.ReportPeriod = ReportPeriodEnum.Daily
+        Me.ProcessStatus = ProcessStatusEnum.UnderProcess
         Me.AccountID = -1
         Me.Prioirty = 0
-        Me.DelSatus = DeliveryStatusEnum.All
-        Me.DateLoockUp = LookUpDateEnum.FinYear
-        Me.JobCardStatus = JobCardStatusEnum.NA
-        Me.TrialSatus = TrialStatusEmum.All
+        Me.DelSatus = DeliveryStatusEnum.Any
+        Me.DateLoockUp = LookUpDateEnum.InvoiceDate
+        Me.JobCardStatus = JobCardStatusEnum.Any
+        Me.TrialSatus = TrialStatusEmum.Any
         Me.Process = 0
     End Sub
 

@@ -10,4 +10,12 @@ Public Module ExceptionCodes
         Public Const NEWCOMPANY As Integer = 10001
     End Structure
 
+    ''' <summary>
+    ''' What a select returns; callers such as CompanySelect's test for 1 read OK.
+    ''' </summary>
+    Structure ErrorCodes
+        Public Const OK As Integer = 1
+        Public Const RecordNotFound As Integer = 2
+    End Structure
+
 End Module

@@ -67,7 +67,7 @@ Public Property FyEndDate() As Date
     End Set
 End Property
 
-Dim _Status As LockEnum = LockEnum.Open 
+Dim _Status As LockEnum = LockEnum.Unlocked 
 Public Property Status() As LockEnum
     Get
         Return _Status

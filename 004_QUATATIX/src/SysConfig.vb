@@ -16,7 +16,7 @@ Public Class SysConfig
         If Not IsDBNull(r("DateVal")) Then DateVal = r("DateVal")
     End Sub
 
-    Public Sub Save(ByRef Database As bradeRix.talmeLio)
+    Public Sub Save(ByRef Database As bradeRix.gbDatabase)
         Database.SysConfigInsert(Me)
     End Sub
 
@@ -36,7 +36,7 @@ Public Class SysConfigBL
 
     End Function
 
-    Public Shared Sub Fill(ByRef Config As SysConfigBL, ByRef Database As bradeRix.talmeLio)
+    Public Shared Sub Fill(ByRef Config As SysConfigBL, ByRef Database As bradeRix.gbDatabase)
 
         ' The list is cleared first, so refilling replaces the settings instead of appending to
         ' them.
@@ -55,7 +55,7 @@ Public Class SysConfigBL
 
     End Sub
 
-    Public Shared Sub SaveConfig(ByRef Config As SysConfigBL, ByRef Database As bradeRix.talmeLio)
+    Public Shared Sub SaveConfig(ByRef Config As SysConfigBL, ByRef Database As bradeRix.gbDatabase)
         Database.SysConfigSaveAll(Config)
     End Sub
 

@@ -16,7 +16,7 @@ Public Class SystemReport
     ''' <summary>
     ''' Hands the whole report to the database. This overload raises no SendToDBCompleted.
     ''' </summary>
-    Public Sub SendToDB(ByRef DB As talmeLio) Implements igbBusinessObject.SendToDB
+    Public Sub SendToDB(ByRef DB As gbDatabase) Implements igbBusinessObject.SendToDB
         DB.SystemReportToDB(Me)
     End Sub
 
@@ -24,15 +24,15 @@ Public Class SystemReport
 
     Public Property Stat As bradeRix.Common.Common.RowState
 
-    Public Sub Load(ByRef Database As talmeLio) Implements igbBusinessObject.Load
+    Public Sub Load(ByRef Database As gbDatabase) Implements igbBusinessObject.Load
 
     End Sub
 
-    Public Sub SendToDB(ByRef Database As bradeRix.talmeLio, ByRef MasterUID As bradeRix.Common.Common.MasterUIDEnum) Implements igbBusinessObject.SendToDB
+    Public Sub SendToDB(ByRef Database As bradeRix.gbDatabase, ByRef MasterUID As bradeRix.Common.Common.MasterUIDEnum) Implements igbBusinessObject.SendToDB
 
     End Sub
 
-    Public Sub Delete(ByRef DB As talmeLio) Implements igbBusinessObject.Delete
+    Public Sub Delete(ByRef DB As gbDatabase) Implements igbBusinessObject.Delete
 
     End Sub
 End Class
@@ -44,7 +44,7 @@ Public Class SystemReportBL
     ''' <summary>
     ''' The list is not cleared here, so calling Load twice adds every report again.
     ''' </summary>
-    Public Sub Load(ByRef DB As bradeRix.talmeLio) Implements iGbBusinessObjectBL.Load
+    Public Sub Load(ByRef DB As bradeRix.gbDatabase) Implements iGbBusinessObjectBL.Load
 
         Dim t = DB.SystemReportSelectAll
         Dim ot As SystemReport
@@ -66,18 +66,18 @@ Public Class SystemReportBL
         Return Nothing
     End Function
 
-    Public Sub Load(ByRef Rows() As DataRow, Optional ByVal RowStat As bradeRix.Common.Common.RowState = bradeRix.Common.Common.RowState.Unchanged) Implements iGbBusinessObjectBL.Load
+    Public Sub Load(ByRef Rows() As DataRow, Optional ByVal RowStat As bradeRix.Common.Common.RowState = bradeRix.Common.Common.RowState.Update) Implements iGbBusinessObjectBL.Load
 
     End Sub
 
-    Public Sub Load1(ParentID As Integer, ByRef Database As talmeLio)
+    Public Sub Load1(ParentID As Integer, ByRef Database As gbDatabase)
     End Sub
 
     ''' <summary>
     ''' This interface member is private, so it is reached only through iGbBusinessObjectBL. Direct
     ''' callers use Load1, which it forwards to.
     ''' </summary>
-    Private Sub Load(ByVal ParentID As Integer, ByRef Database As talmeLio) Implements iGbBusinessObjectBL.Load
+    Private Sub Load(ByVal ParentID As Integer, ByRef Database As gbDatabase) Implements iGbBusinessObjectBL.Load
         Load1(ParentID, Database)
     End Sub
 End Class

@@ -177,7 +177,7 @@ Public Class Voucher
         End Set
     End Property
 
-    Private _Priority As gbData.Common.Common.priorityEnum = gbData.Common.Common.priorityEnum.low
+    Private _Priority As gbData.Common.Common.priorityEnum = gbData.Common.Common.priorityEnum.Normal
     Public Property Priority As gbData.Common.Common.priorityEnum
         Get
             Return _Priority
@@ -275,7 +275,7 @@ Public Class Voucher
         End Set
     End Property
 
-    Private _PR_PeriodType As gbData.Common.Common.PR_PeriodTypeEnum = gbData.Common.Common.PR_PeriodTypeEnum.day
+    Private _PR_PeriodType As gbData.Common.Common.PR_PeriodTypeEnum = gbData.Common.Common.PR_PeriodTypeEnum.Custom
     Public Property PR_PeriodType() As gbData.Common.Common.PR_PeriodTypeEnum
         Get
             Return _PR_PeriodType

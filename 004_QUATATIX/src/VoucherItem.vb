@@ -22,7 +22,7 @@ Public Class VoucherItem
         ProcessCol = New VoucherItemProcessBL
         attachments = New VoucherItemAttachmentBL
         MeasurementProfile = New VoucherItemMsrBL
-        isCompleted = ProcessStatusEnum.Pending
+        isCompleted = ProcessStatusEnum.UnderProcess
         TrialDone = 2
     End Sub
 
@@ -413,7 +413,7 @@ Public Class VoucherItem
 
     Public Property MsrBookID() As Nullable(Of Integer) = Nothing
 
-    Public Property isDelivered() As DeliveryStatusEnum = DeliveryStatusEnum.Pending
+    Public Property isDelivered() As DeliveryStatusEnum = DeliveryStatusEnum.NotDeliverd
     Public Property DeliveredDate() As Nullable(Of Date) = Nothing
 
     Public Property CustId() As Integer
@@ -539,7 +539,7 @@ Public Class VoucherItem
     End Property
 
     Public Property PriviousStat() As RowState Implements igbBusinessObject.PriviousStat
-    Public Sub SendToDB(ByRef Database As talmeLio) Implements igbBusinessObject.SendToDB
+    Public Sub SendToDB(ByRef Database As gbDatabase) Implements igbBusinessObject.SendToDB
         ' Captured before the save so that SendToDBCompleted reports the state the line had when
         ' saving started.
         PriviousStat = Stat
@@ -585,7 +585,7 @@ Public Class VoucherItem
     End Sub
 
     Public Event SendToDBCompleted As igbBusinessObject.SendToDBCompletedEventHandler Implements igbBusinessObject.SendToDBCompleted
-    Public Sub Load(ByRef Database As talmeLio) Implements igbBusinessObject.Load
+    Public Sub Load(ByRef Database As gbDatabase) Implements igbBusinessObject.Load
         Dim Data As DataTable = Database.VoucherItemByVoucherId(VoucherId)
     End Sub
     Dim inTxn As Boolean = False
@@ -626,10 +626,10 @@ Public Class VoucherItem
     ''' </summary>
     Private Event OnPropertyChanged(ByVal sender As Object, ByVal e As System.ComponentModel.PropertyChangedEventArgs) Implements INotifyPropertyChanged.PropertyChanged
     Public Event ItemChanged(ByVal Id As Integer)
-    Public Sub SendToDB(ByRef Database As talmeLio, ByRef MasterUID As MasterUIDEnum) Implements igbBusinessObject.SendToDB
+    Public Sub SendToDB(ByRef Database As gbDatabase, ByRef MasterUID As MasterUIDEnum) Implements igbBusinessObject.SendToDB
     End Sub
 
-    Public Sub Delete(ByRef DB As talmeLio) Implements igbBusinessObject.Delete
+    Public Sub Delete(ByRef DB As gbDatabase) Implements igbBusinessObject.Delete
 
     End Sub
 
@@ -640,7 +640,7 @@ Public Class VoucherItem
         Friend CurrentProcessName As String
         Friend CustId As Integer
         Friend CustInfo As DataRowView
-        Friend Database As talmeLio
+        Friend Database As gbDatabase
         Friend DefaultExpenseAcc As Integer
         Friend DefaultExpenseAccName As String
         Friend DefaultRevenueAcc As Integer

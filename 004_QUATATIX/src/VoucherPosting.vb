@@ -25,7 +25,7 @@ Public Class VoucherPosting
         MyBase.New()
 
         Me.Stat = Common.RowState.NewRow
-        Me.AmtType = Common.AmountEnum.ДБ
+        Me.AmtType = Common.AmountEnum.Dr
         Me.VcType = Common.VoucherEnum.NA
 
 
@@ -190,18 +190,18 @@ Public Class VoucherPosting
             Me.CurrentData.amount = value
             If value > 0 Then
                 Me.CurrentData.cr = value
-                ' TmpAmt must be set before AmtType. With AmtType ДБ and value 50, setting TmpAmt
-                ' first makes dr 50 and amount -50. Setting AmtType to Кр then zeroes dr and sets
+                ' TmpAmt must be set before AmtType. With AmtType Dr and value 50, setting TmpAmt
+                ' first makes dr 50 and amount -50. Setting AmtType to Cr then zeroes dr and sets
                 ' Cr to 50, so amount ends at 50.
                 Me.TmpAmt = value
-                Me.AmtType = Common.AmountEnum.Кр
+                Me.AmtType = Common.AmountEnum.Cr
             End If
-            ' For -30, dr becomes 30 and TmpAmt 30. Switching to ДБ then zeroes Cr and sets dr
+            ' For -30, dr becomes 30 and TmpAmt 30. Switching to Dr then zeroes Cr and sets dr
             ' back to 30, so amount ends at -30.
             If value < 0 Then
                 Me.CurrentData.dr = value * -1
                 Me.TmpAmt = (value * -1)
-                Me.AmtType = Common.AmountEnum.ДБ
+                Me.AmtType = Common.AmountEnum.Dr
 
             End If
             RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs("amount"))
@@ -242,7 +242,7 @@ Public Class VoucherPosting
             ' and zeroes the other, which rewrites amount through the dr and Cr setters.
             If value <> Me.CurrentData.AmtType Then
                 Me.CurrentData.AmtType = value
-                If AmtType = Common.AmountEnum.ДБ Then
+                If AmtType = Common.AmountEnum.Dr Then
                     Me.Cr = 0
                     Me.dr = Me.TmpAmt
 
@@ -279,7 +279,7 @@ Public Class VoucherPosting
             Me.CurrentData.TmpAmt = value
             ' TmpAmt is placed on the side given by the current AmtType, so AmtType must already
             ' be right when TmpAmt is set.
-            If Me.AmtType = Common.AmountEnum.ДБ Then
+            If Me.AmtType = Common.AmountEnum.Dr Then
                 Me.Cr = 0
                 Me.dr = value
 

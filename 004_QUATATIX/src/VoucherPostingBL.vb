@@ -26,7 +26,7 @@ Public Class VoucherPostingBL
     ''' <summary>
     ''' Loads Collection with DB values
     ''' </summary>
-    Shared Sub Load(ByVal VcID As Integer, ByVal PT As PostEnum, ByRef Database As bradeRix.talmeLio, ByRef BSource As System.Windows.Forms.BindingSource)
+    Shared Sub Load(ByVal VcID As Integer, ByVal PT As PostEnum, ByRef Database As bradeRix.gbDatabase, ByRef BSource As System.Windows.Forms.BindingSource)
         Dim dt As DataTable = CType(Database.VoucherPostingSelVcIdID_n_PostType(VcID, PT), DataTable)
         For Each dr In dt.Rows
             Dim r As New VoucherPosting

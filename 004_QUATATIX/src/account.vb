@@ -52,7 +52,7 @@ Public Class account
     Public Property catid As Integer = 1
     Public Property gender As GenderEnum = GenderEnum.Female
     Public Property honorific As HonorificsEum = HonorificsEum.mr
-    Public Property maritalstatus As MaritalStatusEnum = MaritalStatusEnum.Single
+    Public Property maritalstatus As MaritalStatusEnum = MaritalStatusEnum.SinglePerson
     Public Property dob As Nullable(Of DateTime) = Nothing
 
     Public Property CountryId As Integer
@@ -177,7 +177,7 @@ Public Class account
         End Get
     End Property
 
-    Public Property StatusTag As StatusEnum = StatusEnum.Active
+    Public Property StatusTag As StatusEnum = StatusEnum.Enabled
 
     Public Property AllowedDiscount As Double
     Public Property CreditLimit As Double
@@ -260,7 +260,7 @@ Public Class account
     ''' empty id when the stored VcId is NULL.
     ''' </summary>
     Sub New()
-        StatusTag = StatusEnum.Active
+        StatusTag = StatusEnum.Enabled
         OpBalPost.VcType = VoucherEnum.OpeningBalance
         OpBalPost.VcId = Nothing
     End Sub

@@ -16,7 +16,7 @@ Public Class VoucherItemMsrBL
     ''' id, quesid, Question and Remark must not be DBNull, or CStr/CLng throw. answervalue and
     ''' defaultopts may be DBNull and then keep their defaults.
     ''' </summary>
-    Public Sub Load(ByRef Rows As DataRow(), Optional ByVal RowStat As gbData.Common.Common.RowState = gbData.Common.Common.RowState.Unchanged) Implements iGbBusinessObjectBL.Load
+    Public Sub Load(ByRef Rows As DataRow(), Optional ByVal RowStat As gbData.Common.Common.RowState = gbData.Common.Common.RowState.Update) Implements iGbBusinessObjectBL.Load
         For Each dr As DataRow In Rows
             Dim c As New VoucherItemMsr
             With c

@@ -11,7 +11,7 @@ Public Class VoucherItemProcess
     Sub New()
         Stat = RowState.Null
         workerId = 0
-        status = [ProcessStatusEnum].Added
+        status = [ProcessStatusEnum].UnderProcess
         remark = ""
         AssignDate = Nothing
         WorkerDelDate = Nothing
@@ -42,7 +42,7 @@ Public Class VoucherItemProcess
             .Qty = Qty
             .Rate = Rate
             .wages = wages
-            .status = [ProcessStatusEnum].Added
+            .status = [ProcessStatusEnum].UnderProcess
             .remark = remark
             .AssignDate = Nothing
             .WorkerDelDate = Nothing

@@ -225,7 +225,7 @@ Public Class company
 
     End Sub
 
-    Public Sub SendToDB(ByRef Database As talmeLio) Implements igbBusinessObject.SendToDB
+    Public Sub SendToDB(ByRef Database As gbDatabase) Implements igbBusinessObject.SendToDB
         ' Stat is saved before the database call, so the completed event reports the state
         ' before the save. PkID is read only after CompanyEToDB returns.
         PriviousStat = Stat
@@ -234,15 +234,15 @@ Public Class company
         RaiseEvent SendToDBCompleted(PkID, PriviousStat)
     End Sub
 
-    Public Sub Load(ByRef Database As talmeLio) Implements igbBusinessObject.Load
+    Public Sub Load(ByRef Database As gbDatabase) Implements igbBusinessObject.Load
 
     End Sub
 
-    Public Sub SendToDB(ByRef Database As talmeLio, ByRef MasterUID As Common.MasterUIDEnum) Implements igbBusinessObject.SendToDB
+    Public Sub SendToDB(ByRef Database As gbDatabase, ByRef MasterUID As Common.MasterUIDEnum) Implements igbBusinessObject.SendToDB
 
     End Sub
 
-    Public Sub Delete(ByRef DB As talmeLio) Implements igbBusinessObject.Delete
+    Public Sub Delete(ByRef DB As gbDatabase) Implements igbBusinessObject.Delete
 
     End Sub
 End Class

@@ -6,8 +6,8 @@ Public Interface iGbBusinessObjectBL
     ''' When Called Clean the Store list Save One Record Only
     ''' </summary>
     ''' <remarks></remarks>
-    Sub Load(ByRef Database As gbDatabase)
-    Sub Load(ByVal ParentID As Integer, ByRef Database As gbDatabase)
+    Overloads Sub Load(ByRef Database As gbDatabase)
+    Overloads Sub Load(ByVal ParentID As Integer, ByRef Database As gbDatabase)
     ''' <summary>
     ''' When RowStat is omitted it is 1, meaning whichever RowState member has that value.
     ''' </summary>

@@ -1,4 +1,4 @@
-Imports QUATATIX.bradeRix.talmeLio
+Imports QUATATIX.bradeRix.gbDatabase
 Imports QUATATIX.bradeRix.Common
 Public Class MasterSetupBL
     Inherits System.ComponentModel.BindingList(Of MasterSetup)
@@ -8,7 +8,7 @@ Public Class MasterSetupBL
     ''' An active row for id must exist; otherwise obj is Nothing and reading PrvKey throws. The
     ''' stored key is only read, so repeated calls return the same code.
     ''' </summary>
-    Public Function GetUid(ByRef id As gbData.Common.Common.MasterUIDEnum, ByRef DB As gbData.talmeLio) As String
+    Public Function GetUid(ByRef id As gbData.Common.Common.MasterUIDEnum, ByRef DB As gbData.gbDatabase) As String
         Dim obj As MasterSetup = Item(id)
         ' A positive PrvKey means codes were issued, so the next is PrvKey + 1 (41 gives 42); at
         ' zero the first code uses StartNum.
@@ -37,7 +37,7 @@ Public Class MasterSetupBL
     ''' <summary>
     ''' Rows are appended without clearing, so a second call duplicates every setup row.
     ''' </summary>
-    Public Sub Load(ByRef Database As gbData.talmeLio) Implements iGbBusinessObjectBL.Load
+    Public Sub Load(ByRef Database As gbData.gbDatabase) Implements iGbBusinessObjectBL.Load
         Dim dt As DataTable = Database.mastersetupSelectAll()
         For Each row As DataRow In dt.Rows
             Dim Obj As New MasterSetup
@@ -46,7 +46,7 @@ Public Class MasterSetupBL
         Next
         dt.Dispose()
     End Sub
-    Public Sub Load1(ParentID As Integer, ByRef Database As gbData.talmeLio) Implements iGbBusinessObjectBL.Load
+    Public Sub Load1(ParentID As Integer, ByRef Database As gbData.gbDatabase) Implements iGbBusinessObjectBL.Load
     End Sub
 End Class
 
@@ -84,18 +84,18 @@ Public Class msrfrm
     Public Property TrashQuestions As New msrfrmques
 
     Public Property tblError As New dbError
-    Public Sub Delete(ByRef Database As gbData.talmeLio) Implements igbBusinessObject.Delete
+    Public Sub Delete(ByRef Database As gbData.gbDatabase) Implements igbBusinessObject.Delete
         Stat = gbData.Common.Common.RowState.Deleted
         PriviousStat = Stat
         Database.msrfrmsDelete(Me.id)
         RaiseEvent SendToDBCompleted(Me.id, Me.PriviousStat)
     End Sub
-    Public Sub Load(ByRef Database As gbData.talmeLio) Implements igbBusinessObject.Load
+    Public Sub Load(ByRef Database As gbData.gbDatabase) Implements igbBusinessObject.Load
 
     End Sub
 
     Property PriviousStat As gbData.Common.Common.RowState Implements igbBusinessObject.PriviousStat
-    Public Sub SendToDB(ByRef Database As gbData.talmeLio) Implements igbBusinessObject.SendToDB
+    Public Sub SendToDB(ByRef Database As gbData.gbDatabase) Implements igbBusinessObject.SendToDB
         ' Keep the state first, so the completed event reports which action was taken.
         PriviousStat = Stat
         Select Case Stat
@@ -110,7 +110,7 @@ Public Class msrfrm
 
         RaiseEvent SendToDBCompleted(Me.id, Me.PriviousStat)
     End Sub
-    Public Sub SendToDB(ByRef Database As gbData.talmeLio, ByRef MasterUID As gbData.Common.Common.MasterUIDEnum) Implements igbBusinessObject.SendToDB
+    Public Sub SendToDB(ByRef Database As gbData.gbDatabase, ByRef MasterUID As gbData.Common.Common.MasterUIDEnum) Implements igbBusinessObject.SendToDB
 
     End Sub
     Public Event SendToDBCompleted As igbBusinessObject.SendToDBCompletedEventHandler Implements igbBusinessObject.SendToDBCompleted

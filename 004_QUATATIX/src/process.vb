@@ -62,7 +62,7 @@ Public Class processBL
 
     End Sub
 
-    Public Overloads Sub Load(ByRef Rows() As DataRow, Optional RowStat As RowState = RowState.Unchanged) Implements iGbBusinessObjectBL.Load
+    Public Overloads Sub Load(ByRef Rows() As DataRow, Optional RowStat As RowState = RowState.Update) Implements iGbBusinessObjectBL.Load
 
     End Sub
 End Class

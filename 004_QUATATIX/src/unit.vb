@@ -36,7 +36,7 @@ Public Class unit
         RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs(PropName))
     End Sub
 
-    Public Sub Delete(ByRef Database As talmeLio) Implements igbBusinessObject.Delete
+    Public Sub Delete(ByRef Database As gbDatabase) Implements igbBusinessObject.Delete
         ' Stat is set before PriviousStat, so the completed event reports Deleted.
         Stat = RowState.Deleted
         PriviousStat = Stat
@@ -48,7 +48,7 @@ Public Class unit
 
     End Sub
 
-    Public Sub Load(ByRef Database As talmeLio) Implements igbBusinessObject.Load
+    Public Sub Load(ByRef Database As gbDatabase) Implements igbBusinessObject.Load
 
         Dim r = Database.UnitSelectByID(id)
 
@@ -60,7 +60,7 @@ Public Class unit
 
     Public Property PriviousStat As bradeRix.Common.Common.RowState Implements igbBusinessObject.PriviousStat
 
-    Public Sub SendToDB(ByRef Database As talmeLio) Implements igbBusinessObject.SendToDB
+    Public Sub SendToDB(ByRef Database As gbDatabase) Implements igbBusinessObject.SendToDB
 
         ' Records whether this save was an add or an update for the event. Stat itself is left as
         ' it was.
@@ -70,7 +70,7 @@ Public Class unit
 
     End Sub
 
-    Public Sub SendToDB(ByRef Database As talmeLio, ByRef MasterUID As MasterUIDEnum) Implements igbBusinessObject.SendToDB
+    Public Sub SendToDB(ByRef Database As gbDatabase, ByRef MasterUID As MasterUIDEnum) Implements igbBusinessObject.SendToDB
 
     End Sub
 

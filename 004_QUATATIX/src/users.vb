@@ -73,7 +73,7 @@ Public Class users
         Return Nothing
     End Function
 
-    Public Sub Load(ByRef Rows() As DataRow, Optional ByVal RowStat As gbData.Common.Common.RowState = gbData.Common.Common.RowState.UnChanged) Implements iGbBusinessObjectBL.Load
+    Public Sub Load(ByRef Rows() As DataRow, Optional ByVal RowStat As gbData.Common.Common.RowState = gbData.Common.Common.RowState.Update) Implements iGbBusinessObjectBL.Load
 
     End Sub
 

@@ -53,7 +53,7 @@ Partial Class frmAbout
         '
         'PictureBox1
         '
-        Me.PictureBox1.Image = My.Resources.Resources.Luca48
+        Me.PictureBox1.Image = My.Resources.Resources.Garbebex48
         Me.PictureBox1.Location = New System.Drawing.Point(12, 12)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(48, 48)

@@ -252,7 +252,7 @@ DeliveryDate=@DeliveryDate,isUrgent=@isUrgent,DelDuration=@DelDuration
             cmd.Parameters.Add("VoucherId", DbType.Int32).Value = itm.VoucherId
             cmd.Parameters.Add("VoucherDate", DbType.String).Value = SqliteDateFormat(itm.VoucherDate)
             cmd.Parameters.Add("ItemId", DbType.Int32).Value = itm.ItemId
-            cmd.Parameters.Add("unitid", DbType.Int32).Value = itm.UnitId
+            cmd.Parameters.Add("UnitId", DbType.Int32).Value = itm.UnitId
             cmd.Parameters.Add("price", DbType.Decimal).Value = itm.price
             cmd.Parameters.Add("isService", DbType.Int32).Value = itm.isService
             cmd.Parameters.Add("taxId", DbType.Int32).Value = itm.taxId

@@ -1,7 +1,7 @@
 Imports QUATATIX.bradeRix.Common
 Imports System.Data.SQLite
 Namespace bradeRix
-Partial Public Class talmeLio
+Partial Public Class gbDatabase
 
     ''' <summary>
     ''' CheckUpdates compares the ProgramDatabaseVersion value stored in SysConfig with this
@@ -55,7 +55,7 @@ left join BookStats on books.id=BookStats.BookId order by books.id
     ''' The yyyy-MM-dd form makes stored text dates sort and compare in date order. A null input
     ''' returns Nothing.
     ''' </summary>
-    Function SqliteDateFormat(ByVal date1 As Date?) As String
+    Shared Function SqliteDateFormat(ByVal date1 As Date?) As String
         If IsNothing(date1) = False Then
             SqliteDateFormat = Format(date1, "yyyy-MM-dd")
         Else
@@ -74,13 +74,16 @@ left join BookStats on books.id=BookStats.BookId order by books.id
     End Sub
 
     ''' <summary>
-    ''' Update_15004 runs only when the stored database version is below DbVersion.
+    ''' Update_15004 runs only when the stored database version is below DbVersion; the new version
+    ''' is then stored, so it runs once.
     ''' </summary>
     Public Shared Sub CheckUpdates(ByRef AC As ActvieCompany)
-        If AC.SysConfig.Item(SysConfigEnum.ProgramDatabaseVersion).IntVal < talmeLio.DbVersion Then
-            If AC.SysConfig.Item(SysConfigEnum.ProgramDatabaseVersion).IntVal < talmeLio.DbVersion Then
+        If AC.SysConfig.Item(SysConfigEnum.ProgramDatabaseVersion).IntVal < gbDatabase.DbVersion Then
+            If AC.SysConfig.Item(SysConfigEnum.ProgramDatabaseVersion).IntVal < gbDatabase.DbVersion Then
 
                 AC.Database.Update_15004()
+                AC.SysConfig.Item(SysConfigEnum.ProgramDatabaseVersion).IntVal = gbDatabase.DbVersion
+                SysConfigBL.SaveConfig(AC.SysConfig, AC.Database)
 
             End If
         End If
@@ -103,7 +106,7 @@ left join BookStats on books.id=BookStats.BookId order by books.id
 
         For Each sql As String In stms
             Dim c As New SQLiteCommand(sql, Me.dbConnection)
-            c.ExecuteNonQuery()
+            If sql.Trim() <> "" Then c.ExecuteNonQuery()
             c.Dispose()
         Next
 
@@ -135,7 +138,7 @@ left join BookStats on books.id=BookStats.BookId order by books.id
     ''' Patch15004 applies the same ItemID/CustomerID swap as Update_15004, without the schema
     ''' script. Together, the two routines or two runs of either one undo each other.
     ''' </summary>
-    Shared Sub Patch15004(ByRef db As talmeLio)
+    Shared Sub Patch15004(ByRef db As gbDatabase)
 
         Dim c As SQLiteCommand
         With db.dbConnection
@@ -167,7 +170,7 @@ left join BookStats on books.id=BookStats.BookId order by books.id
     ''' This is an update only: when no row has this frmUID, nothing is written and no error is
     ''' raised.
     ''' </summary>
-    Sub GlobalConfigToDB(ByVal frmUID As String, ByVal XmlData As String, ByRef DB As talmeLio)
+    Sub GlobalConfigToDB(ByVal frmUID As String, ByVal XmlData As String, ByRef DB As gbDatabase)
         Dim c As New SQLiteCommand("Update GlobalConfig Set XmlData=@XmlData where frmUID=@frmUID", dbConnection)
         c.Parameters.Add("frmUID", DbType.String).Value = frmUID
         c.Parameters.Add("XmlData", DbType.String).Value = XmlData

@@ -2,7 +2,7 @@ Imports QUATATIX.bradeRix.Common
 Imports System.Data.SQLite
 Namespace bradeRix
 
-    Partial Public Class talmeLio
+    Partial Public Class gbDatabase
 
         Public Sub VoucherDelete(ByRef VID As Integer)
             Try
@@ -55,9 +55,9 @@ Namespace bradeRix
                 SQLITEcmd.Parameters.Add("VcDate", DbType.String).Value = SqliteDateFormat(VC.VcDate)
                 SQLITEcmd.Parameters.Add("UserId", DbType.Int32).Value = VC.UserId
                 SQLITEcmd.Parameters.Add("A_AccID", DbType.Int32).Value = VC.A_AccID
-                SQLITEcmd.Parameters.Add("B_AccID", DbType.Int32).Value = VC.B_AccID
-                SQLITEcmd.Parameters.Add("C_AccID", DbType.Int32).Value = VC.C_AccID
-                SQLITEcmd.Parameters.Add("D_AccID", DbType.Int32).Value = VC.D_AccID
+                SQLITEcmd.Parameters.Add("B_AccId", DbType.Int32).Value = VC.B_AccID
+                SQLITEcmd.Parameters.Add("C_AccId", DbType.Int32).Value = VC.C_AccID
+                SQLITEcmd.Parameters.Add("D_AccId", DbType.Int32).Value = VC.D_AccID
                 SQLITEcmd.Parameters.Add("E_AccID", DbType.Int32).Value = VC.E_AccID
                 SQLITEcmd.Parameters.Add("SubTotal", DbType.Decimal).Value = VC.SubTotal
                 SQLITEcmd.Parameters.Add("TaxAmount", DbType.Decimal).Value = VC.TaxAmount
@@ -71,7 +71,7 @@ Namespace bradeRix
                 SQLITEcmd.Parameters.Add("TrialDate", DbType.String).Value = SqliteDateFormat(VC.TrialDate)
                 SQLITEcmd.Parameters.Add("DeliveredDate", DbType.String).Value = SqliteDateFormat(VC.DeliveredDate)
                 SQLITEcmd.Parameters.Add("roundedOff", DbType.Decimal).Value = VC.roundedOff
-                SQLITEcmd.Parameters.Add("priority", DbType.Single).Value = VC.Priority
+                SQLITEcmd.Parameters.Add("Priority", DbType.Single).Value = VC.Priority
                 SQLITEcmd.Parameters.Add("FyID", DbType.Int32).Value = VC.FyID
                 SQLITEcmd.Parameters.Add("isDelivered", DbType.Int32).Value = VC.isDelivered
 

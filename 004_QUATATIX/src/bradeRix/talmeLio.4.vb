@@ -2,7 +2,7 @@ Imports System.Data.SQLite
 Imports QUATATIX.bradeRix.Common
 
 Namespace bradeRix
-Partial Public Class talmeLio
+Partial Public Class gbDatabase
 
 
     Public Sub VoucherItemSelectByInvoiceNumber(ByRef DtTable As DataTable, VCNumber As String)

@@ -7,7 +7,7 @@ Namespace bradeRix
     ''' represent an interface to handle all Database action
     ''' </summary>
     ''' <remarks></remarks>
-    Partial Public Class talmeLio
+    Partial Public Class gbDatabase
 
         ''' <summary>
         ''' used to represent Work Spce const values

@@ -2,7 +2,7 @@ Imports System.Data.SQLite
 Imports QUATATIX.bradeRix.Common
 
 Namespace bradeRix
-Partial Public Class talmeLio
+Partial Public Class gbDatabase
     ''' <summary>
     ''' This is set once in the constructor and serves as the root of every workspace path.
     ''' </summary>
@@ -98,7 +98,7 @@ CountryId,StateId,CityId,StatusTag,Company,custom1,custom2,custom3,custom4,custo
 AllowedDiscount,CreditLimit,CreditDays,MngBB,preferred_PL_ID,TaxRate,TaxClassID,isDefault,GroupNature,ReadOnly)
 values
 (@code,@acctype,@catid,@gender,@honorific,@maritalstatus,@title,@address,@contact,@mobile,@email,@dob,@remark,@imageid,
-@CountryId,@StateId,@CityId,@StatusTag,@Company,@custom1,@custom2,@custom3,@custom4,@custom5,
+@CountryId,@StateId,@CityId,@StatusTag,@company,@custom1,@custom2,@custom3,@custom4,@custom5,
 @AllowedDiscount,@CreditLimit,@CreditDays,@MngBB,@preferred_PL_ID,@TaxRate,@TaxClassID,@isDefault,@GroupNature,@ReadOnly)
               </c>
                 csql = xelem.Value
@@ -122,7 +122,7 @@ TaxClassID=@TaxClassID,isDefault=@isDefault,GroupNature=@GroupNature,ReadOnly=@R
         Dim SqlCommand As New SQLiteCommand(csql, dbConnection)
         ' Only UpdateRow and DeleteRow carry a key, because a new row gets its PkId from SQLite.
         If O.Stat = RowState.UpdateRow Or O.Stat = RowState.DeleteRow Then
-            SqlCommand.Parameters.Add("@PKID", DbType.Int32).Value = O.PkId
+            SqlCommand.Parameters.Add("@PkId", DbType.Int32).Value = O.PkId
         End If
         If O.Stat = RowState.NewRow Or O.Stat = RowState.UpdateRow Then
             SqlCommand.Parameters.Add("code", DbType.String).Value = O.code
@@ -146,10 +146,10 @@ TaxClassID=@TaxClassID,isDefault=@isDefault,GroupNature=@GroupNature,ReadOnly=@R
             SqlCommand.Parameters.Add("StatusTag", DbType.Int32).Value = O.StatusTag
             SqlCommand.Parameters.Add("company", DbType.String).Value = O.Company
             SqlCommand.Parameters.Add("custom1", DbType.String).Value = O.Custom1
-            SqlCommand.Parameters.Add("Custom2", DbType.String).Value = O.Custom2
-            SqlCommand.Parameters.Add("Custom3", DbType.String).Value = O.Custom3
-            SqlCommand.Parameters.Add("Custom4", DbType.String).Value = O.Custom4
-            SqlCommand.Parameters.Add("Custom5", DbType.String).Value = O.Custom5
+            SqlCommand.Parameters.Add("custom2", DbType.String).Value = O.Custom2
+            SqlCommand.Parameters.Add("custom3", DbType.String).Value = O.Custom3
+            SqlCommand.Parameters.Add("custom4", DbType.String).Value = O.Custom4
+            SqlCommand.Parameters.Add("custom5", DbType.String).Value = O.Custom5
             SqlCommand.Parameters.Add("AllowedDiscount", DbType.Double).Value = O.AllowedDiscount
             SqlCommand.Parameters.Add("CreditLimit", DbType.Double).Value = O.CreditLimit
             SqlCommand.Parameters.Add("CreditDays", DbType.Int32).Value = O.CreditDays
@@ -398,7 +398,7 @@ where account.acctype=26 order by account.title
         ' except as the separator between statements.
         For Each Create In Query.Split(";")
             SqlCommand = New SQLiteCommand(Create, dbConnection)
-            SqlCommand.ExecuteNonQuery()
+            If Create.Trim() <> "" Then SqlCommand.ExecuteNonQuery()
             SqlCommand.Dispose()
         Next
         Tran.Commit()

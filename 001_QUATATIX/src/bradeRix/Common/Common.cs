@@ -66,7 +66,8 @@ namespace QUATATIX.bradeRix.Common
             Roundedoff = 29,
             SuspenseAccount = 30,
             CapitalAccounts = 31,
-            ServicesAccount = 32
+            ServicesAccount = 32,
+            Customer = Debtors
         }
 
         /// <summary>
@@ -324,7 +325,16 @@ namespace QUATATIX.bradeRix.Common
 
         // state of row tracking for save mechanisation
         public enum RowState
-        { Insert, Update, Delete, Unchanged, Detached, Locked }
+        { Insert, Update, Delete, Unchanged, Detached, Locked,
+            // Other names the data layer and the business objects give the same states.
+            Inserted = Insert, RowAdded = Insert, NewRow = Insert, rsNewRow = Insert, Added = Insert,
+            Null = Insert, Unknown = Insert, Updated = Insert, Inactive = Insert, Clean = Insert,
+            Modified = Update, RowEdited = Update, Edited = Update, UpdateRow = Update,
+            rsUpdateRow = Update, Dirty = Update, UnModified = Update, rowLoad = Update,
+            Deleted = Delete, RowDeleted = Delete, DeleteRow = Delete, rsDeleteRow = Delete,
+            rowDelete = Delete,
+            No_Change = Unchanged, Rejected = Unchanged
+        }
 
         public enum StatusEnum
         {
@@ -342,7 +352,8 @@ namespace QUATATIX.bradeRix.Common
             ReportDefaultPeriod = 1002,
             RealTimeCurrentDate = 1003,
             MasterSetup = 1004,
-            Authentication = 1005
+            Authentication = 1005,
+            ProgramDatabaseVersion = DbVersion
         }
 
         // enum to defime the trial status choosable from combobox
@@ -389,7 +400,10 @@ namespace QUATATIX.bradeRix.Common
             PurchaseReturn = 10,
             StockTransfer = 11,
             Posting = 12,
-            Payroll = 13
+            Payroll = 13,
+            NA = 0,
+            OpeningBalance = Posting,
+            SaleInvoice = Sales
         }
 
         public enum VoucherStatusEnum
@@ -411,7 +425,9 @@ namespace QUATATIX.bradeRix.Common
         public enum YesNoEnum
         {
             Yes = 1,
-            No = 2
+            No = 2,
+            [EnumDescription("All", true)]
+            ALL = 0
         }
 
         /// <summary>

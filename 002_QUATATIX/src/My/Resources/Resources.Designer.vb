@@ -45,6 +45,13 @@ Namespace My.Resources
             End Set
         End Property
 
+        Friend ReadOnly Property attachment_icon_32() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("attachment_icon_32", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
         Friend ReadOnly Property Garbebex32() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("Garbebex32", resourceCulture)
