@@ -82,6 +82,7 @@ left join BookStats on books.id=BookStats.BookId order by books.id
             If AC.SysConfig.Item(SysConfigEnum.ProgramDatabaseVersion).IntVal < gbDatabase.DbVersion Then
 
                 AC.Database.Update_15004()
+                SysConfigBL.Fill(AC.SysConfig, AC.Database)
                 AC.SysConfig.Item(SysConfigEnum.ProgramDatabaseVersion).IntVal = gbDatabase.DbVersion
                 SysConfigBL.SaveConfig(AC.SysConfig, AC.Database)
 

@@ -382,8 +382,8 @@ left join Voucher  on VoucherItem.VoucherId=Voucher.pkid
 left join account on Voucher.A_AccID=account.pkid
 left join item on VoucherItem.ItemId=item.pkid
 left join unit on VoucherItem.unitId=unit.id
-left join process on VoucherItemProcess.ProcessId =process.PkID
 left join  VoucherItemProcess on VoucherItemProcess.VoucherLineID=VoucherItem.pkid
+left join process on VoucherItemProcess.ProcessId =process.PkID
 left join account as Wkr on VoucherItemProcess.workerId=Wkr.pkid
 left join locations on VoucherItem.MsrBookID =locations.id
 where VoucherItem.isService=1 and VoucherItemProcess.status=2  and

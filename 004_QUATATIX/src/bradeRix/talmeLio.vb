@@ -325,6 +325,8 @@ where account.acctype=26 order by account.title
         SqlConnectionStringBuilder.DataSource = GetWorkSpace("Quatatix Data\luca.gsqdb")
         dbConnection = New SQLiteConnection(SqlConnectionStringBuilder.ConnectionString)
         dbConnection.Open()
+        ' The provider under Mono does not act on the ForeignKeys setting; the pragma does.
+        Call New SQLiteCommand("PRAGMA foreign_keys=ON", dbConnection).ExecuteNonQuery()
 
     End Sub
 
