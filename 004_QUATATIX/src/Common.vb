@@ -147,6 +147,17 @@ Public Class gbLogItem
         View = 4
         LogOn = 5
         LogOff = 6
+        ' Other names the forms give the same actions.
+        Add = Create
+        Added = Create
+        Created = Create
+        CreateNew = Create
+        Update = Edit
+        Edited = Edit
+        Modify = Edit
+        ModifiedField = Edit
+        Deleted = Delete
+        UserAuth = LogOn
     End Enum
 
     Public Property Task As ActionENum

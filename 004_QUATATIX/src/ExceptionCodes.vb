@@ -18,4 +18,13 @@ Public Module ExceptionCodes
         Public Const RecordNotFound As Integer = 2
     End Structure
 
+    ''' <summary>
+    ''' The codes FinancialYear.Validate throws in HResult: the start, the end, their order.
+    ''' </summary>
+    Enum gbError
+        FyPeriodShortYears = 1
+        FyPeriodMoreThan14Months = 2
+        FyPeriodLessThenOneYear = 3
+    End Enum
+
 End Module

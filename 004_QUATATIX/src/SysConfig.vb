@@ -25,7 +25,8 @@ End Class
 Public Class SysConfigBL
     Inherits BindingList(Of SysConfig)
 
-    Public Function Item(ByVal id As bradeRix.Common.Common.SysConfigEnum) As SysConfig
+    Default Public Overloads ReadOnly Property Item(ByVal id As bradeRix.Common.Common.SysConfigEnum) As SysConfig
+        Get
         Try
             ' Returns the first match for the id. If nothing matches, ElementAt(0) throws and the
             ' catch returns Nothing.
@@ -33,8 +34,8 @@ Public Class SysConfigBL
         Catch ex As Exception
             Return Nothing
         End Try
-
-    End Function
+        End Get
+    End Property
 
     Public Shared Sub Fill(ByRef Config As SysConfigBL, ByRef Database As bradeRix.gbDatabase)
 

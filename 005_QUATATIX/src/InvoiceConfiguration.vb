@@ -14,9 +14,9 @@ Public Class InvoiceConfiguration
         Me.FormName = "DefaultSalesInvoice"
         Me.ConfigFileVersion = "1.0"
         Me.CustomerFilterColumn = "title"
-        Me.CustomerFilterMethod = Common.gbDgvComboColumn.SearchMethodEmum.match
+        Me.CustomerFilterMethod = gbDgvComboColumn.SearchMethodEmum.match
         Me.ItemFilterColumn = "ItemName"
-        Me.ITEMFILTERMETHOD = Common.gbDgvComboColumn.SearchMethodEmum.match
+        Me.ITEMFILTERMETHOD = gbDgvComboColumn.SearchMethodEmum.match
         Me.AFTERSAVETASK = AfterSaveTaskEnum.DoNothing
         Me.PrintCopies = 1
         Me.ReportPath = "Default\Reports\INV002.mrt"
@@ -45,9 +45,9 @@ Public Class InvoiceConfiguration
         Me.FormName = "DefaultSalesInvoice"
         Me.ConfigFileVersion = "1.0"
         Me.CustomerFilterColumn = "title"
-        Me.CustomerFilterMethod = Common.gbDgvComboColumn.SearchMethodEmum.match
+        Me.CustomerFilterMethod = gbDgvComboColumn.SearchMethodEmum.match
         Me.ItemFilterColumn = "ItemName"
-        Me.ITEMFILTERMETHOD = Common.gbDgvComboColumn.SearchMethodEmum.match
+        Me.ITEMFILTERMETHOD = gbDgvComboColumn.SearchMethodEmum.match
         Me.AFTERSAVETASK = AfterSaveTaskEnum.DoNothing
         Me.PrintCopies = 1
         Me.ReportPath = "Default\Reports\INV002.mrt"

@@ -165,9 +165,9 @@ Public Class frmAccount
         ' account leaves the form open.
         If Acc.PriviousStat = gbData.Common.Common.RowState.NewBusinessObject Then
             Select Case MyConfig.AfterSaveTask
-                Case gbLocalConfiguration.AfterSaveMasterTaskEnum.ExitMasterAfterSave
+                Case gbLocalConfiguration.AfterSaveMasterTaskEnum.CloseForm
                     Me.Close()
-                Case gbLocalConfiguration.AfterSaveMasterTaskEnum.OpenNewMasterAfterSave
+                Case gbLocalConfiguration.AfterSaveMasterTaskEnum.NewForm
                     ' Notify the linker before Close, because closing runs FormClosing, which
                     ' breaks the link.
                     cLinker.NotifyLinker(gbLinker.gbTask.OpenNewForm, Nothing)

@@ -1,4 +1,3 @@
-Imports QUATATIX.bradeRix
 Imports Group = System.Data.DataRow
 
 Public Class frmAddPosting

@@ -3,7 +3,7 @@ Public Class frmConfigJobRegister
 
 
     Private BS As New BindingSource
-    Private WithEvents RPT As gbData.gbReport
+    Private WithEvents RPT As gbReport
 
 
     Private Sub BindControl()
@@ -107,7 +107,7 @@ Public Class frmConfigJobRegister
     ''' RPT is edited in place. The form disposes itself on closing, so each instance serves one
     ''' call.
     ''' </summary>
-    Public Function ConfigReport(ByRef r As gbData.gbReport) As DialogResult
+    Public Function ConfigReport(ByRef r As gbReport) As DialogResult
         RPT = r
         BindControl()
         Me.ShowDialog()

@@ -266,10 +266,10 @@ Public Class frmCustomer
 
     Private Sub AfterSaveTask()
         Select Case MyConfig.AfterSaveTask
-            Case gbLocalConfiguration.AfterSaveMasterTaskEnum.CloseWindow : Me.Close()
+            Case gbLocalConfiguration.AfterSaveMasterTaskEnum.CloseForm : Me.Close()
             ' The caller is asked to open a new form before this one closes, because closing
             ' breaks the link in FormClosing.
-            Case gbLocalConfiguration.AfterSaveMasterTaskEnum.SaveAndNew : cLinker.NotifyLinker(gbLinker.gbTask.OpenNewForm, Nothing) : Me.Close()
+            Case gbLocalConfiguration.AfterSaveMasterTaskEnum.NewForm : cLinker.NotifyLinker(gbLinker.gbTask.OpenNewForm, Nothing) : Me.Close()
         End Select
     End Sub
     Public MyConfig As CustomerConfiguration

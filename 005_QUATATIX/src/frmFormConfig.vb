@@ -2,7 +2,7 @@ Public Class frmFormConfig
     Private tmpMasterSetup As MasterSetup
     Dim PrvStartNum As Long
  
-    Public Function ShowConfig(ByRef Cfg() As Object) As DialogResult
+    Public Function ShowConfig(ByVal ParamArray Cfg() As Object) As DialogResult
         For Each temp As Object In Cfg
 
             ' Only objects whose immediate base class is gbLocalConfiguration match, so deeper

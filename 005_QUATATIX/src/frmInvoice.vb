@@ -262,7 +262,7 @@ Partial Public Class frmInvoice
       End If
       ' Because of operator precedence, the config setting gates only Customers accounts. Debtors,
       ' Cashers and Banks always show the popup.
-      If (MyConfig.CustInfoPopup = gbLocalConfiguration.YesNoEnum.Yes AndAlso r.Item("acctype") = AccountTypeEnum.Customers) Or r.Item("acctype") = AccountTypeEnum.Debtors Or r.Item("acctype") = AccountTypeEnum.Cashers Or r.Item("acctype") = AccountTypeEnum.Banks Then
+      If (MyConfig.CustInfoPopup = gbLocalConfiguration.YesNoEnum.Yes AndAlso r.Item("acctype") = AccTypesEnum.Customer) Or r.Item("acctype") = AccTypesEnum.Debtors Or r.Item("acctype") = AccTypesEnum.CashinHand Or r.Item("acctype") = AccTypesEnum.BankAccounts Then
         Dim balance As Decimal = MyCompany.Database.VoucherPostingAccBalByAccID(SysOpBalDate, VC.VcDate, CInt(txtCustomer.Value))
         ' One popup is kept per form and updated with the new row and balance.
         If Not IsNothing(CustomerInfoPopup) Then
@@ -421,7 +421,7 @@ Partial Public Class frmInvoice
       VC.SendToDB(MyCompany.Database)
 
       'save item
-      For Each I As QUATATIX.bradeRix.Table.VoucherItem In VC.ItemLines
+      For Each I As VoucherItem In VC.ItemLines
         ' Each line copies the header's dates, year and priority, so header edits reach every line
         ' on save.
         I.VcType = VC.VcType
@@ -436,7 +436,7 @@ Partial Public Class frmInvoice
 
       ' Saved lines removed from the grid are deleted here, after the live lines are written.
       ' Clearing the trash stops a second save from deleting them again.
-      For Each I As QUATATIX.bradeRix.Table.VoucherItem In VC.ItemLines.TrashedItems
+      For Each I As VoucherItem In VC.ItemLines.TrashedItems
         I.Stat = RowState.Delete
         I.SendToDB(MyCompany.Database)
       Next
@@ -898,7 +898,7 @@ Partial Public Class frmInvoice
         e.Value = String.Format(New gbColumnFormatter, "{0:IS}", e.Value)
 
       Case "isDelivered"
-        If e.Value = DeliveredStatusEnum.Delivered Then
+        If e.Value = DeliveryStatusEnum.Deliverd Then
           dgJobStatus.Grid.Rows(e.RowIndex).Cells(e.ColumnIndex).ToolTipText = "Delivered  on " & dgJobStatus.Grid.Rows(e.RowIndex).DataBoundItem("DeliveredDate")
         End If
         e.Value = String.Format(New gbColumnFormatter, "{0:DS}", e.Value)

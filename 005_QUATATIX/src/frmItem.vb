@@ -183,9 +183,9 @@ Public Class frmItem
             Select Case MyConfig.AfterSaveTask
                 ' AddNewRecord just closes this form. BreakLink first asks the linker to open a
                 ' fresh form, then closes.
-                Case gbLocalConfiguration.AfterSaveMasterTaskEnum.AddNewRecord
+                Case gbLocalConfiguration.AfterSaveMasterTaskEnum.CloseForm
                     Me.Close()
-                Case gbLocalConfiguration.AfterSaveMasterTaskEnum.BreakLink
+                Case gbLocalConfiguration.AfterSaveMasterTaskEnum.NewForm
                     cLinker.NotifyLinker(gbLinker.gbTask.OpenNewForm, Nothing)
                     Me.Close()
             End Select

@@ -580,9 +580,9 @@ Partial Class frmJobReg
         '
         Me.QuickFindReportDialog1.CustomersDatasource = Nothing
         config.CustomerID = 0
-        config.FindBy = QUATATIX.bradeRix.Common.QuickFindFindByEnum.ByInventoryItem
+        config.FindBy = QUATATIX.bradeRix.Common.Common.QuickFindFindByEnum.Barcode
         config.InvoiceNumber = Nothing
-        config.LookIN = QUATATIX.bradeRix.Common.QuickFindLookINEnum.VoucherItem
+        config.LookIN = QUATATIX.bradeRix.Common.Common.QuickFindLookINEnum.InvoiceBarcode
         config.SearchTerm = Nothing
         Me.QuickFindReportDialog1.ReportConfig = config
         '

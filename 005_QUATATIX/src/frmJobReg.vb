@@ -52,17 +52,17 @@ Public Class frmJobReg
         QuickFindReportDialog1.CustomersDatasource = MyCompany.Database.CustomerSelect()
         If QuickFindReportDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Select Case QuickFindReportDialog1.ReportConfig.LookIN
-                Case QuickFindLookINEnum.Voucher
+                Case QuickFindLookINEnum.InvoiceNumber
                     MyCompany.Database.VoucherItemSelectByInvoiceNumber(Rpt.Table, QuickFindReportDialog1.ReportConfig.InvoiceNumber)
                     BS.DataSource = Rpt.Table
                     dgRecords.DataSource = BS
 
-                Case QuickFindLookINEnum.VoucherItem
+                Case QuickFindLookINEnum.InvoiceBarcode
                     MyCompany.Database.VoucherItemSelectByInvoiceNumber(Rpt.Table, QuickFindReportDialog1.ReportConfig.InvoiceNumber)
                     BS.DataSource = Rpt.Table
                     dgRecords.DataSource = BS
 
-                Case QuickFindLookINEnum.Job
+                Case QuickFindLookINEnum.CustomerInformation
                     MyCompany.Database.VoucherItemSelectByA_AccId(Rpt.Table, QuickFindReportDialog1.ReportConfig.CustomerID)
                     BS.DataSource = Rpt.Table
                     dgRecords.DataSource = BS
@@ -213,19 +213,19 @@ Public Class frmJobReg
             Case LookUpDateType.TrialDate
                 Return " VoucherItem.TrialDate   between @date1 and @date2"
             Case LookUpDateType.WorkerStartDate
-                If Rpt.ProcessStatus = ProcessStatusEnum.History Then
+                If Rpt.ProcessStatus = ProcessStatusEnum.Finished Then
                     Return " VoucherItemProcess.WorkerDelDate  between @date1 and @date2 "
                 Else
                     Return " RunningProcess.WorkerDelDate  between @date1 and @date2 "
                 End If
             Case LookUpDateType.AllotmentDate
-                If Rpt.ProcessStatus = ProcessStatusEnum.History Then
+                If Rpt.ProcessStatus = ProcessStatusEnum.Finished Then
                     Return " VoucherItemProcess.WorkerDelDate  between @date1 and @date2 "
                 Else
                     Return " RunningProcess.AssignDate  between @date1 and @date2 "
                 End If
             Case LookUpDateType.CompletedDate
-                If Rpt.ProcessStatus = ProcessStatusEnum.History Then
+                If Rpt.ProcessStatus = ProcessStatusEnum.Finished Then
                     Return " VoucherItemProcess.CompletedDate  between @date1 and @date2 "
                 Else
                     Return " RunningProcess.CompletedDate  between @date1 and @date2 "
@@ -237,15 +237,15 @@ Public Class frmJobReg
     End Function
 
     ''' <summary>
-    ''' All returns a blank fragment. High maps to Priority=1 and Normal to Priority=2.
+    ''' Any returns a blank fragment; the stored priority is the priorityEnum value.
     ''' </summary>
     Private Function RptPrioirty(ByVal Pre As priorityEnum) As String
         Select Case Pre
-            Case priorityEnum.All
+            Case priorityEnum.Any
                 Return " "
-            Case priorityEnum.High
-                Return " and Voucher.Priority=1 "
             Case priorityEnum.Normal
+                Return " and Voucher.Priority=1 "
+            Case priorityEnum.Urgent
                 Return " and Voucher.Priority=2 "
             Case Else
                 Return ""
@@ -255,11 +255,11 @@ Public Class frmJobReg
 
     Private Function RptTrial(ByVal t As TrialStatusEmum) As String
         Select Case t
-            Case TrialStatusEmum.All
+            Case TrialStatusEmum.Any
                 Return " "
-            Case TrialStatusEmum.AllDone
+            Case TrialStatusEmum.Done
                 Return " and VoucherItem.TrialDone=1 "
-            Case TrialStatusEmum.AllNotDone
+            Case TrialStatusEmum.Notdone
                 Return " and VoucherItem.TrialDone=2 "
             Case Else
                 Return ""
@@ -270,11 +270,11 @@ Public Class frmJobReg
 
     Private Function RptJobCardStatus(ByVal JS As JobCardStatusEnum) As String
         Select Case JS
-            Case JobCardStatusEnum.All
+            Case JobCardStatusEnum.Any
                 Return " "
-            Case JobCardStatusEnum.Completed
+            Case JobCardStatusEnum.NotDone
                 Return " and VoucherItem.isCompleted=1 "
-            Case JobCardStatusEnum.yetToComplete
+            Case JobCardStatusEnum.Done
                 Return " and VoucherItem.isCompleted=2 "
             Case Else
                 Return ""
@@ -291,7 +291,7 @@ Public Class frmJobReg
             Case -1
                 Return " "
             Case Else
-                If Rpt.ProcessStatus = ProcessStatusEnum.Current Then
+                If Rpt.ProcessStatus = ProcessStatusEnum.UnderProcess Then
                     Return " and RunningProcess.workerId=" + wrk
                 Else
                     Return " and VoucherItemProcess.workerId=" + wrk
@@ -309,7 +309,7 @@ Public Class frmJobReg
             Case 0
                 Return " "
             Case Else
-                If Rpt.ProcessStatus = ProcessStatusEnum.Current Then
+                If Rpt.ProcessStatus = ProcessStatusEnum.UnderProcess Then
                     Return " and RunningProcess.ProcessId=" & Prc
                 Else
                     Return " and VoucherItemProcess.ProcessId=" & Prc
@@ -321,11 +321,11 @@ Public Class frmJobReg
 
     Private Function RptDelStatus(ByVal DS As DeliveryStatusEnum) As String
         Select Case DS
-            Case DeliveryStatusEnum.All
+            Case DeliveryStatusEnum.Any
                 Return " "
-            Case DeliveryStatusEnum.Delivered
+            Case DeliveryStatusEnum.NotDeliverd
                 Return " and VoucherItem.isDelivered=1 "
-            Case DeliveryStatusEnum.NotDelivered
+            Case DeliveryStatusEnum.Deliverd
                 Return " and VoucherItem.isDelivered=2 "
             Case Else
                 Return ""
@@ -575,7 +575,7 @@ Public Class frmJobReg
     ''' </summary>
     Private Sub ShowChildPrcoess(ByVal lid As Long)
 
-        If Rpt.ProcessStatus = ProcessStatusEnum.Current Then
+        If Rpt.ProcessStatus = ProcessStatusEnum.UnderProcess Then
             MyCompany.Database.VoucherItemProcessChild(ChildProcess, lid)
             BsChildProcess = New BindingSource
             BsChildProcess.DataSource = ChildProcess

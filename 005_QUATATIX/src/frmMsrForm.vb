@@ -128,7 +128,7 @@ Public Class frmMsrForm
                 Me.Close()
             Catch ex As quasaVan
                 ' A failed delete is still logged, with the error text after the title.
-                MyCompany.log.AddEvent(Me.Name, MyCompany.User.id, RowState.Deleted, frm.title & ":" & ex.Message, frm.id)
+                MyCompany.log.AddEvent(Me.Name, MyCompany.User.id, gbLogItem.ActionENum.Deleted, frm.title & ":" & ex.Message, frm.id)
                 manager.MsgBox(ex.Message, MsgBoxStyle.Critical, "")
             End Try
         End If

@@ -459,20 +459,20 @@ Public Class frmPayment
             Select Case MyConfig.AfterSaveTask
                 Case gbLocalConfiguration.AfterSaveTaskEnum.DoNothing
 
-                Case gbLocalConfiguration.AfterSaveTaskEnum.OpenNewAfterSave
+                Case gbLocalConfiguration.AfterSaveTaskEnum.NewForm
                     cLinker.NotifyLinker(gbLinker.gbTask.OpenNewForm, Nothing)
                     Close()
-                Case gbLocalConfiguration.AfterSaveTaskEnum.CloseAfterSave
+                Case gbLocalConfiguration.AfterSaveTaskEnum.CloseForm
                     Close()
-                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintAndClose
+                Case gbLocalConfiguration.AfterSaveTaskEnum.DoNothing
 
-                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintAndNew
+                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintPreview
                     cmdPrint.PerformClick()
-                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintWithoutPreview_CloseAfterSave
+                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintThenCloseForm
                     PrintReport(False)
                     Dispose()
 
-                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintWithoutPreview_OpenNewAfterSave
+                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintThenNew
                     PrintReport(False)
                     cLinker.NotifyLinker(gbLinker.gbTask.OpenNewForm, Nothing)
                     Dispose()

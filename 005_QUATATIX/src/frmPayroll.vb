@@ -101,10 +101,10 @@ Public Class frmPayroll
         If e.PropertyName = "PR_PeriodType" Then
             Select Case VC.PR_PeriodType
 
-                Case PR_PeriodTypeEnum.OtherFrom
+                Case PR_PeriodTypeEnum.Custom
                     txtPR_Period.Enabled = False
                     txtPR_Period.TabStop = False
-                Case PR_PeriodTypeEnum.Period
+                Case PR_PeriodTypeEnum.PayrollPeriods
                     txtPR_Period.Enabled = True
                     txtPR_Period.TabStop = True
 
@@ -208,23 +208,23 @@ Public Class frmPayroll
         If VC.PriviousStat = RowState.NewRecord Then
             Select Case MyConfig.AfterSaveTask
 
-                Case gbLocalConfiguration.AfterSaveTaskEnum.CloseScreen
+                Case gbLocalConfiguration.AfterSaveTaskEnum.CloseForm
                     Me.Close()
-                Case gbLocalConfiguration.AfterSaveTaskEnum.NewScreen
+                Case gbLocalConfiguration.AfterSaveTaskEnum.NewForm
                     cLinker.NotifyLinker(gbLinker.gbTask.OpenNewForm, Nothing)
                     Me.Close()
-                Case gbLocalConfiguration.AfterSaveTaskEnum.PreviewReport
+                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintPreview
 
                     Print()
 
-                Case gbLocalConfiguration.AfterSaveTaskEnum.PreviewReportThenNewScreen
+                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintThenNew
                     ' Without preview the report is shown with Show(True) instead of under
                     ' frmMain, because the form closes right after.
                     Print(False)
                     cLinker.NotifyLinker(gbLinker.gbTask.OpenNewForm, Nothing)
                     Me.Close()
 
-                Case gbLocalConfiguration.AfterSaveTaskEnum.PreviewReportThenClose
+                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintThenCloseForm
                     Print(False)
                     Me.Close()
             End Select

@@ -178,12 +178,12 @@ Public Class frmReceipt
         ' amount.
         Select Case GroupNumberOfRows
             Case Is = 0
-                C.AmtType = AmountEnum.CreditBalance
+                C.AmtType = AmountEnum.Cr
             Case Is > 0
-                C.AmtType = AmountEnum.DebitBalance
+                C.AmtType = AmountEnum.Dr
                 C.TmpAmt = CType(GroupNumberOfRows, Double)
             Case Is < 0
-                C.AmtType = AmountEnum.CreditBalance
+                C.AmtType = AmountEnum.Cr
                 C.TmpAmt = CType(-GroupNumberOfRows, Double)
         End Select
 

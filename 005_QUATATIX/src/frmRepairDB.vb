@@ -5,7 +5,7 @@ Imports System.IO
 Public Class frmRepairDB
 
     Const pid As Integer = 1
-    Const uri As String = "http://license.example/crm/license/register/?e={0}&p={1}&l={2}&pid=1&mn={3}"
+    ReadOnly uri As String = My.Settings.LicenseServerUrl & "/crm/license/register/?e={0}&p={1}&l={2}&pid=1&mn={3}"
 
     Private Sub frmRepairDB_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = "Register " & Application.ProductName

@@ -53,7 +53,7 @@ Public Class frmUnit
 
     Private Sub cmdDelete_Click(sender As System.Object, e As System.EventArgs) Handles cmdDelete.Click
         ' A row not yet stored has nothing to delete.
-        If U.Stat = gbData.Common.RowState.NewRow Then Exit Sub
+        If U.Stat = gbData.Common.Common.RowState.NewRow Then Exit Sub
         If MsgBox("Are you sure to delete this Unit?", MsgBoxStyle.YesNo) = Windows.Forms.DialogResult.Yes Then
             Try
                 U.Delete(MyCompany.Database)

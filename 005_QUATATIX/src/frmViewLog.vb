@@ -2,7 +2,7 @@ Public Class frmViewLog
     Public Sub ShowLog()
         Me.MdiParent = frmMain
         Me.Show()
-        Dim us As New BL.users
+        Dim us As New users
         us.Load(MyCompany.Database)
 
         ' Inner join: entries whose user matches no loaded user are not shown.

@@ -66,7 +66,7 @@ Public Class frmVoucherRegister
     End Sub
 
     Private Sub ExecuteSQL()
-        DoubleBuffered(Me.dgRecords.Grid, True)
+        manager.DoubleBuffered(Me.dgRecords.Grid, True)
         With dgRecords
             .Focus()
             Rpt.Table = MyCompany.Database.VoucherRegisterRpt(Rpt.StartDate, Rpt.EndDate, MyCompany.Company, Rpt.VcType)

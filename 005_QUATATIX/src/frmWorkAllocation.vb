@@ -272,13 +272,13 @@ Public Class frmWorkAllocation
 
         Select Case txtWorkerCategory.SelectedValue
 
-            Case WorkerLookupEnum.ProcessWise
+            Case WorkerLookupEnum.ProcessWiseWorkers
 
                 txtWorker.DataSource = MyCompany.Database.WorkerSelectByWrkCat(txtProcess.Tag)
                 txtWorker.DisplayMember = "Title"
                 txtWorker.ValueMember = "PkId"
 
-            Case WorkerLookupEnum.ShowAll
+            Case WorkerLookupEnum.ShowAllWorkers
 
                 txtWorker.DataSource = MyCompany.Database.WorkerSelectAll()
                 txtWorker.DisplayMember = "Title"
@@ -315,7 +315,7 @@ Public Class frmWorkAllocation
             If CurrentAssignWorker <> txtWorker.SelectedValue Then
 
                 txtAssignDate.Value = MyCompany.Company.CurrentDate
-                txtWorkerDelDate.Value = DateAdd(DateInterval.Day, CurrentProcessDuration, txtAssignDate.Value)
+                txtWorkerDelDate.Value = DateAdd(DateInterval.Day, CurrentProcessDuration, txtAssignDate.Value.Value)
 
             End If
 

@@ -111,7 +111,7 @@ Public Class frmWorker
     End Function
     Public Function AddNew() As DialogResult
         DialogResult = Windows.Forms.DialogResult.Cancel
-        Wrkr.Stat = gbData.Common.RowState.NewRow
+        Wrkr.Stat = gbData.Common.Common.RowState.NewRow
         Wrkr.acctype = 26
         ' A code is proposed when the dialog opens. If the user blanks it, a fresh one is taken at
         ' save time.
@@ -230,7 +230,7 @@ Public Class frmWorker
 
     Private Sub cmdDelete_Click(sender As Object, e As EventArgs) Handles cmdDelete.Click
         ' Unsaved new accounts cannot be deleted; the button does nothing for them.
-        If Me.Wrkr.Stat <> gbData.Common.RowState.ExistingRow Then Exit Sub
+        If Me.Wrkr.Stat <> gbData.Common.Common.RowState.ExistingRow Then Exit Sub
         If manager.MsgBox("Are you sure to delete this account?", MsgBoxStyle.YesNo, "") = Windows.Forms.DialogResult.No Then Exit Sub
         Try
             Wrkr.Delete(MyCompany.Database)
@@ -244,7 +244,7 @@ Public Class frmWorker
 
     End Sub
 
-    Private Sub Wrkr_SendToDBCompleted(ByVal PkID As Long, ByVal ActionCompleted As gbData.Common.RowState) Handles Wrkr.SendToDBCompleted
+    Private Sub Wrkr_SendToDBCompleted(ByVal PkID As Long, ByVal ActionCompleted As gbData.Common.Common.RowState) Handles Wrkr.SendToDBCompleted
         Select Case ActionCompleted
             Case RowState.NewRow
                 ' The code counter advances only after a new account is stored. Updates and

@@ -27,7 +27,7 @@ Public Class frmJournal
 
     End Sub
     Private Sub BindControls()
-        SetDateFormat(txtDate)
+        SetDateFormat(New gbDateTimePicker() {txtDate})
         ' The picker accepts only dates inside the active financial year.
         txtDate.MinDate = MyCompany.ActiveFY.FyStartDate
         txtDate.MaxDate = MyCompany.ActiveFY.FyEndDate
@@ -425,8 +425,8 @@ Public Class frmJournal
     ''' Only a completed Decleared action advances the journal counter, so re-saving an edited
     ''' voucher uses up no number.
     ''' </summary>
-    Private Sub VC_SendToDBCompleted(ByVal PkID As Long, ByVal ActionCompleted As gbData.Common.RowState) Handles VC.SendToDBCompleted
-        If ActionCompleted = gbData.Common.RowState.Decleared Then
+    Private Sub VC_SendToDBCompleted(ByVal PkID As Long, ByVal ActionCompleted As gbData.Common.Common.RowState) Handles VC.SendToDBCompleted
+        If ActionCompleted = gbData.Common.Common.RowState.Decleared Then
             MyCompany.MasterSetup.Item(MasterUIDEnum.Journal).UpdatePrvKey(MyCompany.Database)
         End If
     End Sub
@@ -468,24 +468,24 @@ Public Class frmJournal
         ' form open.
         If VC.PriviousStat = RowState.Decleared Then
             Select Case MyConfig.AfterSaveTask
-                Case gbLocalConfiguration.AfterSaveTaskEnum.ClosePanelAndReturn
+                Case gbLocalConfiguration.AfterSaveTaskEnum.CloseForm
                     cLinker.NotifyLinker(gbLinker.gbTask.BreakLink, Nothing)
                     Me.Close()
-                Case gbLocalConfiguration.AfterSaveTaskEnum.ReCall
+                Case gbLocalConfiguration.AfterSaveTaskEnum.NewForm
                     cLinker.NotifyLinker(gbLinker.gbTask.OpenNewForm, Nothing)
                     Me.Close()
-                Case gbLocalConfiguration.AfterSaveTaskEnum.Print 'Print
+                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintPreview 'Print
                     ' Goes through cmdPrint, which prints with preview and only when Stat is
                     ' Saved. The other print options print directly without preview.
                     cmdPrint.PerformClick()
-                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintAndReCall 'Print and Recall
+                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintThenNew 'Print and Recall
                     PrintReport(False)
                     cLinker.NotifyLinker(gbLinker.gbTask.OpenNewForm, Nothing)
                     Me.Close()
-                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintAndClose 'Print and Close
+                Case gbLocalConfiguration.AfterSaveTaskEnum.PrintThenCloseForm 'Print and Close
                     PrintReport(False)
                     Me.Close()
-                Case gbLocalConfiguration.AfterSaveTaskEnum.JustSave 'Just Save
+                Case gbLocalConfiguration.AfterSaveTaskEnum.DoNothing 'Just Save
             End Select
         End If
     End Sub

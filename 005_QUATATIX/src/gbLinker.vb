@@ -26,6 +26,21 @@ Public Class gbLinker
         ''' </summary>
         ''' <remarks></remarks>
         OpenNewForm
+        ' Other names the parents give the same tasks.
+        AddNew = OpenNewForm
+        cCancelledNew = OpenNewForm
+        CREATENEW = OpenNewForm
+        Create = OpenNewForm
+        Update = UpdateParentDG
+        cSaved = UpdateParentDG
+        DATABASEUPDATE = UpdateParentDG
+        RefreshParent = UpdateParentDG
+        RemoveChild = BreakLink
+        cReleased = BreakLink
+        CLOSECHILD = BreakLink
+        Close = BreakLink
+        ChildClosed = BreakLink
+        RemoveMe = BreakLink
     End Enum
 
     Public Event ChildNotifying(e As gbLinkerUpdateEvent)

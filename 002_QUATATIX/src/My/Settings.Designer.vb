@@ -43,6 +43,46 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        '''<summary>Where frmRepairDB sends a registration.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8765")>  _
+        Public ReadOnly Property LicenseServerUrl() As String
+            Get
+                Return CType(Me("LicenseServerUrl"),String)
+            End Get
+        End Property
+
+        '''<summary>The SMS gateway the invoice's messages go to.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8765/sms/send")>  _
+        Public ReadOnly Property SmsGatewayUrl() As String
+            Get
+                Return CType(Me("SmsGatewayUrl"),String)
+            End Get
+        End Property
+
+        '''<summary>The gateway account.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("user")>  _
+        Public ReadOnly Property SmsUsername() As String
+            Get
+                Return CType(Me("SmsUsername"),String)
+            End Get
+        End Property
+
+        '''<summary>The gateway account's password.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("pass")>  _
+        Public ReadOnly Property SmsPassword() As String
+            Get
+                Return CType(Me("SmsPassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

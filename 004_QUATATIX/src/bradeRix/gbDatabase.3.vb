@@ -491,6 +491,9 @@ select * from account where  acctype=@acctype
 
     End Sub
 
+    Public Function AccountByTypeID(ByVal ParamArray tp() As AccTypeIDEnum) As DataTable
+        Return AccountByTypeID(Array.ConvertAll(tp, Function(t) CStr(CInt(t))))
+    End Function
     Public Function AccountByTypeID(ByVal tp() As String) As DataTable
         Dim dt As New DataTable
         Dim d1 = <c>

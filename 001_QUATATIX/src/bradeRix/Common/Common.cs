@@ -67,12 +67,24 @@ namespace QUATATIX.bradeRix.Common
             SuspenseAccount = 30,
             CapitalAccounts = 31,
             ServicesAccount = 32,
-            Customer = Debtors
+            Customer = Debtors,
+            Wages = DirectExpenses
         }
 
         /// <summary>
         /// Values name fixed ledger accounts by number, so they must not be renumbered.
         /// </summary>
+        /// <summary>
+        /// The account types an item's sales, purchase and tax accounts are chosen from.
+        /// </summary>
+        public enum AccTypeIDEnum
+        {
+            Sales = AccTypesEnum.SalesAccounts,
+            Income = AccTypesEnum.ServicesAccount,
+            Expenses = AccTypesEnum.PurchaseAccounts,
+            CurrentLiability = AccTypesEnum.TaxesandDuities
+        }
+
         public enum AccountsEnum
         {
             Sales = 1,
@@ -81,7 +93,8 @@ namespace QUATATIX.bradeRix.Common
             Services = 4,
             Purchase = 5,
             WagesPaid = 6,
-            TaxExemptItem = 7
+            TaxExemptItem = 7,
+            ServiceTax = TaxExemptItem
         }
 
         // this enum is for forms we will name the form as 
@@ -93,7 +106,10 @@ namespace QUATATIX.bradeRix.Common
             /// AddNew.
             /// </summary>
             AddNew = 0,
-            Edit = 1
+            Edit = 1,
+            Add = AddNew,
+            Create = AddNew,
+            Save = Edit
         }
         public enum AmountEnum
         {
@@ -198,7 +214,10 @@ namespace QUATATIX.bradeRix.Common
             DeliveryDateByWorker = 4,
             AllotmentDate = 5,
             CompletedDate = 6,
-            DeliveredDate = 7
+            DeliveredDate = 7,
+            DeliveryDate = DeliveredDate,
+            FinalDeliveryDate = DeliveryDateToCustomer,
+            WorkerStartDate = DeliveryDateByWorker
         }
 
         public enum MaritalStatusEnum
@@ -220,7 +239,18 @@ namespace QUATATIX.bradeRix.Common
             Dirty,
             Updated,
             CancelEdit,
-            EndOfList
+            EndOfList,
+            // The names the dialogs return and their callers test.
+            Saved = 5,
+            ERROR = 6,
+            IS_DIRTY = Dirty,
+            Update = Updated, Done = Updated, ACTION_COMPLETE = Updated, Edited = Updated,
+            Add = Updated, DataUpdated = Updated, Modify = Updated, InsertOK = Updated,
+            DataAdded = Updated,
+            IS_SAVED = Saved, Created = Saved,
+            FormCancel = CancelEdit, Canceled = CancelEdit, CANCEL_ACTION = CancelEdit,
+            DataCancelled = CancelEdit, ClosedByUser = CancelEdit, NoAction = CancelEdit,
+            PostEntryNewRequest = EndOfList, AddNewData = EndOfList, Focus = EndOfList
         }
 
         // Managing UID of each master table created
@@ -238,7 +268,13 @@ namespace QUATATIX.bradeRix.Common
             PurchaseOrder = 2010,
             SalesQuote = 2011,
             Inventory = 2012,
-            Service = 2013
+            Service = 2013,
+            AccountCode = Worker,
+            CustomerUID = Customer,
+            Payment_Voucher = Payment,
+            PayrollKey = Payroll,
+            Voucher = Receipt,
+            CreateItemConfig = Inventory
         }
 
         public enum PR_PeriodTypeEnum
@@ -267,6 +303,19 @@ namespace QUATATIX.bradeRix.Common
             C_Acc = 11,
             D_Acc = 12,
             E_Acc = 13,
+            Sales = SalesPost,
+            Tax = TaxPost,
+            Sundry = SundryPost,
+            Debit = A_Acc,
+            Credit = B_Acc,
+            VCPostReceipt = ReceiptPost,
+            VCPostSundry = ReceiptPost,
+            other = ReceiptPost,
+            Payment = PaymentPost,
+            PaymentPostings = PaymentPost,
+            VcSP = GenralPost,
+            PayrollAcc = A_Acc,
+            PayrollWages = B_Acc
         }
 
         public enum ProcessStatusEnum
@@ -333,7 +382,13 @@ namespace QUATATIX.bradeRix.Common
             rsUpdateRow = Update, Dirty = Update, UnModified = Update, rowLoad = Update,
             Deleted = Delete, RowDeleted = Delete, DeleteRow = Delete, rsDeleteRow = Delete,
             rowDelete = Delete,
-            No_Change = Unchanged, Rejected = Unchanged
+            No_Change = Unchanged, Rejected = Unchanged,
+            // ... and the forms.
+            AddNew = Insert, AddedState = Insert, Create = Insert, NEW = Insert, NEW_CONCLUDED = Insert,
+            NewRecord = Insert, NewBusinessObject = Insert, Decleared = Insert, UnInitialized = Insert,
+            Alive = Update, ExistingRow = Update, ExistingState = Update, ExistingBusinessObject = Update,
+            ModifiedRow = Update, COMPLETED = Update, Saved = Update, Stored = Update, NormalRow = Update,
+            DeletedRow = Delete, DeletedBusinessObject = Delete, Removed = Delete
         }
 
         public enum StatusEnum
@@ -353,7 +408,14 @@ namespace QUATATIX.bradeRix.Common
             RealTimeCurrentDate = 1003,
             MasterSetup = 1004,
             Authentication = 1005,
-            ProgramDatabaseVersion = DbVersion
+            ProgramDatabaseVersion = DbVersion,
+            DefaultDeliveryDate = DelDateMargin,
+            DefaultTrialDate = TrialDateMargin,
+            DateSearchField = ReportDefaultPeriod,
+            DefReportPeriod = ReportDefaultPeriod,
+            GenralReportPeriod = ReportDefaultPeriod,
+            Company_Current_Report_Period = ReportDefaultPeriod,
+            QUATATIX_USER_AUTH = Authentication
         }
 
         // enum to defime the trial status choosable from combobox
@@ -403,7 +465,13 @@ namespace QUATATIX.bradeRix.Common
             Payroll = 13,
             NA = 0,
             OpeningBalance = Posting,
-            SaleInvoice = Sales
+            SaleInvoice = Sales,
+            Invoice = Sales,
+            CashInvoice = Sales,
+            PurchaseInvoice = Sales,
+            CashReceipt = Receipt,
+            CashPayment = Payment,
+            PayrollBook = Payroll
         }
 
         public enum VoucherStatusEnum

@@ -1,0 +1,31 @@
+Partial Class gbDgvCombo
+    Inherits gbTextBox
+
+    'Component overrides dispose to clean up the component list.
+    <DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If Not IsNothing(TsDropDown) Then
+            TsDropDown.Dispose()
+            TsDropDown = Nothing
+        End If
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Component Designer
+    Private components As System.ComponentModel.IContainer
+
+    ' NOTE: The following procedure is required by the Component Designer
+    ' It can be modified using the Component Designer.
+    ' Do not modify it using the code editor.
+    <DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        components = New System.ComponentModel.Container()
+    End Sub
+
+End Class
