@@ -3,6 +3,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build tests/QUATATIX.Tests -c Release -nologo -v q
+dotnet build stubs/Gateway -c Release -nologo -v q
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/nunit.consolerunner/3.22.0/tools/nunit3-console.exe"
 out=tests/QUATATIX.Tests/bin/Release/net48
 status=0

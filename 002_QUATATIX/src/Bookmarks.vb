@@ -193,10 +193,10 @@ Public Class Bookmarks
             If Not IsNothing(_Items) Then
                 BindingSource.DataSource = _Items
                 lstBookmarks.DisplayMember = "Title"
-                lstBookmarks.ValueMember = "BID"
+                lstBookmarks.ValueMember = "UID"
                 lstBookmarks.DataSource = BindingSource
                 ' This sort runs ApplySortCore, so the list shows bookmarks by Order.
-                BindingSource.Sort = "order"
+                BindingSource.Sort = "Order"
             End If
         End Set
     End Property

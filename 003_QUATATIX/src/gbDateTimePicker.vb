@@ -38,6 +38,22 @@ Public Class gbDateTimePicker
     End Sub
 
     ''' <summary>
+    ''' A date outside MinDate..MaxDate (such as an unset Date bound before the form shows) is
+    ''' shown as the nearest allowed date instead of throwing.
+    ''' </summary>
+    <Bindable(True)>
+    Public Shadows Property Value As Date
+        Get
+            Return MyBase.Value
+        End Get
+        Set(value As Date)
+            If value < MinDate Then value = MinDate
+            If value > MaxDate Then value = MaxDate
+            MyBase.Value = value
+        End Set
+    End Property
+
+    ''' <summary>
     ''' May be Nothing, in which case no label is recoloured.
     ''' </summary>
     Public Property MyLabel As Label

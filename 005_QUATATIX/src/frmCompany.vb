@@ -5,7 +5,7 @@ Public Class frmCompany
     Private WithEvents CMP As New company
     Private WithEvents BSCmp As New BindingSource
 
-    Private arrCI() As System.Globalization.CultureInfo = System.Globalization.CultureInfo.GetCultures(System.Globalization.CultureTypes.InstalledWin32Cultures)
+    Private arrCI() As System.Globalization.CultureInfo = System.Globalization.CultureInfo.GetCultures(System.Globalization.CultureTypes.SpecificCultures)
     Private PrvCnt As Integer
     Private PrvCult As String
 

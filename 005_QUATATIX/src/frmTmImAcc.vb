@@ -71,11 +71,13 @@ Public Class frmTmImAcc
             p.TrimWhiteSpace = True
             If p.EndOfData Then Throw New IO.InvalidDataException("The file is empty.")
 
-            ' Column i of the file goes to table column map(i).
+            ' Column i of the file goes to table column map(i); a column with no name (-1), such as
+            ' the one a trailing comma makes, is left out.
             Dim head() As String = p.ReadFields()
             Dim map(head.Length - 1) As Integer
             For i As Integer = 0 To head.Length - 1
                 Dim name As String = head(i).Trim
+                If name = "" Then map(i) = -1 : Continue For
                 map(i) = Array.FindIndex(Fields, Function(f) String.Equals(f, name, StringComparison.OrdinalIgnoreCase))
                 If map(i) < 0 Then Throw New IO.InvalidDataException(String.Format("Unknown column '{0}'. The columns are: {1}.", name, String.Join(", ", Fields)))
                 If Array.IndexOf(map, map(i)) < i Then Throw New IO.InvalidDataException(String.Format("Column '{0}' is named twice.", name))
@@ -87,7 +89,7 @@ Public Class frmTmImAcc
                 If IsNothing(v) Then Continue While
                 Dim r As DataRow = t.NewRow
                 For i As Integer = 0 To Math.Min(v.Length, head.Length) - 1
-                    r(map(i)) = v(i)
+                    If map(i) >= 0 Then r(map(i)) = v(i)
                 Next
                 t.Rows.Add(r)
                 ' Extra values usually mean an unquoted comma inside a value, which shifts the rest.

@@ -1,0 +1,73 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+
+''' <summary>
+''' Drives the program's forms the way a user does: answers the dialogs that a form opens and
+''' clicks its controls. A dialog is answered by a timer that runs inside the dialog's own message
+''' loop, so the program's modal code runs unchanged.
+''' </summary>
+Public Module Ui
+
+    ''' <summary>
+    ''' Runs answer once on the next shown form of type T (a dialog the code under test opens).
+    ''' </summary>
+    Public Sub WhenShown(Of T As Form)(ByVal answer As Action(Of T))
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms
+                    If TypeOf f Is T AndAlso f.Visible Then
+                        tmr.Stop()
+                        tmr.Dispose()
+                        answer(DirectCast(f, T))
+                        Exit For
+                    End If
+                Next
+            End Sub
+        tmr.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Answers every message box of the program with its default button and keeps its text.
+    ''' </summary>
+    Public Messages As New List(Of String)
+    Private WithEvents MsgTimer As Timer
+
+    Public Sub AnswerMessages()
+        Messages.Clear()
+        If MsgTimer Is Nothing Then MsgTimer = New Timer With {.Interval = 50}
+        MsgTimer.Start()
+    End Sub
+
+    Private Sub MsgTimer_Tick(sender As Object, e As EventArgs) Handles MsgTimer.Tick
+        For Each f As Form In Application.OpenForms
+            If TypeOf f Is frmMsgBox AndAlso f.Visible Then
+                Messages.Add(DirectCast(f, frmMsgBox).lblMessage.Text)
+                If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.Close()
+                Exit For
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a control: a button by PerformClick, any other control through its Click event.
+    ''' </summary>
+    Public Sub Click(ByVal c As Control)
+        If TypeOf c Is IButtonControl Then
+            DirectCast(c, IButtonControl).PerformClick()
+        Else
+            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' An empty folder for the program's data.
+    ''' </summary>
+    Public Function NewFolder() As String
+        Dim folder = Path.Combine(Path.GetTempPath(), "quatatix-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
+End Module
