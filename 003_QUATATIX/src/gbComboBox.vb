@@ -114,6 +114,30 @@ Public Class gbComboBox
     End Sub
 
     ''' <summary>
+    ''' Chooses the item whose ValueMember value equals the value given. Numbers are compared by
+    ''' value (a list of Int64 ids against an Integer property, an enum against its number), as
+    ''' the list controls of .NET do; Mono compares them as objects and chooses nothing.
+    ''' </summary>
+    <Bindable(True)>
+    Public Shadows Property SelectedValue As Object
+        Get
+            Return MyBase.SelectedValue
+        End Get
+        Set(value As Object)
+            If Not IsNothing(value) AndAlso Not IsDBNull(value) AndAlso IsNumeric(value) AndAlso Not String.IsNullOrEmpty(ValueMember) Then
+                For n As Integer = 0 To Items.Count - 1
+                    Dim v As Object = FilterItemOnProperty(Items(n), ValueMember)
+                    If Not IsDBNull(v) AndAlso IsNumeric(v) AndAlso CDec(v) = CDec(value) Then
+                        SelectedIndex = n
+                        Exit Property
+                    End If
+                Next
+            End If
+            MyBase.SelectedValue = value
+        End Set
+    End Property
+
+    ''' <summary>
     ''' Runs before the Validating handlers and the bindings, so both see the default item.
     ''' </summary>
     Protected Overrides Sub OnValidating(e As CancelEventArgs)

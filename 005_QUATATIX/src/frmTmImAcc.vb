@@ -196,9 +196,9 @@ Public Class frmTmImAcc
         lblSummary.Text = String.Format("{0} imported, {1} failed.", done, failed)
         If done > 0 Then SetGlobalMessage("{0} customer account(s) imported.", done)
         If failed > 0 Then
-            manager.MsgBox(String.Format("{0} customer(s) imported, {1} row(s) failed. The Result column shows why each failed; correct the file and import again to add them.", done, failed), MsgBoxStyle.Exclamation, "")
+            manager.MsgBox(String.Format("{0} customer(s) imported, {1} row(s) failed. The Result column shows why each failed; correct the file and import again to add them.", done, failed), MsgBoxStyle.OkOnly, "")
         Else
-            manager.MsgBox(String.Format("{0} customer(s) imported.", done), MsgBoxStyle.Information, "")
+            manager.MsgBox(String.Format("{0} customer(s) imported.", done), MsgBoxStyle.OkOnly, "")
         End If
     End Sub
 
