@@ -36,7 +36,8 @@ Imports System.ComponentModel
         mobile = If(IsDBNull(DT("mobile")), "", DT("mobile"))
         isAdmin = DT("isAdmin")
         pwd = If(IsDBNull(DT("pwd")), "", DT("pwd"))
-        Stat = gbData.Common.Common.RowState.UnChanged
+        ' A loaded user is an existing row, so SendToDB updates it (as after UserAuth).
+        Stat = gbData.Common.Common.RowState.RowEdited
     End Sub
 
     Public Sub SendToDB(ByRef Database As gbData.gbDatabase, ByRef MasterUID As gbData.Common.Common.MasterUIDEnum) Implements igbBusinessObject.SendToDB

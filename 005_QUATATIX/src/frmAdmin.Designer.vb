@@ -43,6 +43,11 @@ Partial Class frmAdmin
         Me.cmdClose = New gbButton(Me.components)
         Me.SFDBackupFile = New System.Windows.Forms.SaveFileDialog()
         Me.wkrBackup = New System.ComponentModel.BackgroundWorker()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.cmdRestore = New gbButton(Me.components)
+        Me.ofdRestoreFile = New System.Windows.Forms.OpenFileDialog()
+        Me.wkRestore = New System.ComponentModel.BackgroundWorker()
         Me.TabControl1.SuspendLayout()
         Me.TabPage3.SuspendLayout()
         Me.TabPage1.SuspendLayout()
@@ -96,7 +101,7 @@ Partial Class frmAdmin
         'txtEnbAuth
         '
         Me.txtEnbAuth.AutoSize = True
-        Me.txtEnbAuth.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.txtEnbAuth.ForeColor = System.Drawing.SystemColors.ControlText
         Me.txtEnbAuth.Location = New System.Drawing.Point(14, 12)
         Me.txtEnbAuth.Name = "txtEnbAuth"
         Me.txtEnbAuth.Size = New System.Drawing.Size(152, 17)
@@ -193,6 +198,9 @@ Partial Class frmAdmin
         '
         'tabBack
         '
+        Me.tabBack.Controls.Add(Me.cmdRestore)
+        Me.tabBack.Controls.Add(Me.Label4)
+        Me.tabBack.Controls.Add(Me.Label3)
         Me.tabBack.Controls.Add(Me.Label2)
         Me.tabBack.Controls.Add(Me.GbButton1)
         Me.tabBack.Controls.Add(Me.cmdSelPath)
@@ -295,6 +303,49 @@ Partial Class frmAdmin
         Me.cmdClose.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.cmdClose.UseVisualStyleBackColor = False
         '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(12, 140)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(108, 13)
+        Me.Label3.TabIndex = 6
+        Me.Label3.Text = "Restore database"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.Location = New System.Drawing.Point(12, 158)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(330, 13)
+        Me.Label4.TabIndex = 7
+        Me.Label4.Text = "Press restore now and select a backup file to replace the data with."
+        '
+        'cmdRestore
+        '
+        Me.cmdRestore.BackColor = System.Drawing.Color.White
+        Me.cmdRestore.FlatAppearance.BorderColor = System.Drawing.Color.Silver
+        Me.cmdRestore.FlatAppearance.MouseDownBackColor = System.Drawing.Color.White
+        Me.cmdRestore.FlatAppearance.MouseOverBackColor = System.Drawing.Color.WhiteSmoke
+        Me.cmdRestore.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cmdRestore.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdRestore.ForeColor = System.Drawing.SystemColors.InfoText
+        Me.cmdRestore.Image = My.Resources.icons.Update16
+        Me.cmdRestore.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.cmdRestore.Location = New System.Drawing.Point(284, 180)
+        Me.cmdRestore.Name = "cmdRestore"
+        Me.cmdRestore.Size = New System.Drawing.Size(152, 36)
+        Me.cmdRestore.TabIndex = 8
+        Me.cmdRestore.Text = "Restore now"
+        Me.cmdRestore.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.cmdRestore.UseVisualStyleBackColor = False
+        '
+        'ofdRestoreFile
+        '
+        Me.ofdRestoreFile.Filter = "Luca backup file|*.lbp"
+        '
         'SFDBackupFile
         '
         Me.SFDBackupFile.FileName = "LucaBackup"
@@ -350,4 +401,9 @@ Partial Class frmAdmin
     Friend WithEvents Label2 As Label
     Friend WithEvents SFDBackupFile As SaveFileDialog
     Friend WithEvents wkrBackup As System.ComponentModel.BackgroundWorker
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents cmdRestore As gbButton
+    Friend WithEvents ofdRestoreFile As OpenFileDialog
+    Friend WithEvents wkRestore As System.ComponentModel.BackgroundWorker
 End Class

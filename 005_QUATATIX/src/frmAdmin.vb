@@ -10,17 +10,18 @@ Public Class frmAdmin
     Private TmpPath As String
     Public Delegate Sub DeligaateBackup(ByVal f As frmMain)
     Private thBackup As Threading.Thread
+    Private BackupError As String
     Public Sub BackupThred(ByVal arg() As Object)
         Try
             ' An existing file is deleted first because ZipFile.CreateFromDirectory throws when
             ' the destination already exists.
             If IO.File.Exists(arg(0)) Then Kill(arg(0))
             ZipFile.CreateFromDirectory(arg(1), arg(0))
-            thCallBack(arg(2))
         Catch ex As Exception
-            MsgBox(ex.Message)
+            BackupError = ex.Message
         End Try
-
+        ' Called after a failure too, so the wait box closes and the database is connected again.
+        thCallBack(arg(2))
     End Sub
     ''' <summary>
     ''' Called from the backup thread; BeginInvoke re-enters this method on frmMain's UI thread
@@ -33,7 +34,13 @@ Public Class frmAdmin
         Else
             f.HideWaiting()
             MyCompany.Database.ConnectDatabase()
-            MsgBox("Backup file created successfully.")
+            thBackup = Nothing
+            If IsNothing(BackupError) Then
+                MsgBox("Backup file created successfully.")
+            Else
+                MsgBox(BackupError, MsgBoxStyle.Critical)
+                BackupError = Nothing
+            End If
         End If
     End Sub
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
@@ -106,14 +113,12 @@ Public Class frmAdmin
     Private Sub cmdSelPath_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdSelPath.Click
         ' Slashes in the short date are replaced so the date can sit in a file name.
         SFDBackupFile.FileName = "LucaBackup_" & Now.ToShortDateString.Replace("/", "-")
-        SFDBackupFile.ShowDialog()
-        txtBackuppath.Text = SFDBackupFile.FileName
+        If SFDBackupFile.ShowDialog() = Windows.Forms.DialogResult.OK Then txtBackuppath.Text = SFDBackupFile.FileName
     End Sub
 
     Private Sub GbButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GbButton1.Click
         If txtBackuppath.Text = "" Then Beep() : Exit Sub
-        ' thBackup is never cleared here, so after one backup has started, later clicks on this
-        ' form only beep.
+        ' thBackup is cleared when the backup has ended; until then clicks only beep.
         If Not IsNothing(thBackup) Then Beep() : Exit Sub
         TmpPath = txtBackuppath.Text
         ' Positions matter: BackupThred reads 0 as the destination zip path, 1 as the folder to
@@ -156,8 +161,39 @@ Public Class frmAdmin
         MyCompany.Database.ConnectDatabase()
     End Sub
 
-    Private Sub wkRestore_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
-        MsgBox("Database restore completed successfully.")
+    ''' <summary>
+    ''' The database is disconnected while the backup file is put in place of the data folder.
+    ''' </summary>
+    Private Sub cmdRestore_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdRestore.Click
+        If wkRestore.IsBusy Or Not IsNothing(thBackup) Then Beep() : Exit Sub
+        If ofdRestoreFile.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        MyCompany.Database.DisconnectDatabase()
+        frmMain.ShowWaiting("Please wait, restoring database backup.")
+        wkRestore.RunWorkerAsync(ofdRestoreFile.FileName)
+    End Sub
+
+    Private Sub wkRestore_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles wkRestore.DoWork
+        RestoreBackup(e.Argument)
+    End Sub
+
+    ''' <summary>
+    ''' After a restore the program reads the restored settings, user and company again.
+    ''' </summary>
+    Private Sub wkRestore_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles wkRestore.RunWorkerCompleted
+        frmMain.HideWaiting()
         MyCompany.Database.ConnectDatabase()
+        If Not IsNothing(e.Error) Then MsgBox(e.Error.Message, MsgBoxStyle.Critical) : Exit Sub
+        ReadCompanySettings()
+        Try
+            MyCompany.User.Load(MyCompany.Database)
+        Catch ex As IndexOutOfRangeException
+            ' A user added after the backup is not in it; the built-in user 1 goes on.
+            MyCompany.User.id = 1
+            MyCompany.User.Load(MyCompany.Database)
+        End Try
+        frmMain.ReadCompanyMeta()
+        frmMain.LoadBookmarks()
+        LoadUsers()
+        MsgBox("Database restore completed successfully.")
     End Sub
 End Class

@@ -121,7 +121,7 @@ Partial Class frmConfig
         'chkRealTimeDate
         '
         Me.chkRealTimeDate.AutoSize = True
-        Me.chkRealTimeDate.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.chkRealTimeDate.ForeColor = System.Drawing.SystemColors.ControlText
         Me.chkRealTimeDate.Location = New System.Drawing.Point(18, 96)
         Me.chkRealTimeDate.Name = "chkRealTimeDate"
         Me.chkRealTimeDate.Size = New System.Drawing.Size(240, 17)
@@ -177,7 +177,7 @@ Partial Class frmConfig
         'chkPrintMsrForm
         '
         Me.chkPrintMsrForm.AutoSize = True
-        Me.chkPrintMsrForm.ForeColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.chkPrintMsrForm.ForeColor = System.Drawing.SystemColors.ControlText
         Me.chkPrintMsrForm.Location = New System.Drawing.Point(18, 166)
         Me.chkPrintMsrForm.Name = "chkPrintMsrForm"
         Me.chkPrintMsrForm.Size = New System.Drawing.Size(210, 17)

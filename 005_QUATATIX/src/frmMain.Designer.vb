@@ -41,6 +41,7 @@ Partial Class frmMain
         Me.TailorMasterCustomerListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LogsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RegisterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DebugingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.JobStatusAndDeliveryToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EditToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -131,7 +132,7 @@ Partial Class frmMain
         '
         'mnuFile
         '
-        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem14, Me.ToolsToolStripMenuItem, Me.JobStatusAndDeliveryToolStripMenuItem, Me.ToolStripMenuItem1, Me.LogsToolStripMenuItem, Me.AboutToolStripMenuItem, Me.DebugingToolStripMenuItem})
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem14, Me.ToolsToolStripMenuItem, Me.JobStatusAndDeliveryToolStripMenuItem, Me.ToolStripMenuItem1, Me.LogsToolStripMenuItem, Me.AboutToolStripMenuItem, Me.RegisterToolStripMenuItem, Me.DebugingToolStripMenuItem})
         Me.mnuFile.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.mnuFile.Name = "mnuFile"
         Me.mnuFile.Size = New System.Drawing.Size(37, 20)
@@ -209,6 +210,12 @@ Partial Class frmMain
         Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
         Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(217, 22)
         Me.AboutToolStripMenuItem.Text = "About"
+        '
+        'RegisterToolStripMenuItem
+        '
+        Me.RegisterToolStripMenuItem.Name = "RegisterToolStripMenuItem"
+        Me.RegisterToolStripMenuItem.Size = New System.Drawing.Size(217, 22)
+        Me.RegisterToolStripMenuItem.Text = "Register"
         '
         'DebugingToolStripMenuItem
         '
@@ -356,6 +363,7 @@ Partial Class frmMain
     Friend WithEvents QuickInfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LogsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegisterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents lblUser As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents DebugingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

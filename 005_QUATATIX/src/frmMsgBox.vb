@@ -92,11 +92,12 @@ Public Class frmMsgBox
         Me.Close()
     End Sub
     ''' <summary>
-    ''' Runs after every close, whichever button ended the dialog.
+    ''' Runs after every close, whichever button ended the dialog. The main window gets the focus back
+    ''' only when it is open: making it here, under Mono, hid the dialog this one was shown over.
     ''' </summary>
     Private Sub frmMsgBox_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
-        frmMain.Focus()
+        If Application.OpenForms("frmMain") IsNot Nothing Then Application.OpenForms("frmMain").Focus()
     End Sub
     Private Sub lblHeader_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblHeader.Click
 

@@ -56,29 +56,20 @@ Public Module modMain
                 Case frmRestore.TaskEnum.NewCompanmy
                     MyCompany.Database.CreateDatabaseIfNotExsits()
                 Case frmRestore.TaskEnum.Restore
-                    RestoreBackup(op.RestoreFile)
+                    Try
+                        RestoreBackup(op.RestoreFile)
+                    Catch ex As Exception
+                        manager.MsgBox(ex.Message, MsgBoxStyle.Critical, "")
+                        Return False
+                    End Try
                     MyCompany.Database.ConnectDatabase()
                 Case Else
                     Return False
             End Select
         End If
 
-        MyCompany.SysConfig = New SysConfigBL
-        SysConfigBL.Fill(MyCompany.SysConfig, MyCompany.Database)
-        gbDatabase.CheckUpdates(MyCompany)
-        MyCompany.MasterSetup = New MasterSetupBL
-        MyCompany.MasterSetup.Load(MyCompany.Database)
-        MyCompany.PrintSetup = MyCompany.Database.PrintSetupSelect()
-        MyCompany.Company = New company
-        MyCompany.ActiveFY = New FinancialYear
-        MyCompany.FirstFY = New FinancialYear
+        ReadCompanySettings()
         MyCompany.User = New user
-
-        Dim logFile As String = MyCompany.Database.GetWorkSpace(gbDatabase.WorkSpace.ActionLogFile)
-        MyCompany.log = If(IO.File.Exists(logFile), XmlSerializerX.Deserialize(Of gbLog)(logFile), Nothing)
-        If MyCompany.log Is Nothing Then MyCompany.log = New gbLog
-        MyBookmarks = New BookmarkBL
-        MyBookmarks.FilePath = MyCompany.Database.GetWorkSpace(gbDatabase.WorkSpace.Workspace & "\Bookmarks.xml")
 
         With sSender.Connection
             .BaseUrl = My.Settings.SmsGatewayUrl
@@ -98,12 +89,44 @@ Public Module modMain
     End Function
 
     ''' <summary>
-    ''' Puts a backup (the zipped data folder that frmAdmin writes) in place of the data folder.
+    ''' Reads what the program keeps of the open database: the settings (an older database is
+    ''' updated first), numbering, print setup, log and bookmarks. The start calls it, and the
+    ''' restore of a backup again.
+    ''' </summary>
+    Public Sub ReadCompanySettings()
+        MyCompany.SysConfig = New SysConfigBL
+        SysConfigBL.Fill(MyCompany.SysConfig, MyCompany.Database)
+        gbDatabase.CheckUpdates(MyCompany)
+        MyCompany.MasterSetup = New MasterSetupBL
+        MyCompany.MasterSetup.Load(MyCompany.Database)
+        MyCompany.PrintSetup = MyCompany.Database.PrintSetupSelect()
+        MyCompany.Company = New company
+        MyCompany.ActiveFY = New FinancialYear
+        MyCompany.FirstFY = New FinancialYear
+
+        Dim logFile As String = MyCompany.Database.GetWorkSpace(gbDatabase.WorkSpace.ActionLogFile)
+        MyCompany.log = If(IO.File.Exists(logFile), XmlSerializerX.Deserialize(Of gbLog)(logFile), Nothing)
+        If MyCompany.log Is Nothing Then MyCompany.log = New gbLog
+        MyBookmarks = New BookmarkBL
+        MyBookmarks.FilePath = MyCompany.Database.GetWorkSpace(gbDatabase.WorkSpace.Workspace & "\Bookmarks.xml")
+    End Sub
+
+    ''' <summary>
+    ''' Puts a backup (the zipped data folder that frmAdmin writes) in place of the data folder. It
+    ''' is unpacked beside the folder first, so a file that holds no database leaves the data as
+    ''' it was.
     ''' </summary>
     Public Sub RestoreBackup(ByVal BackupFile As String)
         Dim folder As String = MyCompany.Database.GetWorkSpace(gbDatabase.WorkSpace.File)
+        Dim unpacked As String = folder & ".restore"
+        If IO.Directory.Exists(unpacked) Then IO.Directory.Delete(unpacked, True)
+        ZipFile.ExtractToDirectory(BackupFile, unpacked)
+        If Not IO.File.Exists(unpacked & "\luca.gsqdb") Then
+            IO.Directory.Delete(unpacked, True)
+            Throw New IO.InvalidDataException("The file selected is not a backup of the company data.")
+        End If
         If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
-        ZipFile.ExtractToDirectory(BackupFile, folder)
+        IO.Directory.Move(unpacked, folder)
     End Sub
 
     ''' <summary>

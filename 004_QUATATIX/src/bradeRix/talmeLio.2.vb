@@ -74,19 +74,17 @@ left join BookStats on books.id=BookStats.BookId order by books.id
     End Sub
 
     ''' <summary>
-    ''' Update_15004 runs only when the stored database version is below DbVersion; the new version
-    ''' is then stored, so it runs once.
+    ''' Update_15004 runs only when the stored database version is below DbVersion, or not stored
+    ''' (the script adds it); the new version is then stored, so it runs once.
     ''' </summary>
     Public Shared Sub CheckUpdates(ByRef AC As ActvieCompany)
-        If AC.SysConfig.Item(SysConfigEnum.ProgramDatabaseVersion).IntVal < gbDatabase.DbVersion Then
-            If AC.SysConfig.Item(SysConfigEnum.ProgramDatabaseVersion).IntVal < gbDatabase.DbVersion Then
+        If IsNothing(AC.SysConfig.Item(SysConfigEnum.ProgramDatabaseVersion)) OrElse AC.SysConfig.Item(SysConfigEnum.ProgramDatabaseVersion).IntVal < gbDatabase.DbVersion Then
 
                 AC.Database.Update_15004()
                 SysConfigBL.Fill(AC.SysConfig, AC.Database)
                 AC.SysConfig.Item(SysConfigEnum.ProgramDatabaseVersion).IntVal = gbDatabase.DbVersion
                 SysConfigBL.SaveConfig(AC.SysConfig, AC.Database)
 
-            End If
         End If
     End Sub
 
