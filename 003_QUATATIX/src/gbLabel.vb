@@ -40,7 +40,8 @@ Public Class gbLabel
 
         End Set
     End Property
-    Dim _Text As String
+    ' Starts empty: Mono cannot create the window of a control whose Text is Nothing.
+    Dim _Text As String = ""
     ''' <summary>
     ''' Text is kept in a private field and drawn at once on every set, without waiting for a
     ''' paint.

@@ -218,12 +218,11 @@ Public Class rennoMex
         ' Left edge of every visible column, in display order.
         Dim left As New Dictionary(Of Integer, Integer)
         Dim x As Integer = headerWidth - dgvRecords.HorizontalScrollingOffset
-        Dim col As DataGridViewColumn = dgvRecords.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
-        While col IsNot Nothing
+        ' Sorted here: Mono's GetFirstColumn(Visible) finds no column.
+        For Each col As DataGridViewColumn In dgvRecords.Columns.Cast(Of DataGridViewColumn).Where(Function(k) k.Visible).OrderBy(Function(k) k.DisplayIndex)
             left(col.Index) = x
             x += col.Width
-            col = dgvRecords.Columns.GetNextColumn(col, DataGridViewElementStates.Visible, DataGridViewElementStates.None)
-        End While
+        Next
 
         For r As Integer = 0 To SummaryRows.Count - 1
             RowHeaders(r).SetBounds(0, r * h, headerWidth, h)

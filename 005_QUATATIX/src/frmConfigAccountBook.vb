@@ -32,6 +32,7 @@ Public Class frmConfigAccountBook
             .DataBindings.Add("Value", BS, "AccountID", False, DataSourceUpdateMode.OnPropertyChanged)
         End With
 
+        manager.SetDateFormat(New gbDateTimePicker() {txtStartDate, txtEndDate})
         txtStartDate.DataBindings.Add("Value", BS, "StartDate", False, DataSourceUpdateMode.OnPropertyChanged)
         txtEndDate.DataBindings.Add("Value", BS, "EndDate", False, DataSourceUpdateMode.OnPropertyChanged)
 
@@ -45,6 +46,12 @@ Public Class frmConfigAccountBook
         If IsNothing(txtAccount.SelectedItem) Then
             manager.MsgBox("Please select Account!", MsgBoxStyle.Critical, "")
             txtAccount.Focus()
+            Exit Sub
+        End If
+
+        If CType(BS.DataSource, gbReport).EndDate < CType(BS.DataSource, gbReport).StartDate Then
+            manager.MsgBox("The period must not end before it starts!", MsgBoxStyle.Critical, "")
+            txtEndDate.Focus()
             Exit Sub
         End If
 

@@ -37,6 +37,11 @@ Public Class frmConfigSalesRegister
     End Function
 
     Private Sub GbButton1_Click(sender As Object, e As EventArgs) Handles GbButton1.Click
+        If RPT.EndDate < RPT.StartDate Then
+            manager.MsgBox("The period must not end before it starts!", MsgBoxStyle.Critical, "")
+            txtEndDate.Focus()
+            Exit Sub
+        End If
         RPT.EndEdit()
         Me.DialogResult = vbOK
         Me.Close()

@@ -12,14 +12,19 @@ Public Class frmReceivables
 #Region "Initializations"
 
     Public Sub ShowReport()
-        ' EndDate must be set before ExecuteReport, which uses it for both the query and the
-        ' period label.
+        ' EndDate must be set before the settings dialog, which starts from it, and before
+        ' ExecuteReport, which uses it for both the query and the period label.
         Rpt.EndDate = MyCompany.Company.CurrentDate
-
-        ExecuteReport()
+        If frmConfigReceivables.ConfigReport(Rpt) <> DialogResult.OK Then
+            Dispose()
+            Exit Sub
+        End If
 
         Me.MdiParent = frmMain
         Me.Show()
+        ' After Show: Mono's grid makes its columns afresh when the form joins its MDI parent,
+        ' dropping the header texts ExecuteReport sets.
+        ExecuteReport()
     End Sub
 
     Public Sub ExecuteReport()
@@ -28,9 +33,11 @@ Public Class frmReceivables
         lblPeriod.Text = "as on " & Rpt.EndDate.ToString("d")
 
         dgRecords.DataSource = BS
-        ' These column names must match the query result. A missing name makes Columns() return
-        ' Nothing and this line throw. pkid stays in the data because OpenAccountBook reads it.
-        dgRecords.Columns("pkid").Visible = False
+        ' These column names must match the query result, case included (Mono's Columns() does
+        ' not ignore case, and SQLite names account.pkid after the table's PkID). A missing name
+        ' makes Columns() return Nothing and this line throw. PkID stays in the data because
+        ' OpenAccountBook reads it.
+        dgRecords.Columns("PkID").Visible = False
         dgRecords.Columns("code").HeaderText = "Code"
         dgRecords.Columns("Particular").HeaderText = "Account"
         dgRecords.Columns("email").HeaderText = "Email"

@@ -147,5 +147,22 @@ Public Class frmSalesRegister
         Config()
     End Sub
 
+    Private Sub GbButton2_Click(sender As Object, e As EventArgs) Handles GbButton2.Click
+        ' The form shows only after a query, so Rpt.Table holds the listed invoices.
+        Dim StiRpt As New Stimulsoft.Report.StiReport
+        StiRpt.Load("Default\Reports\SLR001.mrt")
+        StiRpt.Compile()
+        StiRpt("period") = ReportTitle(Rpt, False)
+        Dim DS As New DataSet
+        Dim ListOfCom As New List(Of company)
+        ListOfCom.Add(MyCompany.Company)
+        DS.Tables.Add(ConvertToDataTable(ListOfCom))
+        DS.Tables(0).TableName = "company"
+        DS.Tables.Add(Rpt.Table.Copy)
+        DS.Tables(1).TableName = "Invoices"
+        StiRpt.RegData(DS)
+        StiRpt.Show(frmMain)
+    End Sub
+
 #End Region
 End Class
