@@ -29,6 +29,9 @@ Public Class gbNumBox
     Public Property AllowNegetive As Boolean = False
     Public Property CurrencySymbol As Boolean = True
     Public Event ValueChanging(E As ValueChangeEventArguent)
+    ' Raised when validation takes the typed value, so a binding on Value with OnPropertyChanged
+    ' writes it back: .NET's bindings write on validation too, Mono's only on this event.
+    Public Event ValueChanged As EventHandler
     Dim _value As Decimal
     <Bindable(True, BindingDirection.TwoWay)>
     Public Property Value As Decimal
@@ -105,6 +108,7 @@ Public Class gbNumBox
             Value = 0
         End If
         RaiseEvent ValueChanging(New ValueChangeEventArguent(Value, True))
+        RaiseEvent ValueChanged(Me, EventArgs.Empty)
     End Sub
 End Class
 ''' <summary>

@@ -331,7 +331,7 @@ Public Class Voucher
         ' loaded voucher therefore ends up Modified rather than unchanged.
         Me.Stat = gbData.Common.Common.RowState.Modified
 
-        Me.FyID = invCr.Rows(0).Item("FyID")
+        Me.FyID = CInt(invCr.Rows(0).Item("FyID"))
         Me.VcType = invCr.Rows(0).Item("VcType")
         Me.BookId = invCr.Rows(0).Item("BookId")
         Me.SerialNumber = invCr.Rows(0).Item("SerialNumber")
@@ -361,11 +361,11 @@ Public Class Voucher
         Me.isDelivered = invCr.Rows(0).Item("isDelivered")
 
         ' A null column becomes an empty Nullable, meaning this posting slot has no account.
-        A_AccID = If(IsDBNull(invCr.Rows(0).Item("A_AccID")), Nothing, invCr.Rows(0).Item("A_AccID"))
-        B_AccID = If(IsDBNull(invCr.Rows(0).Item("B_AccID")), Nothing, invCr.Rows(0).Item("B_AccID"))
-        C_AccID = If(IsDBNull(invCr.Rows(0).Item("C_AccID")), Nothing, invCr.Rows(0).Item("C_AccID"))
-        D_AccID = If(IsDBNull(invCr.Rows(0).Item("D_AccID")), Nothing, invCr.Rows(0).Item("D_AccID"))
-        E_AccID = If(IsDBNull(invCr.Rows(0).Item("E_AccID")), Nothing, invCr.Rows(0).Item("E_AccID"))
+        A_AccID = If(IsDBNull(invCr.Rows(0).Item("A_AccID")), Nothing, CType(CInt(invCr.Rows(0).Item("A_AccID")), Integer?))
+        B_AccID = If(IsDBNull(invCr.Rows(0).Item("B_AccID")), Nothing, CType(CInt(invCr.Rows(0).Item("B_AccID")), Integer?))
+        C_AccID = If(IsDBNull(invCr.Rows(0).Item("C_AccID")), Nothing, CType(CInt(invCr.Rows(0).Item("C_AccID")), Integer?))
+        D_AccID = If(IsDBNull(invCr.Rows(0).Item("D_AccID")), Nothing, CType(CInt(invCr.Rows(0).Item("D_AccID")), Integer?))
+        E_AccID = If(IsDBNull(invCr.Rows(0).Item("E_AccID")), Nothing, CType(CInt(invCr.Rows(0).Item("E_AccID")), Integer?))
 
         Me.PR_Period = invCr.Rows(0).Item("PR_Period")
         Me.PR_ST_Date = invCr.Rows(0).Item("PR_ST_Date")

@@ -339,7 +339,7 @@ Public Class VoucherItem
     End Property
 
     ''' <summary>
-    ''' Writes the qnt field directly. Totals are not recalculated, IQnt is untouched and no qnt
+    ''' Writes the qnt field directly and recalculates the totals. IQnt is untouched and no qnt
     ''' change is raised.
     ''' </summary>
     Public Property OQnt() As Decimal
@@ -349,6 +349,7 @@ Public Class VoucherItem
         Set(ByVal pValue As Decimal)
             CurrentData.OQnt = pValue
             CurrentData.qnt = -pValue
+            CalcLineTotal()
 
             PropertyChanged("OQnt")
         End Set

@@ -55,7 +55,7 @@ Public Class VoucherItemBL
                 .DefaultRevenueAcc = DRow("DefaultRevenueAcc")
                 .DefaultExpenseAcc = DRow("DefaultExpenseAcc")
                 If IsDBNull(DRow("remark")) = False Then .remark = DRow("remark")
-                .TrialDate = IIf(IsDBNull(DRow("TrialDate")), Nothing, DRow("TrialDate"))
+                .TrialDate = If(IsDBNull(DRow("TrialDate")), Nothing, CType(CDate(DRow("TrialDate")), Date?))
                 .TrialDone = IIf(IsDBNull(DRow("TrialDone")), Nothing, DRow("TrialDone"))
 
                 ' 2 - load MSR field 

@@ -20,8 +20,8 @@ Public Class VoucherItemMsrBL
         For Each dr As DataRow In Rows
             Dim c As New VoucherItemMsr
             With c
-                ' Each loaded row is marked Unchanged.
-                .Stat = gbData.Common.Common.RowState.Unchanged
+                ' Each loaded row takes RowStat (Update), so a save writes its answer back.
+                .Stat = RowStat
                 .id = CLng(dr("id"))
                 .quesid = CLng(dr("quesid"))
                 If Not IsDBNull(dr("answervalue")) Then

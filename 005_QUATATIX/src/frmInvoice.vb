@@ -416,7 +416,7 @@ Partial Public Class frmInvoice
       MyCompany.Database.BeginTransaction()
 
       VC.VcType = VoucherEnum.Invoice
-      VC.B_AccID = txtReceiptAccount.SelectedValue
+      VC.B_AccID = If(IsNothing(txtReceiptAccount.SelectedValue), CType(Nothing, Integer?), CInt(txtReceiptAccount.SelectedValue))
       ' The voucher is written first because every item and posting below takes VC.PkID.
       VC.SendToDB(MyCompany.Database)
 
@@ -465,6 +465,7 @@ Partial Public Class frmInvoice
       'Raise Debtors / Cashers Entry
       With VC.A_Posting
         .PostType = PostEnum.Debit
+        .FyID = VC.FyID
         .VcType = VC.VcType
         .VcId = VC.PkID
         .VcDate = VC.VcDate
@@ -482,6 +483,7 @@ Partial Public Class frmInvoice
       If txtReceiptAmount.Value > 0 Then
         With VC.B_Posting
           .PostType = PostEnum.Credit
+          .FyID = VC.FyID
           .VcType = VC.VcType
           .VcId = VC.PkID
           .VcDate = VC.VcDate
@@ -493,6 +495,7 @@ Partial Public Class frmInvoice
         End With
         With VC.B_Posting.RelativePosting
           .PostType = PostEnum.Credit
+          .FyID = VC.FyID
           .VcType = VC.VcType
           .VcId = VC.PkID
           .VcDate = VC.VcDate

@@ -26,6 +26,7 @@ Public Class frmInvoiceAttachment
         txtPrint.SelectedValue = aFile.print_in_report
 
         Me.ShowDialog()
+        Me.Dispose()
         f = aFile
         Return isUpdated
     End Function
@@ -114,13 +115,13 @@ Public Class frmInvoiceAttachment
     End Sub
 
     Private Sub cmdOk_Click(sender As Object, e As EventArgs) Handles cmdOk.Click
-        ' Dispose ends ShowDialog, so these values must be set first for SelectAttachment to
-        ' return them.
+        ' Close ends ShowDialog, so these values must be set first for SelectAttachment to
+        ' return them. (Disposing a dialog that is still shown leaves its owner disabled under Mono.)
         isUpdated = True
         aFile.print_in_report = txtPrint.SelectedValue
         aFile.Remark = txtRemark.Text
         aFile.path = txtFilePath.Text
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click

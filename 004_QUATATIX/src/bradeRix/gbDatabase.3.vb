@@ -302,7 +302,9 @@ left join locations on VoucherItemProcess.LocId= locations.id
 values(@FyID,@PostType,@VcType,@VcDate,@VcId,@VcLineID,@sr,@AccId,@amount,@Dr,@Cr,@RefAccID,@CustomString1,@CustomString2,@isChild)</c>.Value
                 SQL = q1
 
-            Case RowState.Modified
+            Case RowState.Modified, RowState.Unchanged
+                ' A loaded posting stays Unchanged whatever its setters change, so it is written
+                ' back as an update.
                 Dim q1 = <c>update VoucherPosting set FyID=@FyID,PostType=@PostType,VcType=@VcType,VcDate=@VcDate,
 VcId=@VcId,VcLineID=@VcLineID,sr=@sr,AccId=@AccId,amount=@amount,Dr=@Dr,Cr=@Cr,RefAccID=@RefAccID,
 CustomString1=@CustomString1,CustomString2=@CustomString2,isChild=@isChild
@@ -317,10 +319,10 @@ CustomString1=@CustomString1,CustomString2=@CustomString2,isChild=@isChild
 
         Dim C As New SQLiteCommand(SQL, Me.dbConnection)
 
-        If p.Stat = RowState.Modified Or p.Stat = RowState.Deleted Then
+        If p.Stat = RowState.Modified Or p.Stat = RowState.Unchanged Or p.Stat = RowState.Deleted Then
             C.Parameters.Add("PkID", DbType.Int32).Value = p.PkID
         End If
-        If p.Stat = RowState.Modified Or p.Stat = RowState.Inserted Then
+        If p.Stat = RowState.Modified Or p.Stat = RowState.Unchanged Or p.Stat = RowState.Inserted Then
             C.Parameters.Add("FyID", DbType.Int32).Value = p.FyID
             C.Parameters.Add("PostType", DbType.Int32).Value = p.PostType
             C.Parameters.Add("VcType", DbType.Int32).Value = p.VcType

@@ -1,0 +1,177 @@
+Imports System.IO
+Imports System.Windows.Forms
+
+''' <summary>
+''' The vouchers as a user makes them from the dashboard: invoice (job card), receipt, payment,
+''' journal and payroll, saved, opened again and printed, and the rules they rest on.
+''' </summary>
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class VoucherTests
+    Private Folder As String
+    Private Main As frmMain
+    Private Customer1, Customer2 As Integer
+    Private Shirt, Alteration As Integer
+
+    ''' <summary>
+    ''' A first run to the dashboard, two customers, a goods item and a service item with the
+    ''' Gents measurement form.
+    ''' </summary>
+    <SetUp>
+    Public Sub OpenNewCompany()
+        Folder = Ui.NewFolder()
+        Ui.AnswerMessages()
+        Ui.WhenShown(Of frmRestore)(Sub(f) Ui.Click(f.lblNew))
+        OpenCompany(Folder)
+        Ui.WhenShown(Of frmCompany)(
+            Sub(f)
+                f.txtTitle.Text = "Stitch Well"
+                f.txtCulture.SelectedValue = "en-GB"
+                Ui.Click(f.cmdSave)
+            End Sub)
+        Ui.WhenShown(Of frmFY)(
+            Sub(f)
+                f.txtBookName.Text = "First year"
+                Ui.Click(f.cmdSave)
+            End Sub)
+        Main = Global.QUATATIX.My.MyProject.Forms.frmMain
+        Main.Show()
+        Customer1 = NewCustomer("Asha", "9000000001")
+        Customer2 = NewCustomer("Ravi", "9000000002")
+        Shirt = NewItem("Shirt", 500, YesNoEnum.No, Nothing)
+        Alteration = NewItem("Suit", 1200, YesNoEnum.Yes, 1)
+    End Sub
+
+    <TearDown>
+    Public Sub DropCompany()
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If f IsNot Main AndAlso Not TypeOf f Is frmMain Then f.Dispose()
+        Next
+        Main.Hide()
+        MyCompany.Database.DisconnectDatabase()
+        Directory.Delete(Folder, True)
+    End Sub
+
+    Private Function NewCustomer(name As String, mobile As String) As Integer
+        Dim a As New account With {.title = name, .code = name.ToLower, .acctype = AccTypesEnum.Customer, .mobile = mobile, .address = "Main Road", .contact = mobile}
+        a.OpBalPost.FyID = MyCompany.ActiveFY.id
+        a.SendToDB(MyCompany.Database)
+        Return CInt(a.PkId)
+    End Function
+
+    Private Function NewItem(name As String, price As Decimal, service As YesNoEnum, msrFrm As Long?) As Integer
+        Dim i As New item With {.title = name, .price = price, .isService = service, .msrFrmId = msrFrm}
+        i.SendToDB(MyCompany.Database)
+        Return i.PkId
+    End Function
+
+    ''' <summary>
+    ''' Picks the row with this value in a grid combo as a user's click on it does.
+    ''' </summary>
+    Private Sub Pick(box As Object, value As Object)
+        box.Value = value
+        box.GetType().GetMethod("PickRow", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, {box.SelectedItem})
+    End Sub
+
+    ''' <summary>
+    ''' Adds a line through the item dialog: picks the item by id and sets the quantity.
+    ''' </summary>
+    Private Sub AddLine(inv As frmInvoice, itemId As Integer, qty As Decimal)
+        Ui.WhenShown(Of frmItemSelect)(
+            Sub(f)
+                Pick(f.txtItem, itemId)
+                Enter(f.txtQnt, qty.ToString)
+                Console.WriteLine("DBG qnt box=" & f.txtQnt.Value & " itm=" & f.itm.OQnt & " price=" & f.itm.price & " bind=" & f.txtQnt.DataBindings.Count)
+                Ui.Click(f.GbButton1)
+            End Sub)
+        Ui.Click(inv.GbButton1)
+    End Sub
+
+    Private Sub Enter(box As Control, text As String)
+        box.Text = text
+        For Each m In {"OnValidating", "OnValidated"}
+            Dim a As EventArgs = If(m = "OnValidating", New System.ComponentModel.CancelEventArgs, EventArgs.Empty)
+            GetType(Control).GetMethod(m, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, {a})
+        Next
+    End Sub
+
+    Private Sub Dump(sql As String)
+        Dim t As DataTable = MyCompany.Database.ExecuteSql(sql)
+        Console.WriteLine("DBG " & sql)
+        Console.WriteLine("DBG " & String.Join("|", t.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)))
+        For Each r As DataRow In t.Rows
+            Console.WriteLine("DBG " & String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v))))
+        Next
+    End Sub
+
+    Private Function NewInvoice(customer As Integer) As frmInvoice
+        Dim inv As New frmInvoice
+        inv.Add(New gbLinker(Main).AddChild(inv))
+        Pick(inv.txtCustomer, customer)
+        Return inv
+    End Function
+
+    Private Function OpenInvoice(id As Integer) As frmInvoice
+        Dim inv As New frmInvoice
+        Dim l = New gbLinker(Main).AddChild(inv)
+        l.ContentID = id
+        inv.Edit(l)
+        Return inv
+    End Function
+
+    Private Function Scalar(sql As String) As Object
+        Return MyCompany.Database.ExecuteSql(sql).Rows(0)(0)
+    End Function
+
+    <Test>
+    Public Sub InvoiceIsSavedReopenedAndPrinted()
+        Dim pic = Path.Combine(Folder, "cloth.png")
+        Using b As New Drawing.Bitmap(8, 8)
+            b.Save(pic)
+        End Using
+        Dim inv = NewInvoice(Customer1)
+        AddLine(inv, Shirt, 2)
+        Ui.WhenShown(Of frmItemSelect)(
+            Sub(f)
+                Pick(f.txtItem, Alteration)
+                Enter(f.txtQnt, "1")
+                f.dgRecords.Rows(0).Cells("answervalue").Value = "40"
+                Ui.WhenShown(Of frmInvoiceAttachment)(
+                    Sub(a)
+                        a.txtFilePath.Text = pic
+                        a.txtRemark.Text = "Cloth"
+                        Ui.Click(a.cmdOk)
+                    End Sub)
+                f.tbDetails.SelectedTab = f.TabPage2
+                Ui.Click(f.cmdAddAttach)
+                Console.WriteLine("DBG attach=" & f.itm.attachments.Count & " msgs=" & String.Join(";", Ui.Messages))
+                Ui.Click(f.GbButton1)
+            End Sub)
+        Ui.Click(inv.GbButton1)
+        Ui.Click(inv.cmdSave)
+        Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
+        inv.Dispose()
+        Dump("select * from Voucher")
+        Dump("select * from VoucherItem")
+        Dump("select * from VoucherPosting where VcId > 0")
+        Dump("select * from VoucherItemMsr")
+        Dump("select * from VoucherItemAttachment")
+
+        inv = OpenInvoice(1)
+        Assert.That(inv.dgItems.Grid.Rows.Count, Iz.EqualTo(2))
+        Assert.That(inv.txtGtotal.Value, Iz.EqualTo(2200D))
+        Ui.WhenShown(Of frmItemSelect)(
+            Sub(f)
+                Enter(f.txtQnt, "3")
+                Ui.Click(f.GbButton1)
+            End Sub)
+        inv.dgItems.Grid.CurrentCell = inv.dgItems.Grid.Rows(0).Cells(inv.dgItems.Grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(inv.dgItems, {New KeyEventArgs(Keys.Enter)})
+        Ui.Click(inv.cmdSave)
+        Dump("select * from Voucher")
+        Dump("select * from VoucherPosting where VcId > 0")
+        Ui.Click(inv.cmdPrint)
+        Dim preview = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text.Contains("Invoice") AndAlso Not TypeOf f Is frmInvoice)
+        Assert.That(preview, Iz.Not.Null)
+        Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
+    End Sub
+End Class
