@@ -27,6 +27,7 @@ Public Class gbComboBox
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
+        AddHandler DataBindings.CollectionChanged, AddressOf gbDgvCombo.DataBindings_CollectionChanged
 
     End Sub
 

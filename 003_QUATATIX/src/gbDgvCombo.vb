@@ -37,14 +37,14 @@ Public Class gbDgvCombo
     ''' <summary>
     ''' A binding on Value writes the picked id in the bound property's number type (an Int64 id
     ''' to an Integer property), as the bindings of .NET convert it; Mono's leave the property
-    ''' unset.
+    ''' unset. gbComboBox's bindings on SelectedValue take it too.
     ''' </summary>
-    Private Sub DataBindings_CollectionChanged(sender As Object, e As CollectionChangeEventArgs)
+    Friend Shared Sub DataBindings_CollectionChanged(sender As Object, e As CollectionChangeEventArgs)
         Dim b As Binding = TryCast(e.Element, Binding)
         If e.Action = CollectionChangeAction.Add AndAlso b IsNot Nothing Then AddHandler b.Parse, AddressOf ParseValue
     End Sub
 
-    Private Sub ParseValue(sender As Object, e As ConvertEventArgs)
+    Private Shared Sub ParseValue(sender As Object, e As ConvertEventArgs)
         If e.Value Is Nothing OrElse IsDBNull(e.Value) OrElse e.DesiredType Is Nothing Then Exit Sub
         Dim t As Type = If(Nullable.GetUnderlyingType(e.DesiredType), e.DesiredType)
         If t.IsPrimitive AndAlso TypeOf e.Value Is IConvertible Then e.Value = Convert.ChangeType(e.Value, t)

@@ -33,9 +33,10 @@ Public Class VoucherItemProcessBL
             P.ProcessId = r("ProcessId")
             P.ProcessName = r("ProcessName")
             P.Customer = r("Customer")
-            ' A null date becomes Nothing because DBNull cannot be assigned to a date.
-            P.AssignDate = IIf(IsDBNull(r("AssignDate")), Nothing, r("AssignDate"))
-            P.CompletedDate = IIf(IsDBNull(r("CompletedDate")), Nothing, r("CompletedDate"))
+            ' A null date becomes Nothing because DBNull cannot be assigned to a date; the dates are
+            ' stored as text.
+            P.AssignDate = If(IsDBNull(r("AssignDate")), Nothing, CType(CDate(r("AssignDate")), Date?))
+            P.CompletedDate = If(IsDBNull(r("CompletedDate")), Nothing, CType(CDate(r("CompletedDate")), Date?))
             P.isPaid = r("isPaid")
             P.Qty = r("qty")
             P.wages = r("wages")

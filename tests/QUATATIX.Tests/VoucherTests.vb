@@ -33,7 +33,10 @@ Public Class VoucherTests
                 f.txtBookName.Text = "First year"
                 Ui.Click(f.cmdSave)
             End Sub)
+        ' The forms put themselves in the program's main window; it loads once per test run, so
+        ' a later test reads the new company into it again.
         Main = Global.QUATATIX.My.MyProject.Forms.frmMain
+        If Main.Visible OrElse Main.IsHandleCreated Then Main.IntCompany()
         Main.Show()
         Customer1 = NewCustomer("Asha", "9000000001")
         Customer2 = NewCustomer("Ravi", "9000000002")
@@ -60,6 +63,7 @@ Public Class VoucherTests
 
     Private Function NewItem(name As String, price As Decimal, service As YesNoEnum, msrFrm As Long?) As Integer
         Dim i As New item With {.title = name, .price = price, .isService = service, .msrFrmId = msrFrm}
+        If msrFrm.HasValue Then i.ProcessColection.Add(New itemProcess With {.ProcessId = 2, .rate = 200, .duration = 4, .sr = 1})
         i.SendToDB(MyCompany.Database)
         Return i.PkId
     End Function
@@ -93,6 +97,10 @@ Public Class VoucherTests
             GetType(Control).GetMethod(m, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, {a})
         Next
     End Sub
+
+    Private Function Ctl(f As Form, name As String) As Object
+        Return f.Controls.Find(name, True)(0)
+    End Function
 
     Private Sub Dump(sql As String)
         Dim t As DataTable = MyCompany.Database.ExecuteSql(sql)
@@ -172,6 +180,86 @@ Public Class VoucherTests
         Ui.Click(inv.cmdPrint)
         Dim preview = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text.Contains("Invoice") AndAlso Not TypeOf f Is frmInvoice)
         Assert.That(preview, Iz.Not.Null)
+        Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
+    End Sub
+    ''' <summary>
+    ''' Adds a posting through the posting dialog that the button opens.
+    ''' </summary>
+    Private Sub AddPosting(button As Control, acc As Integer, side As AmountEnum, amount As Decimal)
+        Ui.WhenShown(Of frmAddPosting)(
+            Sub(f)
+                Pick(f.txtAccount, acc)
+                f.txtAmtType.SelectedValue = side
+                Enter(f.txtAmount, amount.ToString)
+                Ui.Click(f.cmdOK)
+            End Sub)
+        Ui.Click(button)
+    End Sub
+
+    ''' <summary>
+    ''' Receipt, payment and journal: one posting is refused as unbalanced, two that balance are
+    ''' saved, opened again, saved again and previewed.
+    ''' </summary>
+    <Test>
+    Public Sub ReceiptPaymentJournalBalanceReopenAndPrint()
+        Dim forms As Form() = {New frmReceipt, New frmPayment, New frmJournal}
+        Dim titles = {"Receipt", "Payment", "Journal"}
+        Dim sides = {AmountEnum.Dr, AmountEnum.Cr, AmountEnum.Dr}
+        For n = 0 To 2
+            Dim v As Object = forms(n)
+            v.Add(New gbLinker(Main).AddChild(forms(n)))
+            AddPosting(Ctl(v, "GbButton1"), AccountsEnum.Cash, sides(n), 500)
+            Ui.Click(Ctl(v, "cmdSave"))
+            AddPosting(Ctl(v, "GbButton1"), Customer1, 3 - sides(n), 500)
+            Ui.Click(Ctl(v, "cmdSave"))
+            forms(n).Dispose()
+            v = Activator.CreateInstance(forms(n).GetType)
+            Dim l = New gbLinker(Main).AddChild(v)
+            l.ContentID = n + 1
+            v.Edit(l)
+            Assert.That(Ctl(v, "dgPostings").Grid.Rows.Count, Iz.EqualTo(2))
+            Ui.Click(Ctl(v, "cmdSave"))
+            Ui.Click(Ctl(v, "cmdPrint"))
+            Assert.That(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text.Contains(titles(n)) AndAlso f.GetType.Namespace <> "QUATATIX"), Iz.True, titles(n))
+        Next
+        Dump("select * from Voucher")
+        Dump("select * from VoucherPosting where VcId > 0")
+        Assert.That(Ui.Messages, Iz.EqualTo(Enumerable.Repeat("Debits must equal credits!", 3)))
+    End Sub
+    ''' <summary>
+    ''' A worker's stitching finished in the period is paid: wages credited to the worker and
+    ''' debited to the wages account, the job marked paid; opened again and previewed.
+    ''' </summary>
+    <Test>
+    Public Sub PayrollPaysFinishedWork()
+        Dim worker As New account With {.title = "Mohan", .code = "mohan", .acctype = AccTypesEnum.Workers}
+        worker.OpBalPost.FyID = MyCompany.ActiveFY.id
+        worker.SendToDB(MyCompany.Database)
+        Dim inv = NewInvoice(Customer1)
+        AddLine(inv, Alteration, 2)
+        Ui.Click(inv.cmdSave)
+        Dim job = CInt(Scalar("select id from VoucherItemProcess"))
+        Dim today = MyCompany.Company.CurrentDate
+        MyCompany.Database.VoucherItemProcessUpdateAllotment(job, CInt(worker.PkId), 400, 200, today, today)
+        MyCompany.Database.VoucherItemProcessUpdateFinish(job, 200, 400, today, 1)
+
+        Dim pr As New frmPayroll
+        pr.Add(New gbLinker(Main).AddChild(pr))
+        pr.txtWorker.SelectedValue = CInt(worker.PkId)
+        pr.txtWagesAcc.SelectedValue = CInt(AccountsEnum.WagesPaid)
+        Ui.Click(pr.cmdGenReport)
+        Ui.Click(pr.cmdSave)
+        pr.Dispose()
+        Dump("select * from Voucher")
+        Dump("select * from VoucherPosting where VcId > 0")
+        Dump("select * from VoucherItemProcess")
+        pr = New frmPayroll
+        Dim l = New gbLinker(Main).AddChild(pr)
+        l.ContentID = 2
+        pr.Edit(l)
+        Assert.That(pr.dgRecords.Grid.Rows.Count, Iz.EqualTo(1))
+        Ui.Click(pr.cmdPrint)
+        Assert.That(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text.Contains("Payroll") AndAlso Not TypeOf f Is frmPayroll), Iz.True)
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
     End Sub
 End Class
