@@ -98,6 +98,10 @@ Public Class VoucherTests
         Next
     End Sub
 
+    Private Sub ClickLink(l As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
+    End Sub
+
     Private Function Ctl(f As Form, name As String) As Object
         Return f.Controls.Find(name, True)(0)
     End Function
@@ -261,5 +265,89 @@ Public Class VoucherTests
         Ui.Click(pr.cmdPrint)
         Assert.That(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text.Contains("Payroll") AndAlso Not TypeOf f Is frmPayroll), Iz.True)
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
+    End Sub
+    ''' <summary>
+    ''' The dashboard's quick invoice box finds an invoice by its number and opens it.
+    ''' </summary>
+    <Test>
+    Public Sub QuickInvoiceFindsAndOpensInvoice()
+        Dim inv = NewInvoice(Customer2)
+        AddLine(inv, Shirt, 1)
+        Ui.Click(inv.cmdSave)
+        inv.Dispose()
+        Dim q = Global.QUATATIX.My.MyProject.Forms.frmDashboard.QuickInvoice1
+        q.txtInvoice.Text = "INV00001"
+        ClickLink(q.lnkSearch)
+        Assert.That(q.lblCustomer.Text, Does.Contain("Ravi"))
+        ClickLink(q.lnkInvoice)
+        Dim opened = Application.OpenForms.OfType(Of frmInvoice).Single()
+        Assert.That(opened.Text, Iz.EqualTo("Invoice : INV00001"))
+        q.txtInvoice.Text = "INV00009"
+        ClickLink(q.lnkSearch)
+        Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved.", "Invoice not found."}))
+    End Sub
+
+    ''' <summary>
+    ''' The checks before a save: an invoice without a customer, a receipt without postings.
+    ''' </summary>
+    <Test>
+    Public Sub VouchersRefuseMissingCustomerAndPostings()
+        Dim inv As New frmInvoice
+        inv.Add(New gbLinker(Main).AddChild(inv))
+        Ui.Click(inv.cmdSave)
+        Ui.Click(inv.GbButton1)
+        Dim rec As New frmReceipt
+        rec.Add(New gbLinker(Main).AddChild(rec))
+        Ui.Click(rec.cmdSave)
+        Assert.That(Ui.Messages, Iz.EqualTo({"Select customer!", "Select customer!", "No posting to voucher!"}))
+        Assert.That(MyCompany.Database.VoucherCount(), Iz.EqualTo(0))
+    End Sub
+
+    ''' <summary>
+    ''' The unregistered trial saves invoices up to TrialMaxVouchers vouchers, and no more.
+    ''' </summary>
+    <Test>
+    Public Sub TrialRefusesInvoicesPastItsLimit()
+        MyCompany.Database.BeginTransaction()
+        For n = 1 To TrialMaxVouchers - 1
+            Dim v As New Voucher With {.FyID = MyCompany.ActiveFY.id, .VcType = VoucherEnum.Journal, .VCNumber = "J" & n,
+                .VcDate = MyCompany.Company.CurrentDate, .UserId = 1}
+            v.SendToDB(MyCompany.Database)
+        Next
+        MyCompany.Database.CommitTransaction()
+        For Each c In {Customer1, Customer2}
+            Dim inv = NewInvoice(c)
+            AddLine(inv, Shirt, 1)
+            Ui.Click(inv.cmdSave)
+        Next
+        Assert.That(MyCompany.Database.VoucherCount(), Iz.EqualTo(TrialMaxVouchers))
+        Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved.", "Sorry you've reached max usage limit allowed in trial version."}))
+    End Sub
+
+    ''' <summary>
+    ''' With the form's setting on, a saved invoice sends the customer an SMS through the gateway.
+    ''' </summary>
+    <Test>
+    Public Sub InvoiceSendsSmsAfterSave()
+        Dim port = 18000 + New Random().Next(1000)
+        Dim gateway As New Net.HttpListener
+        gateway.Prefixes.Add("http://127.0.0.1:" & port & "/")
+        gateway.Start()
+        Dim received = gateway.BeginGetContext(Nothing, Nothing)
+        sSender.Connection.BaseUrl = "http://127.0.0.1:" & port & "/sms/send"
+        Dim inv = NewInvoice(Customer1)
+        inv.MyConfig.SmsAfterCreate = True
+        AddLine(inv, Shirt, 2)
+        Ui.Click(inv.cmdSave)
+        Dim until = Now.AddSeconds(10)
+        While Not received.IsCompleted AndAlso Now < until
+            Application.DoEvents()
+        End While
+        Dim ctx = gateway.EndGetContext(received)
+        Dim query = Uri.UnescapeDataString(ctx.Request.Url.Query)
+        ctx.Response.Close()
+        gateway.Stop()
+        Assert.That(query, Does.Contain("to=9000000001&&"))
+        Assert.That(query, Does.Contain("text=Hi Asha, Inv. INV00001 is genrated. Of Amount Rs 1000"))
     End Sub
 End Class
