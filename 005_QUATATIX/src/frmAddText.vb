@@ -22,7 +22,7 @@ Public Class frmAddText
         tmpText.Text = txtText.Text
         tmpText.Font = txtText.Font
         isUpdated = True
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmAddText_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -31,6 +31,6 @@ Public Class frmAddText
 
     Private Sub GbButton3_Click(sender As Object, e As EventArgs) Handles GbButton3.Click
         isUpdated = False
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

@@ -47,12 +47,12 @@ Public Class frmFormConfig
         End If
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

@@ -6,13 +6,14 @@ Public Class frmHandNote
     ''' _Previous is Nothing whenever no mouse button is held over the canvas.
     ''' </summary>
     Private isUpdated As Boolean, _Previous As Point?
-    Private myPen As Pen
-    Private myBrush As SolidBrush
+    Private myPen As New Pen(Color.Black)
+    ' The eraser paints with the canvas colour.
+    Private myBrush As New SolidBrush(Color.White)
     Private CurrentToolID As Integer
     Private ImageFilePath As String
     Private tmpBitmap As Bitmap
     Private tmpSize As Size
-    Private UndoList As List(Of Bitmap)
+    Private UndoList As New List(Of Bitmap)
     Private EnableUndoList As Boolean
 #End Region
 
@@ -353,14 +354,16 @@ Public Class frmHandNote
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        ' This is set before the form is disposed, so DrawHandNote returns True only after a save.
+        ' This is set before the form closes, so DrawHandNote returns True only after a save.
         isUpdated = True
-        ' A new GUID gives every saved note its own file name in the workspace folder. No format
-        ' is passed to Save, so the encoder follows the image's own format rather than the .bmp
-        ' extension.
+        ' A new GUID gives every saved note its own file name in the workspace folder. The bitmap
+        ' is written through a stream (the path has backslashes, which only managed file calls
+        ' map under Mono) in the format of the .bmp extension.
         ImageFilePath = MyCompany.Database.GetWorkSpace("Quatatix Data\Handnotes") & "\" & Guid.NewGuid.ToString & ".bmp"
-        PicPaintArea.Image.Save(ImageFilePath)
-        Me.Dispose()
+        Using fs As New IO.FileStream(ImageFilePath, IO.FileMode.Create)
+            PicPaintArea.Image.Save(fs, Imaging.ImageFormat.Bmp)
+        End Using
+        Me.Close()
     End Sub
 #End Region
 

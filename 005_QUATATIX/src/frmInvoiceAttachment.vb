@@ -143,7 +143,10 @@ Public Class frmInvoiceAttachment
             ' A new GUID gives each capture its own file, so earlier captures are never
             ' overwritten.
             txtFilePath.Text = MyCompany.Database.GetWorkSpace("Quatatix Data\Handnotes") & "\" & Guid.NewGuid.ToString & ".bmp"
-            f.Save(txtFilePath.Text)
+            ' Through a stream: the path has backslashes, which only managed file calls map under Mono.
+            Using fs As New FileStream(txtFilePath.Text, FileMode.Create)
+                f.Save(fs, ImageFormat.Bmp)
+            End Using
             txtRemark.Text = "Cam Image"
             aFile.Remark = txtRemark.Text
             aFile.path = txtFilePath.Text

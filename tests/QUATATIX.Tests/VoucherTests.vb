@@ -325,7 +325,8 @@ Public Class VoucherTests
     End Sub
 
     ''' <summary>
-    ''' With the form's setting on, a saved invoice sends the customer an SMS through the gateway.
+    ''' Set in the form's configuration, a saved invoice is previewed and sends the customer an SMS
+    ''' through the gateway.
     ''' </summary>
     <Test>
     Public Sub InvoiceSendsSmsAfterSave()
@@ -336,9 +337,17 @@ Public Class VoucherTests
         Dim received = gateway.BeginGetContext(Nothing, Nothing)
         sSender.Connection.BaseUrl = "http://127.0.0.1:" & port & "/sms/send"
         Dim inv = NewInvoice(Customer1)
-        inv.MyConfig.SmsAfterCreate = True
+        Ui.WhenShown(Of frmFormConfig)(
+            Sub(f)
+                Dim cfg As InvoiceConfiguration = f.pgConfig.SelectedObject
+                cfg.SmsAfterCreate = True
+                cfg.AFTERSAVETASK = gbLocalConfiguration.AfterSaveTaskEnum.PrintPreview
+                Ui.Click(f.cmdSave)
+            End Sub)
+        Ui.Click(inv.cmdConfig)
         AddLine(inv, Shirt, 2)
         Ui.Click(inv.cmdSave)
+        Assert.That(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text.Contains("Invoice") AndAlso Not TypeOf f Is frmInvoice), Iz.True)
         Dim until = Now.AddSeconds(10)
         While Not received.IsCompleted AndAlso Now < until
             Application.DoEvents()
@@ -349,5 +358,75 @@ Public Class VoucherTests
         gateway.Stop()
         Assert.That(query, Does.Contain("to=9000000001&&"))
         Assert.That(query, Does.Contain("text=Hi Asha, Inv. INV00001 is genrated. Of Amount Rs 1000"))
+    End Sub
+    Private Sub Mouse(c As Control, what As String, x As Integer, y As Integer)
+        GetType(Control).GetMethod(what, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+    End Sub
+
+    ''' <summary>
+    ''' An invoice line gets two attachments: a camera snapshot and a hand note drawn with the pen,
+    ''' a text and the eraser. Both are saved as pictures beside the data.
+    ''' </summary>
+    <Test>
+    Public Sub AttachmentsFromCameraAndHandNote()
+        Dim inv = NewInvoice(Customer1)
+        Ui.WhenShown(Of frmItemSelect)(
+            Sub(f)
+                Pick(f.txtItem, Alteration)
+                Enter(f.txtQnt, "1")
+                f.tbDetails.SelectedTab = f.TabPage2
+                Ui.WhenShown(Of frmInvoiceAttachment)(
+                    Sub(a)
+                        Ui.WhenShown(Of frmCam)(
+                            Sub(c)
+                                Dim until = Now.AddSeconds(10)
+                                Ui.Click(c.cmdCapture)
+                                While c.picPreview.Image Is Nothing AndAlso Now < until
+                                    Application.DoEvents()
+                                    Ui.Click(c.cmdCapture)
+                                End While
+                                Ui.Click(c.GbButton3)
+                            End Sub)
+                        Ui.Click(a.cmdCapture)
+                        Ui.Click(a.cmdOk)
+                    End Sub)
+                Ui.Click(f.cmdAddAttach)
+                Ui.WhenShown(Of frmInvoiceAttachment)(
+                    Sub(a)
+                        Ui.WhenShown(Of frmHandNote)(
+                            Sub(h)
+                                h.PenToolStripMenuItem.PerformClick()
+                                Mouse(h.PicPaintArea, "OnMouseDown", 10, 10)
+                                Mouse(h.PicPaintArea, "OnMouseMove", 60, 40)
+                                Mouse(h.PicPaintArea, "OnMouseUp", 60, 40)
+                                h.EraserToolStripMenuItem.PerformClick()
+                                Mouse(h.PicPaintArea, "OnMouseDown", 30, 20)
+                                Mouse(h.PicPaintArea, "OnMouseMove", 35, 25)
+                                Mouse(h.PicPaintArea, "OnMouseUp", 35, 25)
+                                h.ToolStripButton4.PerformClick()
+                                Ui.WhenShown(Of frmAddText)(
+                                    Sub(t)
+                                        t.txtText.Text = "Sleeve 24"
+                                        Ui.Click(t.GbButton2)
+                                    End Sub)
+                                Mouse(h.PicPaintArea, "OnMouseClick", 80, 80)
+                                Ui.Click(h.cmdSave)
+                            End Sub)
+                        Ui.Click(a.GbButton2)
+                        Ui.Click(a.cmdOk)
+                    End Sub)
+                Ui.Click(f.cmdAddAttach)
+                Ui.Click(f.GbButton1)
+            End Sub)
+        Ui.Click(inv.GbButton1)
+        Ui.Click(inv.cmdSave)
+        Dim files = MyCompany.Database.ExecuteSql("select path, remark from VoucherItemAttachment order by id")
+        Assert.That(files.Rows.Cast(Of DataRow).Select(Function(r) r("remark")), Iz.EqualTo({"Cam Image", "Hand Note"}))
+        For Each r As DataRow In files.Rows
+            Using b As New Drawing.Bitmap(CStr(r("path")).Replace("\", "/"))
+                Assert.That(b.Width, Iz.GreaterThan(0))
+            End Using
+        Next
+        Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
     End Sub
 End Class
