@@ -291,10 +291,10 @@ Public Class Voucher
 
     Public Sub InvoiceCalcs()
         ' All three totals are summed from the item lines, and an empty list gives zero for each.
-        ' This grand total is taken from the line totals and leaves roundedOff out.
+        ' The grand total adds roundedOff to the line totals, as the roundedOff setter does.
         Me.SubTotal = Me.ItemLines.Sum(Function(VoucherItem) VoucherItem.SubAmount)
         Me.TaxAmount = Me.ItemLines.Sum(Function(VoucherItem) VoucherItem.TaxAmount)
-        Me.gtotal = Me.ItemLines.Sum(Function(VoucherItem) VoucherItem.lineTotal)
+        Me.gtotal = Me.ItemLines.Sum(Function(VoucherItem) VoucherItem.lineTotal) + Me.roundedOff
     End Sub
 
     ReadOnly Property SundryPostingsDebitCount

@@ -8,6 +8,7 @@ Partial Public Class frmInvoice
   ''' </summary>
   Private Sub PostData(ByVal I As VoucherItem)
     For Each P As VoucherPosting In VC.SalesPostings.ToList()
+      If P.AccId = AccountsEnum.Roundedoff Then Continue For
       SetPosting(VC.SalesPostings, P.AccId, CDec(VC.SalesSumByRevenueAccID(P.AccId)), P.AccName)
     Next
     SetPosting(VC.SalesPostings, I.DefaultRevenueAcc, CDec(VC.SalesSumByRevenueAccID(I.DefaultRevenueAcc)), I.DefaultRevenueAccName)
@@ -16,6 +17,16 @@ Partial Public Class frmInvoice
       SetPosting(VC.TaxPostings, P.AccId, CDec(VC.TaxSumByTaxID(P.AccId)), P.AccName)
     Next
     SetPosting(VC.TaxPostings, I.taxId, CDec(VC.TaxSumByTaxID(I.taxId)), I.TaxName)
+    PostRounding()
+  End Sub
+
+  ''' <summary>
+  ''' The rounding typed on the invoice is posted to the Rounded off account among the sales
+  ''' postings, so that the credits add up to the grand total the customer is debited. Example: a
+  ''' total of 1,050.40 rounded by -0.40 debits Rounded off with 0.40.
+  ''' </summary>
+  Private Sub PostRounding()
+    SetPosting(VC.SalesPostings, AccountsEnum.Roundedoff, VC.roundedOff, "Rounded off")
   End Sub
 
   ''' <summary>

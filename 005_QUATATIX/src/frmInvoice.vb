@@ -765,6 +765,25 @@ Partial Public Class frmInvoice
   End Sub
 #End Region
 
+  ''' <summary>
+  ''' Shows the new totals: Mono's BindingSource over the voucher passes no property change on to
+  ''' the bindings.
+  ''' </summary>
+  Private Sub VC_PropertyChanged(sender As Object, e As System.ComponentModel.PropertyChangedEventArgs) Handles VC.PropertyChanged
+    For Each box As Control In {txtSubTotal, txtTaxAmount, txtRoundedOff, txtGtotal}
+      If box.DataBindings.Count > 0 Then box.DataBindings(0).ReadValue()
+    Next
+  End Sub
+
+  ''' <summary>
+  ''' Validation has put the typed rounding in VC.roundedOff; the grand total and the rounding
+  ''' posting follow it.
+  ''' </summary>
+  Private Sub txtRoundedOff_Validated(sender As Object, e As EventArgs) Handles txtRoundedOff.Validated
+    VC.InvoiceCalcs()
+    PostRounding()
+  End Sub
+
   Private Sub txtDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDate.ValueChanged
   End Sub
 

@@ -429,4 +429,30 @@ Public Class VoucherTests
         Next
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
     End Sub
+    ''' <summary>
+    ''' The invoice's postings: sales per revenue account, tax per tax account, the typed rounding
+    ''' to Rounded off, the grand total debited to the customer; debits equal credits and the
+    ''' customer's balance follows.
+    ''' </summary>
+    <Test>
+    Public Sub InvoicePostingsBalanceWithTaxAndRounding()
+        Dim vat As New account With {.title = "VAT 5%", .code = "vat5", .acctype = AccTypesEnum.TaxesandDuities, .TaxRate = 5, .TaxClassID = 2}
+        vat.OpBalPost.FyID = MyCompany.ActiveFY.id
+        vat.SendToDB(MyCompany.Database)
+        Dim shirt As New item With {.title = "Taxed shirt", .price = 500, .isService = YesNoEnum.No, .taxId = vat.PkId}
+        shirt.SendToDB(MyCompany.Database)
+        Dim inv = NewInvoice(Customer1)
+        AddLine(inv, shirt.PkId, 2)
+        AddLine(inv, Alteration, 1)
+        Enter(inv.txtRoundedOff, "-1")
+        Ui.Click(inv.cmdSave)
+        Assert.That(inv.txtSubTotal.Value, Iz.EqualTo(2200D))
+        Assert.That(inv.txtTaxAmount.Value, Iz.EqualTo(50D))
+        Assert.That(inv.txtGtotal.Value, Iz.EqualTo(2249D))
+        Dim posted = MyCompany.Database.ExecuteSql("select AccId, Dr, Cr from VoucherPosting where VcId = 1 order by AccId")
+        Assert.That(posted.Rows.Cast(Of DataRow).Select(Function(r) String.Format("{0}:{1}:{2}", r(0), r(1), r(2))),
+                    Iz.EqualTo({"1:0:1000", "3:1:0", "4:0:1200", Customer1 & ":2249:0", vat.PkId & ":0:50"}))
+        Assert.That(MyCompany.Database.VoucherPostingAccBalByAccID(SysOpBalDate, MyCompany.Company.CurrentDate, Customer1), Iz.EqualTo(-2249D))
+        Assert.That(CDec(Scalar("select sum(amount) from VoucherPosting where VcId = 1")), Iz.EqualTo(0D))
+    End Sub
 End Class
