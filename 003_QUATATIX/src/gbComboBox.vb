@@ -37,8 +37,7 @@ Public Class gbComboBox
     Public Const EndOfListText As String = "-End Of List"
 
     ''' <summary>
-    ''' Raised when Enter is pressed while the box shows EndOfListText, or while it is empty with
-    ''' nothing chosen and EndOFListRequired is set.
+    ''' Raised when Enter is pressed on the end-of-list entry (see isEndOfList).
     ''' </summary>
     Public Event EndOfList()
 
@@ -59,14 +58,20 @@ Public Class gbComboBox
     ''' </summary>
     Public Property MyLabel As Label
     Dim lblPrvForeColor As Color
+    ''' <summary>
+    ''' Set once the box has shown EndOfListText, so the entry stays on offer when a binding
+    ''' later empties the box.
+    ''' </summary>
+    Dim isEndOfListOffered As Boolean = False
 
     ''' <summary>
-    ''' True while the box stands on the end-of-list entry.
+    ''' True while the box stands on the end-of-list entry: it shows EndOfListText, or it is empty
+    ''' with nothing chosen while the entry is required or was offered.
     ''' </summary>
     Private ReadOnly Property isEndOfList As Boolean
         Get
             If String.Equals(Trim(Text), EndOfListText, StringComparison.OrdinalIgnoreCase) Then Return True
-            Return EndOFListRequired AndAlso SelectedIndex = -1 AndAlso Text = ""
+            Return (EndOFListRequired OrElse isEndOfListOffered) AndAlso SelectedIndex = -1 AndAlso Text = ""
         End Get
     End Property
 
@@ -91,7 +96,7 @@ Public Class gbComboBox
             lblPrvForeColor = MyLabel.ForeColor
             MyLabel.ForeColor = HighlightLabelForeColor
         End If
-        If EndOFListRequired AndAlso SelectedIndex = -1 AndAlso Text = "" AndAlso DropDownStyle <> ComboBoxStyle.DropDownList Then
+        If (EndOFListRequired OrElse isEndOfListOffered) AndAlso SelectedIndex = -1 AndAlso Text = "" AndAlso DropDownStyle <> ComboBoxStyle.DropDownList Then
             Text = EndOfListText
             SelectAll()
         Else
@@ -103,6 +108,10 @@ Public Class gbComboBox
         If Not IsNothing(MyLabel) Then
             MyLabel.ForeColor = lblPrvForeColor
         End If
+    End Sub
+
+    Private Sub gbComboBox_TextChanged(sender As Object, e As EventArgs) Handles MyBase.TextChanged
+        If Text = EndOfListText Then isEndOfListOffered = True
     End Sub
 
     Private Sub gbComboBox_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown

@@ -55,8 +55,15 @@ Public Class gbDataGridViewCustomComboBoxCell
         End Get
     End Property
 
+    Private Shared ReadOnly isMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+
+    ''' <summary>
+    ''' On .NET the text cell's own set-up adds the control to the grid's editing panel and leaves
+    ''' a control that is not a TextBox alone. Mono's puts its own text box in place of the grid's
+    ''' editing control, so there it is skipped.
+    ''' </summary>
     Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
-        MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+        If Not isMono Then MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
         Dim ctl As gbDataGridViewCustomComboBoxEditingControl = TryCast(DataGridView.EditingControl, gbDataGridViewCustomComboBoxEditingControl)
         If ctl Is Nothing Then Exit Sub
         Dim col As gbDataGridViewCustomComboBoxColumn = TryCast(OwningColumn, gbDataGridViewCustomComboBoxColumn)

@@ -129,9 +129,9 @@ Public Class gbDataGridViewCustomComboBoxEditingControl
 
     Private Sub gbDataGridViewCustomComboBoxEditingControl_TextChanged(sender As Object, e As EventArgs) Handles Me.TextChanged
         valueIsChanged = True
-        ' EditingControlDataGridView must be set before any text change, since it is used here
-        ' without a check. This marks the cell as edited so the grid commits it.
-        EditingControlDataGridView.NotifyCurrentCellDirty(True)
+        ' This marks the cell as edited so the grid commits it. Mono sets the grid only after the
+        ' cell has filled in the control, so text set before that marks nothing.
+        If EditingControlDataGridView IsNot Nothing Then EditingControlDataGridView.NotifyCurrentCellDirty(True)
         ' Raised on every text change, not only on list selection.
         MyBase.OnSelectedValueChanged(e)
     End Sub

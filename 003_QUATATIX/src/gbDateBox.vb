@@ -185,7 +185,7 @@ Public Class gbDateBox
     End Sub
 
     Private Function DateToMaskedText(ByRef D As Date) As String
-        Dim format As String = Application.CurrentCulture.DateTimeFormat.ShortDatePattern
+        Dim format As String = DateFormat
         Return D.ToString(format)
     End Function
 

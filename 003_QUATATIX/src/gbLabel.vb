@@ -40,7 +40,7 @@ Public Class gbLabel
 
         End Set
     End Property
-    Dim _Text As String
+    Dim _Text As String = ""
     ''' <summary>
     ''' Text is kept in a private field and drawn at once on every set, without waiting for a
     ''' paint.
@@ -100,5 +100,7 @@ Public Class gbLabel
         If BorderRight Then g.DrawLine(MyBorder, Width - BorderWidth, 0, Width - BorderWidth, Height)
         If BorderLeft Then g.DrawLine(MyBorder, 0, 0, 0, Height)
         If BorderBottom Then g.DrawLine(MyBorder, 0, Height - BorderWidth, Width - BorderWidth, Height - BorderWidth)
+        MyBorder.Dispose()
+        g.Dispose()
     End Sub
 End Class

@@ -36,6 +36,7 @@ Public Class gbNumBox
             Return _value
         End Get
         Set(value As Decimal)
+            Dim isChanged As Boolean = (value <> _value)
             _value = value
             ' Formatting uses DecimalPlaces. FormatCurrency takes its symbol and grouping from
             ' the current culture.
@@ -44,7 +45,7 @@ Public Class gbNumBox
             Else
                 MyBase.Text = FormatCurrency(value, DecimalPlaces)
             End If
-            If value <> _value Then
+            If isChanged Then
                 RaiseEvent ValueChanging(New ValueChangeEventArguent(value, False))
             End If
 
@@ -62,7 +63,7 @@ Public Class gbNumBox
     End Sub
 
     ''' <summary>
-    ''' Only numpad minus is checked against AllowNegetive. Letters and other keys are not
+    ''' Both minus keys are checked against AllowNegetive. Letters and other keys are not
     ''' blocked here; Validating turns non-numeric text into 0.
     ''' </summary>
     Private Sub gbNumBox_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
@@ -73,7 +74,7 @@ Public Class gbNumBox
                 Exit Sub
             Case Keys.NumPad0 To (Keys.NumPad9)
                 Exit Sub
-            Case Keys.Subtract
+            Case Keys.Subtract, Keys.OemMinus
                 If AllowNegetive = False Then
                     e.Handled = True
                     e.SuppressKeyPress = True

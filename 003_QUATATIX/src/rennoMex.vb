@@ -176,7 +176,8 @@ Public Class rennoMex
         lbl.Padding = New Padding(3, 3, 3, 0)
         StyleLabel(lbl)
         ' Added to the panel before any text is set, because gbLabel draws as soon as its
-        ' text changes.
+        ' text changes. A row's header is added before its cells, so it stays above cells
+        ' scrolled under it.
         pnlSummary.Controls.Add(lbl)
         If col >= 0 Then AddHandler lbl.MouseClick, AddressOf SummaryCell_MouseClick
         Return lbl
@@ -218,12 +219,12 @@ Public Class rennoMex
         ' Left edge of every visible column, in display order.
         Dim left As New Dictionary(Of Integer, Integer)
         Dim x As Integer = headerWidth - dgvRecords.HorizontalScrollingOffset
-        Dim col As DataGridViewColumn = dgvRecords.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
-        While col IsNot Nothing
-            left(col.Index) = x
-            x += col.Width
-            col = dgvRecords.Columns.GetNextColumn(col, DataGridViewElementStates.Visible, DataGridViewElementStates.None)
-        End While
+        For Each col As DataGridViewColumn In dgvRecords.Columns.Cast(Of DataGridViewColumn)().OrderBy(Function(c) c.DisplayIndex)
+            If col.Visible Then
+                left(col.Index) = x
+                x += col.Width
+            End If
+        Next
 
         For r As Integer = 0 To SummaryRows.Count - 1
             RowHeaders(r).SetBounds(0, r * h, headerWidth, h)
@@ -238,8 +239,6 @@ Public Class rennoMex
                     cell.Visible = False
                 End If
             Next
-            ' The header stays above cells scrolled under it.
-            RowHeaders(r).BringToFront()
         Next
     End Sub
 
@@ -253,10 +252,14 @@ Public Class rennoMex
         RaiseEvent SummaryCellClick(Me, args)
     End Sub
 
+    ''' <summary>
+    ''' Paint is among the triggers because Mono raises no ColumnStateChanged when a column is
+    ''' shown or hidden; placing unchanged cells again changes nothing.
+    ''' </summary>
     Private Sub dgvRecords_LayoutChanged(sender As Object, e As EventArgs) Handles dgvRecords.ColumnWidthChanged,
             dgvRecords.ColumnDisplayIndexChanged, dgvRecords.ColumnAdded, dgvRecords.ColumnRemoved,
             dgvRecords.ColumnStateChanged, dgvRecords.RowHeadersWidthChanged, dgvRecords.Scroll,
-            dgvRecords.Resize
+            dgvRecords.Resize, dgvRecords.Paint
         LayoutSummary()
     End Sub
 
