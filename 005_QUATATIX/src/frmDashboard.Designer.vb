@@ -213,6 +213,8 @@ Partial Class frmDashboard
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(984, 611)
+        Me.AutoScroll = True
+        Me.AutoScrollMinSize = New System.Drawing.Size(984, 611)
         Me.ControlBox = False
         Me.Controls.Add(Me.Shortcuts1)
         Me.Controls.Add(Me.pnlRight)

@@ -7,14 +7,19 @@ Imports System.Windows.Forms
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class StartTests
 
-    <Test>
-    Public Sub FirstRunMakesCompanyYearAndOpensDashboard()
-        Dim folder = Ui.NewFolder()
+    Private Folder As String
+    Private Main As frmMain
+
+    ''' <summary>
+    ''' A first run in an empty folder as a user answers it: a new company, its region, its first
+    ''' year; then the main window.
+    ''' </summary>
+    <SetUp>
+    Public Sub FirstRun()
+        Folder = Ui.NewFolder()
         Ui.AnswerMessages()
         Ui.WhenShown(Of frmRestore)(Sub(f) Ui.Click(f.lblNew))
-        Assert.That(OpenCompany(folder), Iz.True)
-        Assert.That(MyCompany.User.id, Iz.EqualTo(1))
-
+        Assert.That(OpenCompany(Folder), Iz.True)
         Ui.WhenShown(Of frmCompany)(
             Sub(f)
                 f.txtTitle.Text = "Stitch Well"
@@ -26,16 +31,52 @@ Public Class StartTests
                 f.txtBookName.Text = "First year"
                 Ui.Click(f.cmdSave)
             End Sub)
-        Dim main As New frmMain
-        main.Show()
+        Main = QUATATIX.My.MyProject.Forms.frmMain
+        Main.Show()
+    End Sub
 
+    <TearDown>
+    Public Sub LeaveMain()
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot Main).ToList()
+            f.Dispose()
+        Next
+        Main.Hide()
+        Main.Dispose()
+        MyCompany.Database.DisconnectDatabase()
+        Directory.Delete(Folder, True)
+    End Sub
+
+    <Test>
+    Public Sub FirstRunSavesCompanyAndYearAndOpensDashboard()
+        Assert.That(MyCompany.User.id, Iz.EqualTo(1))
         Assert.That(MyCompany.Company.Title, Iz.EqualTo("Stitch Well"))
         Assert.That(MyCompany.Company.DateFormat, Iz.EqualTo("dd/MM/yyyy"))
         Assert.That(MyCompany.Company.ActiveFyID, Iz.EqualTo(1))
         Assert.That(MyCompany.ActiveFY.BookName, Iz.EqualTo("First year"))
-        Assert.That(main.ActiveMdiChild.Name, Iz.EqualTo("frmDashboard"))
-        main.Hide()
-        MyCompany.Database.DisconnectDatabase()
-        Directory.Delete(folder, True)
+        Assert.That(Main.ActiveMdiChild.Name, Iz.EqualTo("frmDashboard"))
+    End Sub
+
+    <Test>
+    Public Sub BookmarkIsKeptOpensItsFormAndIsDeleted()
+        Dim dash = DirectCast(Application.OpenForms("frmDashboard"), frmDashboard)
+        Dim list = dash.Shortcuts1.lvShortCuts
+        list.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = "master_customers").Selected = True
+        Ui.Raise(list, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Ui.Raise(dash.AddBookmark1.lnkAdd, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(dash.AddBookmark1.lnkAdd.Links(0)))
+
+        Dim reloaded As New BookmarkBL With {.FilePath = MyBookmarks.FilePath}
+        reloaded.Load()
+        Assert.That(reloaded.Select(Function(b) b.Title), Iz.EqualTo({"Customers"}))
+
+        dash.Bookmarks1.lstBookmarks.SelectedIndex = 0
+        Ui.Raise(dash.Bookmarks1.lstBookmarks, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+        Assert.That(Application.OpenForms.OfType(Of frmViewCustomer).Count, Iz.EqualTo(1))
+
+        Ui.SayYes = True
+        Application.DoEvents()
+        Ui.Raise(dash.Bookmarks1.DeleteBookmarkToolStripMenuItem, "OnClick", EventArgs.Empty)
+        reloaded = New BookmarkBL With {.FilePath = MyBookmarks.FilePath}
+        reloaded.Load()
+        Assert.That(reloaded.Count, Iz.EqualTo(0))
     End Sub
 End Class

@@ -32,10 +32,15 @@ Public Module Ui
     ''' Answers every message box of the program with its default button and keeps its text.
     ''' </summary>
     Public Messages As New List(Of String)
+    ''' <summary>
+    ''' When set, a question (Yes and No) is answered Yes instead of its default No.
+    ''' </summary>
+    Public SayYes As Boolean
     Private WithEvents MsgTimer As Timer
 
     Public Sub AnswerMessages()
         Messages.Clear()
+        SayYes = False
         If MsgTimer Is Nothing Then MsgTimer = New Timer With {.Interval = 50}
         MsgTimer.Start()
     End Sub
@@ -43,8 +48,15 @@ Public Module Ui
     Private Sub MsgTimer_Tick(sender As Object, e As EventArgs) Handles MsgTimer.Tick
         For Each f As Form In Application.OpenForms
             If TypeOf f Is frmMsgBox AndAlso f.Visible Then
-                Messages.Add(DirectCast(f, frmMsgBox).lblMessage.Text)
-                If f.AcceptButton IsNot Nothing Then f.AcceptButton.PerformClick() Else f.Close()
+                Dim m = DirectCast(f, frmMsgBox)
+                Messages.Add(m.lblMessage.Text)
+                If SayYes AndAlso m.cmdYes.Visible Then
+                    m.cmdYes.PerformClick()
+                ElseIf f.AcceptButton IsNot Nothing Then
+                    f.AcceptButton.PerformClick()
+                Else
+                    f.Close()
+                End If
                 Exit For
             End If
         Next
@@ -59,6 +71,15 @@ Public Module Ui
         Else
             GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Raises one of a control's events through its protected On... method, e.g. a double click:
+    ''' Raise(list, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)).
+    ''' </summary>
+    Public Sub Raise(ByVal c As Object, ByVal onMethod As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(onMethod, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public,
+                              Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
     End Sub
 
     ''' <summary>
