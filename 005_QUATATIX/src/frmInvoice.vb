@@ -260,6 +260,9 @@ Partial Public Class frmInvoice
       If Not IsDBNull(r.Item("mobile")) Then
         txtMobile.Text = r.Item("mobile")
       End If
+      ' Their bindings write on leaving the box, so the filled-in values are written at once.
+      txtAddress.DataBindings(0).WriteValue()
+      txtMobile.DataBindings(0).WriteValue()
       ' Because of operator precedence, the config setting gates only Customers accounts. Debtors,
       ' Cashers and Banks always show the popup.
       If (MyConfig.CustInfoPopup = gbLocalConfiguration.YesNoEnum.Yes AndAlso r.Item("acctype") = AccTypesEnum.Customer) Or r.Item("acctype") = AccTypesEnum.Debtors Or r.Item("acctype") = AccTypesEnum.CashinHand Or r.Item("acctype") = AccTypesEnum.BankAccounts Then

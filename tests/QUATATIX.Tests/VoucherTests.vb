@@ -84,36 +84,27 @@ Public Class VoucherTests
             Sub(f)
                 Pick(f.txtItem, itemId)
                 Enter(f.txtQnt, qty.ToString)
-                Console.WriteLine("DBG qnt box=" & f.txtQnt.Value & " itm=" & f.itm.OQnt & " price=" & f.itm.price & " bind=" & f.txtQnt.DataBindings.Count)
                 Ui.Click(f.GbButton1)
             End Sub)
         Ui.Click(inv.GbButton1)
     End Sub
 
+    ''' <summary>
+    ''' Types into a box and leaves it.
+    ''' </summary>
     Private Sub Enter(box As Control, text As String)
         box.Text = text
-        For Each m In {"OnValidating", "OnValidated"}
-            Dim a As EventArgs = If(m = "OnValidating", New System.ComponentModel.CancelEventArgs, EventArgs.Empty)
-            GetType(Control).GetMethod(m, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(box, {a})
-        Next
+        Ui.Raise(box, "OnValidating", New System.ComponentModel.CancelEventArgs)
+        Ui.Raise(box, "OnValidated", EventArgs.Empty)
     End Sub
 
     Private Sub ClickLink(l As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
+        Ui.Raise(l, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(l.Links(0)))
     End Sub
 
     Private Function Ctl(f As Form, name As String) As Object
         Return f.Controls.Find(name, True)(0)
     End Function
-
-    Private Sub Dump(sql As String)
-        Dim t As DataTable = MyCompany.Database.ExecuteSql(sql)
-        Console.WriteLine("DBG " & sql)
-        Console.WriteLine("DBG " & String.Join("|", t.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)))
-        For Each r As DataRow In t.Rows
-            Console.WriteLine("DBG " & String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v))))
-        Next
-    End Sub
 
     Private Function NewInvoice(customer As Integer) As frmInvoice
         Dim inv As New frmInvoice
@@ -134,6 +125,10 @@ Public Class VoucherTests
         Return MyCompany.Database.ExecuteSql(sql).Rows(0)(0)
     End Function
 
+    ''' <summary>
+    ''' An invoice for a customer with a goods line and a service line with a measurement and an
+    ''' attachment is saved, opened again, edited and previewed.
+    ''' </summary>
     <Test>
     Public Sub InvoiceIsSavedReopenedAndPrinted()
         Dim pic = Path.Combine(Folder, "cloth.png")
@@ -155,18 +150,16 @@ Public Class VoucherTests
                     End Sub)
                 f.tbDetails.SelectedTab = f.TabPage2
                 Ui.Click(f.cmdAddAttach)
-                Console.WriteLine("DBG attach=" & f.itm.attachments.Count & " msgs=" & String.Join(";", Ui.Messages))
                 Ui.Click(f.GbButton1)
             End Sub)
         Ui.Click(inv.GbButton1)
         Ui.Click(inv.cmdSave)
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
         inv.Dispose()
-        Dump("select * from Voucher")
-        Dump("select * from VoucherItem")
-        Dump("select * from VoucherPosting where VcId > 0")
-        Dump("select * from VoucherItemMsr")
-        Dump("select * from VoucherItemAttachment")
+        Dim vc = MyCompany.Database.ExecuteSql("select gtotal, Address, contact from Voucher").Rows(0)
+        Assert.That(vc.ItemArray.Select(Function(v) CStr(v)), Iz.EqualTo({"2200", "Main Road", "9000000001"}))
+        Assert.That(Scalar("select answervalue from VoucherItemMsr where quesid = 1"), Iz.EqualTo("40"))
+        Assert.That(Scalar("select remark from VoucherItemAttachment"), Iz.EqualTo("Cloth"))
 
         inv = OpenInvoice(1)
         Assert.That(inv.dgItems.Grid.Rows.Count, Iz.EqualTo(2))
@@ -177,10 +170,9 @@ Public Class VoucherTests
                 Ui.Click(f.GbButton1)
             End Sub)
         inv.dgItems.Grid.CurrentCell = inv.dgItems.Grid.Rows(0).Cells(inv.dgItems.Grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(inv.dgItems, {New KeyEventArgs(Keys.Enter)})
+        Ui.Raise(inv.dgItems, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Ui.Click(inv.cmdSave)
-        Dump("select * from Voucher")
-        Dump("select * from VoucherPosting where VcId > 0")
+        Assert.That(CDec(Scalar("select Dr from VoucherPosting where VcId = 1 and AccId = " & Customer1)), Iz.EqualTo(2700D))
         Ui.Click(inv.cmdPrint)
         Dim preview = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text.Contains("Invoice") AndAlso Not TypeOf f Is frmInvoice)
         Assert.That(preview, Iz.Not.Null)
@@ -226,8 +218,6 @@ Public Class VoucherTests
             Ui.Click(Ctl(v, "cmdPrint"))
             Assert.That(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text.Contains(titles(n)) AndAlso f.GetType.Namespace <> "QUATATIX"), Iz.True, titles(n))
         Next
-        Dump("select * from Voucher")
-        Dump("select * from VoucherPosting where VcId > 0")
         Assert.That(Ui.Messages, Iz.EqualTo(Enumerable.Repeat("Debits must equal credits!", 3)))
     End Sub
     ''' <summary>
@@ -254,9 +244,6 @@ Public Class VoucherTests
         Ui.Click(pr.cmdGenReport)
         Ui.Click(pr.cmdSave)
         pr.Dispose()
-        Dump("select * from Voucher")
-        Dump("select * from VoucherPosting where VcId > 0")
-        Dump("select * from VoucherItemProcess")
         pr = New frmPayroll
         Dim l = New gbLinker(Main).AddChild(pr)
         l.ContentID = 2
@@ -360,7 +347,7 @@ Public Class VoucherTests
         Assert.That(query, Does.Contain("text=Hi Asha, Inv. INV00001 is genrated. Of Amount Rs 1000"))
     End Sub
     Private Sub Mouse(c As Control, what As String, x As Integer, y As Integer)
-        GetType(Control).GetMethod(what, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+        Ui.Raise(c, what, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
 
     ''' <summary>
