@@ -106,9 +106,18 @@ Public Class VoucherTests
         Return f.Controls.Find(name, True)(0)
     End Function
 
+    ''' <summary>
+    ''' Opens a new voucher from its dashboard shortcut (a double click on it) and returns the form.
+    ''' </summary>
+    Private Function FromShortcut(Of T As Form)(tag As String) As T
+        Dim list = Global.QUATATIX.My.MyProject.Forms.frmDashboard.Shortcuts1.lvShortCuts
+        list.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = tag).Selected = True
+        Ui.Raise(list, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+        Return Application.OpenForms.OfType(Of T).Last()
+    End Function
+
     Private Function NewInvoice(customer As Integer) As frmInvoice
-        Dim inv As New frmInvoice
-        inv.Add(New gbLinker(Main).AddChild(inv))
+        Dim inv = FromShortcut(Of frmInvoice)("new_inv")
         Pick(inv.txtCustomer, customer)
         Return inv
     End Function
@@ -198,18 +207,17 @@ Public Class VoucherTests
     ''' </summary>
     <Test>
     Public Sub ReceiptPaymentJournalBalanceReopenAndPrint()
-        Dim forms As Form() = {New frmReceipt, New frmPayment, New frmJournal}
+        Dim tags = {"new_rec", "new_pay", "new_jour"}
         Dim titles = {"Receipt", "Payment", "Journal"}
         Dim sides = {AmountEnum.Dr, AmountEnum.Cr, AmountEnum.Dr}
         For n = 0 To 2
-            Dim v As Object = forms(n)
-            v.Add(New gbLinker(Main).AddChild(forms(n)))
+            Dim v As Object = FromShortcut(Of Form)(tags(n))
             AddPosting(Ctl(v, "GbButton1"), AccountsEnum.Cash, sides(n), 500)
             Ui.Click(Ctl(v, "cmdSave"))
             AddPosting(Ctl(v, "GbButton1"), Customer1, 3 - sides(n), 500)
             Ui.Click(Ctl(v, "cmdSave"))
-            forms(n).Dispose()
-            v = Activator.CreateInstance(forms(n).GetType)
+            v.Dispose()
+            v = Activator.CreateInstance(v.GetType)
             Dim l = New gbLinker(Main).AddChild(v)
             l.ContentID = n + 1
             v.Edit(l)
@@ -237,8 +245,7 @@ Public Class VoucherTests
         MyCompany.Database.VoucherItemProcessUpdateAllotment(job, CInt(worker.PkId), 400, 200, today, today)
         MyCompany.Database.VoucherItemProcessUpdateFinish(job, 200, 400, today, 1)
 
-        Dim pr As New frmPayroll
-        pr.Add(New gbLinker(Main).AddChild(pr))
+        Dim pr = FromShortcut(Of frmPayroll)("new_payroll")
         pr.txtWorker.SelectedValue = CInt(worker.PkId)
         pr.txtWagesAcc.SelectedValue = CInt(AccountsEnum.WagesPaid)
         Ui.Click(pr.cmdGenReport)
@@ -279,12 +286,10 @@ Public Class VoucherTests
     ''' </summary>
     <Test>
     Public Sub VouchersRefuseMissingCustomerAndPostings()
-        Dim inv As New frmInvoice
-        inv.Add(New gbLinker(Main).AddChild(inv))
+        Dim inv = FromShortcut(Of frmInvoice)("new_inv")
         Ui.Click(inv.cmdSave)
         Ui.Click(inv.GbButton1)
-        Dim rec As New frmReceipt
-        rec.Add(New gbLinker(Main).AddChild(rec))
+        Dim rec = FromShortcut(Of frmReceipt)("new_rec")
         Ui.Click(rec.cmdSave)
         Assert.That(Ui.Messages, Iz.EqualTo({"Select customer!", "Select customer!", "No posting to voucher!"}))
         Assert.That(MyCompany.Database.VoucherCount(), Iz.EqualTo(0))
