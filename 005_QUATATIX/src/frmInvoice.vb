@@ -494,6 +494,8 @@ Partial Public Class frmInvoice
           .AccId = VC.B_AccID
           .dr = txtReceiptAmount.Value
           .RefAccID = VC.A_AccID
+          ' Marked as the parent of the pair, as Edit's load looks it up.
+          .isChild = YesNoEnum.No
           .SendToDB(MyCompany.Database)
         End With
         With VC.B_Posting.RelativePosting

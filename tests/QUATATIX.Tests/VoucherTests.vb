@@ -136,7 +136,7 @@ Public Class VoucherTests
 
     ''' <summary>
     ''' An invoice for a customer with a goods line and a service line with a measurement and an
-    ''' attachment is saved, opened again, edited and previewed.
+    ''' attachment, and an advance received, is saved, opened again, edited and previewed.
     ''' </summary>
     <Test>
     Public Sub InvoiceIsSavedReopenedAndPrinted()
@@ -162,6 +162,7 @@ Public Class VoucherTests
                 Ui.Click(f.GbButton1)
             End Sub)
         Ui.Click(inv.GbButton1)
+        Enter(inv.txtReceiptAmount, "400")
         Ui.Click(inv.cmdSave)
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
         inv.Dispose()
@@ -173,6 +174,7 @@ Public Class VoucherTests
         inv = OpenInvoice(1)
         Assert.That(inv.dgItems.Grid.Rows.Count, Iz.EqualTo(2))
         Assert.That(inv.txtGtotal.Value, Iz.EqualTo(2200D))
+        Assert.That(inv.txtReceiptAmount.Value, Iz.EqualTo(400D))
         Ui.WhenShown(Of frmItemSelect)(
             Sub(f)
                 Enter(f.txtQnt, "3")
@@ -181,7 +183,10 @@ Public Class VoucherTests
         inv.dgItems.Grid.CurrentCell = inv.dgItems.Grid.Rows(0).Cells(inv.dgItems.Grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
         Ui.Raise(inv.dgItems, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Ui.Click(inv.cmdSave)
-        Assert.That(CDec(Scalar("select Dr from VoucherPosting where VcId = 1 and AccId = " & Customer1)), Iz.EqualTo(2700D))
+        ' The customer owes the total less the advance taken into cash.
+        Dim today = MyCompany.Company.CurrentDate
+        Assert.That(MyCompany.Database.VoucherPostingAccBalByAccID(SysOpBalDate, today, Customer1), Iz.EqualTo(-2300D))
+        Assert.That(MyCompany.Database.VoucherPostingAccBalByAccID(SysOpBalDate, today, AccountsEnum.Cash), Iz.EqualTo(-400D))
         Ui.Click(inv.cmdPrint)
         Dim preview = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text.Contains("Invoice") AndAlso Not TypeOf f Is frmInvoice)
         Assert.That(preview, Iz.Not.Null)
