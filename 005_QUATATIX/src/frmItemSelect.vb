@@ -113,6 +113,8 @@ order by item.title
         ' because the bindings and itm.attachments depend on them.
         BindItem()
 
+        ' Cancel restores the line from the copy taken here.
+        itm.BeginEdit()
         ShowDialog()
 
         If isDataUpdated = gbData.Common.Common.MasterStatus.ClosedByUser Then
@@ -136,9 +138,10 @@ order by item.title
     Private Sub frmItemSelect_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         ' The status starts as ClosedByUser, so closing with Cancel, Escape or the window's close
-        ' box discards the pending bound edits. Ok and EndOfList set another status first, so
-        ' their edits are kept.
-        If isDataUpdated = gbData.Common.Common.MasterStatus.ClosedByUser Then BS.CancelEdit()
+        ' box discards the edits. Ok and EndOfList set another status first, so their edits are
+        ' kept. The line itself is reset: Mono's BindingSource.CancelEdit writes the boxes back
+        ' into it instead.
+        If isDataUpdated = gbData.Common.Common.MasterStatus.ClosedByUser Then itm.CancelEdit() Else itm.EndEdit()
     End Sub
 
     Private Sub GbButton1_Click(sender As Object, e As EventArgs) Handles GbButton1.Click
@@ -212,7 +215,8 @@ order by item.title
 
     Private Sub GbButton2_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
         isDataUpdated = gbData.Common.Common.MasterStatus.ClosedByUser
-
+        ' Nothing typed is written to the line any more (Mono validates the boxes on closing).
+        BS.SuspendBinding()
         Me.Close()
     End Sub
 

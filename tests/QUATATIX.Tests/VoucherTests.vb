@@ -190,6 +190,18 @@ Public Class VoucherTests
         Ui.Click(inv.cmdPrint)
         Dim preview = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text.Contains("Invoice") AndAlso Not TypeOf f Is frmInvoice)
         Assert.That(preview, Iz.Not.Null)
+        ' The customer's next suit starts from the measurement taken before.
+        Dim previous As String = Nothing, answer As Object = Nothing
+        Ui.WhenShown(Of frmItemSelect)(
+            Sub(f)
+                Pick(f.txtItem, Alteration)
+                previous = f.lblRemark.Text
+                answer = f.dgRecords.Rows(0).Cells("answervalue").Value
+                Ui.Click(f.cmdCancel)
+            End Sub)
+        Ui.Click(NewInvoice(Customer1).GbButton1)
+        Assert.That(previous, Does.StartWith("Previous Visit was on"))
+        Assert.That(answer, Iz.EqualTo("40"))
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
     End Sub
     ''' <summary>
