@@ -125,7 +125,7 @@ Public Class JobAllotmentBL
         For Each jobj As JobAllotment In Items
             ' A status of Nothing does not equal 1, so unmarked jobs are skipped.
             If jobj.status = 1 Then
-                DB.VoucherItemProcessUpdateFinish(jobj.ProcessID, jobj.wages, jobj.rate, jobj.CompletedDate, LocID)
+                DB.VoucherItemProcessUpdateFinish(jobj.ProcessID, jobj.rate, jobj.wages, jobj.CompletedDate, LocID)
                 ' Runs after the finish update so the check sees this process as done.
                 DB.InvProcessColAllProcessCompletedByInvLineIdAutoDone(jobj.JobID)
 

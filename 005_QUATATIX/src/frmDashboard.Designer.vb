@@ -42,6 +42,7 @@ Partial Class frmDashboard
         Me.cmnuReports = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuSalesRegister = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuReceivables = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuQuickFind = New System.Windows.Forms.ToolStripMenuItem()
         Me.pnlLeft.SuspendLayout()
         Me.pnlRight.SuspendLayout()
         Me.pnlHighlights.SuspendLayout()
@@ -189,9 +190,9 @@ Partial Class frmDashboard
         '
         'cmnuReports
         '
-        Me.cmnuReports.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSalesRegister, Me.mnuReceivables})
+        Me.cmnuReports.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSalesRegister, Me.mnuReceivables, Me.mnuQuickFind})
         Me.cmnuReports.Name = "cmnuReports"
-        Me.cmnuReports.Size = New System.Drawing.Size(181, 48)
+        Me.cmnuReports.Size = New System.Drawing.Size(181, 70)
         '
         'mnuSalesRegister
         '
@@ -206,6 +207,13 @@ Partial Class frmDashboard
         Me.mnuReceivables.Size = New System.Drawing.Size(180, 22)
         Me.mnuReceivables.Tag = "view_receivables"
         Me.mnuReceivables.Text = "Receivables"
+        '
+        'mnuQuickFind
+        '
+        Me.mnuQuickFind.Name = "mnuQuickFind"
+        Me.mnuQuickFind.Size = New System.Drawing.Size(180, 22)
+        Me.mnuQuickFind.Tag = "view_quickfind"
+        Me.mnuQuickFind.Text = "Quick Find"
         '
         'frmDashboard
         '
@@ -250,4 +258,5 @@ Partial Class frmDashboard
     Friend WithEvents cmnuReports As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents mnuSalesRegister As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuReceivables As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuQuickFind As System.Windows.Forms.ToolStripMenuItem
 End Class

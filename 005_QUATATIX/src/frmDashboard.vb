@@ -125,7 +125,7 @@ Public Class frmDashboard
 #Region "Shortcuts"
     ''' <summary>
     ''' The form, entry point and arguments a shortcut tag opens, as a bookmark; Nothing for the
-    ''' tags that open a menu. The tags of the menu items (master_units … view_receivables) are
+    ''' tags that open a menu. The tags of the menu items (master_units … view_quickfind) are
     ''' the designer Tags of cmnuMasters and cmnuReports.
     ''' </summary>
     Private Function ShortcutEntry(ByVal Tag As String, ByVal Title As String) As Bookmark
@@ -148,6 +148,7 @@ Public Class frmDashboard
                 b.Form = "frmViewFy" : b.Method = "SelectFy" : b.FormType = FormTypeEnum.Dialog
                 b.AfterCallClass = "frmMain" : b.AfterCallMethod = "ReadCompanyMeta"
             Case "view_jobreg" : b.Form = "frmJobReg" : b.Method = "ShowReport"
+            Case "view_quickfind" : b.Form = "frmJobReg" : b.Method = "ShowQuickFind"
             Case "view_vcreg" : b.Form = "frmVoucherRegister" : b.Method = "ShowReport"
             Case "view_accbook" : b.Form = "frmAccountBook" : b.Method = "ShowReport"
             Case "view_salesreg" : b.Form = "frmSalesRegister" : b.Method = "ShowReport"
@@ -187,7 +188,7 @@ Public Class frmDashboard
         End Select
     End Sub
 
-    Private Sub SubMenu_Click(sender As Object, e As EventArgs) Handles mnuUnits.Click, mnuLocations.Click, mnuProcesses.Click, mnuMsrForms.Click, mnuFinancialYears.Click, mnuSalesRegister.Click, mnuReceivables.Click
+    Private Sub SubMenu_Click(sender As Object, e As EventArgs) Handles mnuUnits.Click, mnuLocations.Click, mnuProcesses.Click, mnuMsrForms.Click, mnuFinancialYears.Click, mnuSalesRegister.Click, mnuReceivables.Click, mnuQuickFind.Click
         Dim mnu As ToolStripItem = CType(sender, ToolStripItem)
         Dim b As Bookmark = ShortcutEntry(CStr(mnu.Tag), mnu.Text)
         SetBookmarkInfo(b)

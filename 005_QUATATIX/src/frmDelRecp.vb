@@ -216,6 +216,9 @@ Public Class frmDelRecp
 
                 Else
                     MyCompany.Database.VoucherItemMarkAsDelivered(item.DataBoundItem("VoucherLineID"), MyCompany.Company.CurrentDate)
+                    ' The row shows what was stored, as a new look-up would read it.
+                    item.DataBoundItem("isDelivered") = 2
+                    item.DataBoundItem("DeliveredDate") = gbData.gbDatabase.SqliteDateFormat(MyCompany.Company.CurrentDate)
                 End If
             Else
                 Dim xmsg As New XElement("c")
@@ -260,6 +263,9 @@ Public Class frmDelRecp
         Recp.FyID = MyCompany.Company.ActiveFyID
         Recp.VCNumber = MyCompany.MasterSetup.GetUid(Common.MasterUIDEnum.Voucher, MyCompany.Database)
         Recp.remark = txtRemark.Text
+        ' The customer is the other party, as frmReceipt keeps it, so the receipt and the registers
+        ' name them.
+        Recp.A_AccID = lblCustomer.Tag
 
         ' The customer account is credited and the receipt account is debited by the same amount.
         ' Each posting names the other account as RefAccID.
@@ -290,6 +296,8 @@ Public Class frmDelRecp
         ' The voucher is saved first so that Recp.PkID exists. Both postings take it as VcId
         ' before they are saved.
         Recp.SendToDB(MyCompany.Database)
+        ' The number is used up, as frmReceipt does on its saves.
+        MyCompany.MasterSetup.Item(Common.MasterUIDEnum.Voucher).UpdatePrvKey(MyCompany.Database)
 
         p2.VcId = Recp.PkID
         p2.SendToDB(MyCompany.Database)

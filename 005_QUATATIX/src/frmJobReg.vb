@@ -220,7 +220,7 @@ Public Class frmJobReg
                 End If
             Case LookUpDateType.AllotmentDate
                 If Rpt.ProcessStatus = ProcessStatusEnum.Finished Then
-                    Return " VoucherItemProcess.WorkerDelDate  between @date1 and @date2 "
+                    Return " VoucherItemProcess.AssignDate  between @date1 and @date2 "
                 Else
                     Return " RunningProcess.AssignDate  between @date1 and @date2 "
                 End If
@@ -864,6 +864,7 @@ Public Class frmJobReg
         Dim r As DataRowView = CType(dgRecords.Grid.CurrentRow.DataBoundItem, DataRowView)
         Dim lid As Integer = r.Item("pkid")
         MyCompany.Database.VoucherItemMarkAsDelivered(lid, MyCompany.Company.CurrentDate)
+        ExecuteReport()
 
     End Sub
 
@@ -873,6 +874,7 @@ Public Class frmJobReg
         Dim r As DataRowView = CType(dgRecords.Grid.CurrentRow.DataBoundItem, DataRowView)
         Dim lid As Integer = r.Item("pkid")
         MyCompany.Database.VoucherItemMarkAsTrialDone(lid)
+        ExecuteReport()
 
     End Sub
 

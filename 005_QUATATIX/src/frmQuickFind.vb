@@ -158,10 +158,11 @@ Public Class frmQuickFind
         txtInvoice.Text = manager.AutoInvoiceNumber(txtInvoice.Text)
     End Sub
 
-    Private Sub GbTextBox1_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtBarcode.TextChanged
-        ' Fires on every change to the barcode text. cmdOk's DialogResult is OK, so the click also
-        ' closes the dialog.
-        cmdOk.PerformClick()
+    Private Sub txtBarcode_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtBarcode.KeyDown
+        ' A scanner types the number and ends it with Enter, which finds it; the first character
+        ' alone would be searched if every change found. cmdOk's DialogResult is OK, so the click
+        ' also closes the dialog.
+        If e.KeyCode = Keys.Enter Then cmdOk.PerformClick()
     End Sub
 
     Private Sub pnlInvoice_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles pnlInvoice.Paint

@@ -79,12 +79,12 @@ Public Class frmWorkAllocation
             txtInvDate.Text = manager.SystemDateFormat(.Item("VcDate"))
             txtDelDate.Text = manager.SystemDateFormat(.Item("DeliveryDate"))
 
-            txtTrialDate.Value = If(IsDBNull(.Item("TrialDate")), Nothing, .Item("TrialDate"))
+            txtTrialDate.Value = If(IsDBNull(.Item("TrialDate")), Nothing, CType(CDate(.Item("TrialDate")), Date?))
             txtTrialDone.SelectedValue = CType(CInt(.Item("TrialDone")), YesNoEnum)
             '----------------Delivery Related Information-------------------'
             txtDelivered.SelectedValue = CType(CInt(.Item("isDelivered")), DeliveryStatusEnum)
 
-            txtDeliveredDate.Value = If(IsDBNull(.Item("DeliveredDate")), Nothing, .Item("DeliveredDate"))
+            txtDeliveredDate.Value = If(IsDBNull(.Item("DeliveredDate")), Nothing, CType(CDate(.Item("DeliveredDate")), Date?))
             txtFinalLocation.SelectedValue = If(IsDBNull(.Item("MsrBookID")), 0, .Item("MsrBookID"))
             '--------------------------------------------------------------'
             Dim JobCardStatus As JobCardStatusEnum = CType(CInt(.Item("isCompleted")), JobCardStatusEnum)
@@ -246,9 +246,9 @@ Public Class frmWorkAllocation
         txtWorkerCategory.SelectedValue = CType(CInt(DataRowView.Item("WrkCat")), WorkerLookupEnum)
         txtLocation.SelectedValue = If(IsDBNull(DataRowView.Item("LocId")), Nothing, DataRowView.Item("LocId"))
 
-        txtWorkerDelDate.Value = If(IsDBNull(DataRowView.Item("WorkerDelDate")), Nothing, DataRowView.Item("WorkerDelDate"))
-        txtAssignDate.Value = If(IsDBNull(DataRowView.Item("AssignDate")), Nothing, DataRowView.Item("AssignDate"))
-        txtCompletedDate.Value = If(IsDBNull(DataRowView.Item("CompletedDate")), Nothing, DataRowView.Item("CompletedDate"))
+        txtWorkerDelDate.Value = If(IsDBNull(DataRowView.Item("WorkerDelDate")), Nothing, CType(CDate(DataRowView.Item("WorkerDelDate")), Date?))
+        txtAssignDate.Value = If(IsDBNull(DataRowView.Item("AssignDate")), Nothing, CType(CDate(DataRowView.Item("AssignDate")), Date?))
+        txtCompletedDate.Value = If(IsDBNull(DataRowView.Item("CompletedDate")), Nothing, CType(CDate(DataRowView.Item("CompletedDate")), Date?))
 
         txtProcessRemark.Text = DataRowView.Item("remark")
         txtProcessStatus.SelectedValue = CType(CInt(DataRowView.Item("status")), ProcessStatusEnum)
@@ -388,7 +388,7 @@ Public Class frmWorkAllocation
 
         GetAllProcess()
 
-        dgProcess.Rows(RowIndex).Selected = True
+        dgProcess.CurrentCell = dgProcess.Rows(RowIndex).Cells("Process")
         ShowProcess(RowIndex)
         RowIndex = Nothing
         MyCompany.log.AddEvent(Me.Name, MyCompany.User.id, gbLogItem.ActionENum.Modify, "Update Job Card : " & txtInvNum.Text, JobID)
@@ -514,8 +514,9 @@ Public Class frmWorkAllocation
         ' worker can still be imported.
         Dim Rtbl As DataTable = VoucherProcess.Clone
         Rtbl.Columns("Worker").AllowDBNull = True
-        ' Rows.Find needs VoucherProcess to have a primary key, and ID is looked up against it.
-        Rtbl.ImportRow(VoucherProcess.Rows.Find(ID))
+        ' The step is looked up by its id column; under Mono the loaded table has no primary key
+        ' for Rows.Find.
+        Rtbl.ImportRow(VoucherProcess.Select("id=" & ID)(0))
         Return Rtbl
     End Function
 

@@ -250,7 +250,7 @@ left join locations on VoucherItemProcess.LocId= locations.id
                                 </c>.Value
             q = x1
 
-            a = New SQLiteParameter("VoucherLineId", DbType.Int32)
+            a = New SQLiteParameter("VoucherLineID", DbType.Int32)
             a.Value = VoucherLineId
 
         End If

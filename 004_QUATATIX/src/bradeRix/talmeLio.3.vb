@@ -404,15 +404,18 @@ where VoucherItem.isService=1 and VoucherItemProcess.status=2  and
         Public Sub VoucherItemSelectByA_AccId(ByRef DtTable As DataTable, ByVal A_AccId As Integer)
             DtTable = New DataTable
             Dim sql As String = <c>
-select Voucher.VCNumber,Voucher.VcDate,Voucher.DeliveryDate,Voucher.priority,Voucher.TrialDate,account.title as CustomerName,
-item.title as ItemName,VoucherItem.OQnt,unit.title as UnitName,VoucherItem.isCompleted,VoucherItem.isDelivered,
-RunningProcess.CurrentProcess ,RunningProcess.CurrentWorker , RunningProcess.WorkerDelDate ,
-VoucherItem.PkID 
+select Voucher.pkid as VcID,Voucher.VCNumber,Voucher.VcDate,Voucher.DeliveryDate,Voucher.priority,VoucherItem.TrialDate,VoucherItem.TrialDone,account.title as CustomerName,
+item.title as ItemName,VoucherItem.OQnt,unit.title as UnitName,VoucherItem.isCompleted,VoucherItem.isDelivered,VoucherItem.DeliveredDate,
+RunningProcess.CurrentProcess ,RunningProcess.CompletedDate,RunningProcess.AssignDate,
+RunningProcess.CurrentWorker,RunningProcess.WorkerDelDate ,locations.title as FinalLocation,
+VoucherItem.PkID ,RunningProcess.CurrentPID ,RunningProcess.duration,RunningProcess.wages,RunningProcess.rate,RunningProcess.workerId,
+Voucher.A_AccID,VoucherItem.LineSr
 from VoucherItem   
 left join Voucher  on VoucherItem.VoucherId=Voucher.pkid
 left join account on Voucher.A_AccID=account.pkid
 left join item on VoucherItem.ItemId=item.pkid
 left join unit on VoucherItem.unitId=unit.id
+left join locations on VoucherItem.MsrBookID =locations.id
 left join RunningProcess on VoucherItem.pkid=RunningProcess.VoucherLineID
 where VoucherItem.isService=1  and Voucher.A_AccId=@A_AccId
                           </c>

@@ -19,7 +19,8 @@ select Voucher.pkid as VcID,Voucher.VCNumber,Voucher.VcDate,Voucher.DeliveryDate
 item.title as ItemName,VoucherItem.OQnt,unit.title as UnitName,VoucherItem.isCompleted,VoucherItem.isDelivered,VoucherItem.DeliveredDate,
 RunningProcess.CurrentProcess ,RunningProcess.CompletedDate,RunningProcess.AssignDate,
 RunningProcess.CurrentWorker,RunningProcess.WorkerDelDate ,locations.title as FinalLocation,
-VoucherItem.PkID 
+VoucherItem.PkID ,RunningProcess.CurrentPID ,RunningProcess.duration,RunningProcess.wages,RunningProcess.rate,RunningProcess.workerId,
+Voucher.A_AccID,VoucherItem.LineSr
 from VoucherItem   
 left join Voucher  on VoucherItem.VoucherId=Voucher.pkid
 left join account on Voucher.A_AccID=account.pkid
