@@ -31,6 +31,8 @@ Public Class frmDelRecp
     End Sub
 
     Private Sub frmDelRecp_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        ' The dashboard counts the deliveries made here.
+        frmDashboard.RefreshHighlights()
         Me.Dispose()
     End Sub
 
@@ -265,7 +267,7 @@ Public Class frmDelRecp
         Recp.remark = txtRemark.Text
         ' The customer is the other party, as frmReceipt keeps it, so the receipt and the registers
         ' name them.
-        Recp.A_AccID = lblCustomer.Tag
+        Recp.A_AccID = CInt(lblCustomer.Tag)
 
         ' The customer account is credited and the receipt account is debited by the same amount.
         ' Each posting names the other account as RefAccID.

@@ -118,10 +118,16 @@ Public Class frmJobReg
     End Sub
 
     ''' <summary>
-    ''' This runs per cell. The row colour for priority 2 is set on the row's default style, and the
-    ''' raw values are then replaced by text from gbColumnFormatter.
+    ''' This runs per cell. The raw values are replaced by text from gbColumnFormatter.
     ''' </summary>
     Private Sub dgRecords_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgRecords.CellFormatting
+        ' Each cell of a priority 2 row takes the colours as it is formatted. Under Mono the rows
+        ' made for a report run again can share one row style, and a row style set here reached
+        ' the other rows.
+        If dgRecords.Grid.Rows(e.RowIndex).DataBoundItem("priority") = 2 Then
+            e.CellStyle.BackColor = Drawing.Color.FromArgb(255, 204, 204)
+            e.CellStyle.ForeColor = Drawing.Color.FromArgb(102, 51, 0)
+        End If
         Select Case dgRecords.Grid.Columns(e.ColumnIndex).Name
 
             Case "isCompleted"
@@ -132,12 +138,6 @@ Public Class frmJobReg
 
             Case "priority"
 
-                If e.Value = 2 Then
-                    With dgRecords.Grid.Rows(e.RowIndex)
-                        .DefaultCellStyle.BackColor = Drawing.Color.FromArgb(255, 204, 204)
-                        .DefaultCellStyle.ForeColor = Drawing.Color.FromArgb(102, 51, 0)
-                    End With
-                End If
                 e.Value = String.Format(New gbColumnFormatter, "{0:PR}", e.Value)
 
         End Select
@@ -396,7 +396,8 @@ Public Class frmJobReg
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Dispose()
+        ' Closing, not disposing, so FormClosing refreshes the highlights.
+        Me.Close()
     End Sub
 
     ''' <summary>
@@ -838,6 +839,8 @@ Public Class frmJobReg
     ''' register is then rerun to show the finished processes.
     ''' </summary>
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        ' Nothing is collected until a worker's deliveries are listed.
+        If IsNothing(BSCollection) Then Exit Sub
         If manager.MsgBox("Are you sure?", MsgBoxStyle.YesNo, "") <> Windows.Forms.DialogResult.Yes Then Exit Sub
         BSCollection.EndEdit()
         BatchJobAllotment.BulkProcessFinish(MyCompany.Database, txtLocations.ComboBox.SelectedValue)
