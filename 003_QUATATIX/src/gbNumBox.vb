@@ -29,6 +29,9 @@ Public Class gbNumBox
     Public Property AllowNegetive As Boolean = False
     Public Property CurrencySymbol As Boolean = True
     Public Event ValueChanging(E As ValueChangeEventArguent)
+    ' Raised when validation takes the typed value, so a binding on Value with OnPropertyChanged
+    ' writes it back: .NET's bindings write on validation too, Mono's only on this event.
+    Public Event ValueChanged As EventHandler
     Dim _value As Decimal
     <Bindable(True, BindingDirection.TwoWay)>
     Public Property Value As Decimal
@@ -36,6 +39,7 @@ Public Class gbNumBox
             Return _value
         End Get
         Set(value As Decimal)
+            Dim isChanged As Boolean = (value <> _value)
             _value = value
             ' Formatting uses DecimalPlaces. FormatCurrency takes its symbol and grouping from
             ' the current culture.
@@ -44,7 +48,7 @@ Public Class gbNumBox
             Else
                 MyBase.Text = FormatCurrency(value, DecimalPlaces)
             End If
-            If value <> _value Then
+            If isChanged Then
                 RaiseEvent ValueChanging(New ValueChangeEventArguent(value, False))
             End If
 
@@ -62,7 +66,7 @@ Public Class gbNumBox
     End Sub
 
     ''' <summary>
-    ''' Only numpad minus is checked against AllowNegetive. Letters and other keys are not
+    ''' Both minus keys are checked against AllowNegetive. Letters and other keys are not
     ''' blocked here; Validating turns non-numeric text into 0.
     ''' </summary>
     Private Sub gbNumBox_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
@@ -73,7 +77,7 @@ Public Class gbNumBox
                 Exit Sub
             Case Keys.NumPad0 To (Keys.NumPad9)
                 Exit Sub
-            Case Keys.Subtract
+            Case Keys.Subtract, Keys.OemMinus
                 If AllowNegetive = False Then
                     e.Handled = True
                     e.SuppressKeyPress = True
@@ -105,6 +109,7 @@ Public Class gbNumBox
             Value = 0
         End If
         RaiseEvent ValueChanging(New ValueChangeEventArguent(Value, True))
+        RaiseEvent ValueChanged(Me, EventArgs.Empty)
     End Sub
 End Class
 ''' <summary>

@@ -260,6 +260,9 @@ Partial Public Class frmInvoice
       If Not IsDBNull(r.Item("mobile")) Then
         txtMobile.Text = r.Item("mobile")
       End If
+      ' Their bindings write on leaving the box, so the filled-in values are written at once.
+      txtAddress.DataBindings(0).WriteValue()
+      txtMobile.DataBindings(0).WriteValue()
       ' Because of operator precedence, the config setting gates only Customers accounts. Debtors,
       ' Cashers and Banks always show the popup.
       If (MyConfig.CustInfoPopup = gbLocalConfiguration.YesNoEnum.Yes AndAlso r.Item("acctype") = AccTypesEnum.Customer) Or r.Item("acctype") = AccTypesEnum.Debtors Or r.Item("acctype") = AccTypesEnum.CashinHand Or r.Item("acctype") = AccTypesEnum.BankAccounts Then
@@ -416,7 +419,7 @@ Partial Public Class frmInvoice
       MyCompany.Database.BeginTransaction()
 
       VC.VcType = VoucherEnum.Invoice
-      VC.B_AccID = txtReceiptAccount.SelectedValue
+      VC.B_AccID = If(IsNothing(txtReceiptAccount.SelectedValue), CType(Nothing, Integer?), CInt(txtReceiptAccount.SelectedValue))
       ' The voucher is written first because every item and posting below takes VC.PkID.
       VC.SendToDB(MyCompany.Database)
 
@@ -465,6 +468,7 @@ Partial Public Class frmInvoice
       'Raise Debtors / Cashers Entry
       With VC.A_Posting
         .PostType = PostEnum.Debit
+        .FyID = VC.FyID
         .VcType = VC.VcType
         .VcId = VC.PkID
         .VcDate = VC.VcDate
@@ -482,6 +486,7 @@ Partial Public Class frmInvoice
       If txtReceiptAmount.Value > 0 Then
         With VC.B_Posting
           .PostType = PostEnum.Credit
+          .FyID = VC.FyID
           .VcType = VC.VcType
           .VcId = VC.PkID
           .VcDate = VC.VcDate
@@ -489,10 +494,13 @@ Partial Public Class frmInvoice
           .AccId = VC.B_AccID
           .dr = txtReceiptAmount.Value
           .RefAccID = VC.A_AccID
+          ' Marked as the parent of the pair, as Edit's load looks it up.
+          .isChild = YesNoEnum.No
           .SendToDB(MyCompany.Database)
         End With
         With VC.B_Posting.RelativePosting
           .PostType = PostEnum.Credit
+          .FyID = VC.FyID
           .VcType = VC.VcType
           .VcId = VC.PkID
           .VcDate = VC.VcDate
@@ -761,6 +769,25 @@ Partial Public Class frmInvoice
     Me.Close()
   End Sub
 #End Region
+
+  ''' <summary>
+  ''' Shows the new totals: Mono's BindingSource over the voucher passes no property change on to
+  ''' the bindings.
+  ''' </summary>
+  Private Sub VC_PropertyChanged(sender As Object, e As System.ComponentModel.PropertyChangedEventArgs) Handles VC.PropertyChanged
+    For Each box As Control In {txtSubTotal, txtTaxAmount, txtRoundedOff, txtGtotal}
+      If box.DataBindings.Count > 0 Then box.DataBindings(0).ReadValue()
+    Next
+  End Sub
+
+  ''' <summary>
+  ''' Validation has put the typed rounding in VC.roundedOff; the grand total and the rounding
+  ''' posting follow it.
+  ''' </summary>
+  Private Sub txtRoundedOff_Validated(sender As Object, e As EventArgs) Handles txtRoundedOff.Validated
+    VC.InvoiceCalcs()
+    PostRounding()
+  End Sub
 
   Private Sub txtDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDate.ValueChanged
   End Sub
