@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
@@ -10,7 +9,6 @@ Imports System.Windows.Forms
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class ReportTests
     Private Folder As String
-    Private StartDir As String
     Private Main As frmMain
     Private Customer As account
     Private Rent As account
@@ -24,15 +22,6 @@ Public Class ReportTests
     ''' </summary>
     <SetUp>
     Public Sub MakeCompanyAndVouchers()
-        ' The forms load their templates from Default\Reports under the current directory or the
-        ' program's folder; the tests take them from the source folder.
-        StartDir = Environment.CurrentDirectory
-        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        Do Until d Is Nothing OrElse Directory.Exists(Path.Combine(d.FullName, "005_QUATATIX", "src", "Default"))
-            d = d.Parent
-        Loop
-        If d IsNot Nothing Then Environment.CurrentDirectory = Path.Combine(d.FullName, "005_QUATATIX", "src")
-
         Folder = Ui.NewFolder()
         Ui.AnswerMessages()
         Ui.WhenShown(Of frmRestore)(Sub(f) Ui.Click(f.lblNew))
@@ -45,10 +34,7 @@ Public Class ReportTests
             End Sub)
         Ui.WhenShown(Of frmFY)(Sub(f) Ui.Click(f.cmdSave))
         Main = Global.QUATATIX.My.MyProject.Forms.frmMain
-        ' Load runs the start once; later tests start the next company as a date change does.
-        Dim loaded As Boolean = Main.IsHandleCreated
         Main.Show()
-        If loaded Then Main.IntCompany()
         Day1 = MyCompany.ActiveFY.FyStartDate
 
         Customer = NewAccount("Asha", AccTypesEnum.Debtors, AccTypes.GroupNatureEnum.Assets, 200)
@@ -61,13 +47,13 @@ Public Class ReportTests
 
     <TearDown>
     Public Sub DropCompany()
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f IsNot Main AndAlso f.Name <> "frmDashboard" Then f.Dispose()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot Main).ToList()
+            f.Dispose()
         Next
         Main.Hide()
+        Main.Dispose()
         MyCompany.Database.DisconnectDatabase()
         Directory.Delete(Folder, True)
-        Environment.CurrentDirectory = StartDir
     End Sub
 
     ''' <summary>
@@ -145,7 +131,7 @@ Public Class ReportTests
     ''' </summary>
     Private Shared Sub OnRow(ByVal grid As DataGridView, ByVal row As Integer, ByVal handler As String, ByVal e As EventArgs)
         grid.CurrentCell = grid.Rows(row).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
-        GetType(Control).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {e})
+        Ui.Raise(grid, handler, e)
     End Sub
 
     Private Shared Sub DoubleClickRow(ByVal grid As DataGridView, ByVal row As Integer)
@@ -222,16 +208,16 @@ Public Class ReportTests
         Ui.WhenShown(Of frmConfigAccountBook)(
             Sub(c)
                 Ui.Click(c.cmdOk)
-                Ui.Click(c.cmdCancel)
+                c.txtReportPeriod.SelectedValue = CInt(ReportPeriodEnum.Quarter2)
+                ' The account as a user's click on its row in the list picks it.
+                c.txtAccount.Value = Customer.PkId
+                GetType(gbDgvCombo).GetMethod("PickRow", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c.txtAccount, {c.txtAccount.SelectedItem})
+                Ui.Click(c.cmdOk)
             End Sub)
         f.ShowReport(Main)
         Assert.That(Ui.Messages, Iz.EqualTo({"Please select Account!"}))
-        Assert.That(f.IsDisposed, Iz.True)
 
-        ' As the receivables open a customer's book: quarter 2 holds no posting of the customer, so
-        ' both balances are the 1400 Dr of before.
-        f = New frmAccountBook
-        f.OpenAccountByID(Customer.PkId, New gbLinker(Main).AddChild(f), ReportPeriodEnum.Quarter2)
+        ' Quarter 2 holds no posting of the customer: both balances are the 1400 Dr of before.
         Assert.That(f.lblAccount.Text, Iz.EqualTo("Asha"))
         Assert.That(f.dgRecords.Grid.Rows.Count, Iz.EqualTo(0))
         Assert.That(f.dgRecords.SummaryCell(0, 4).Tag, Iz.EqualTo(1400D))
