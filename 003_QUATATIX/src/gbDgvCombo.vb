@@ -436,6 +436,11 @@ Public Class gbDgvCombo
         ' Offset (0, Height) puts the list directly under the box, aligned to its left edge.
         TsDropDown.Show(Me, New Point(0, Height))
         TsDropDown.AutoClose = False
+        ' Mono's drop-down takes every key of the program until a menu dismisses it, which this
+        ' one never is (after its form is gone the next key ends the program); the keys stay with
+        ' the box, as on .NET. The property is Mono's own and missing on .NET.
+        Dim KeyboardActive As Reflection.PropertyInfo = GetType(ToolStrip).GetProperty("KeyboardActive", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        If KeyboardActive IsNot Nothing Then KeyboardActive.SetValue(TsDropDown, False, Nothing)
         ShowCurrent()
     End Sub
 
