@@ -347,7 +347,7 @@ Public Class frmPayment
 
         rpt = New Stimulsoft.Report.StiReport
         MyCompany.PrintSetup = MyCompany.Database.PrintSetupSelect()
-        rpt.GlobalizationManager.Culture = Application.CurrentCulture
+        rpt.GlobalizationManager.Culture = Threading.Thread.CurrentThread.CurrentCulture
 
         Dim ds As New DataSet
         Dim dt As New DataTable

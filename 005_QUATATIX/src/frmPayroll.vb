@@ -437,6 +437,8 @@ Public Class frmPayroll
     End Sub
 
     Private Sub cmdPrint_Click(sender As Object, e As EventArgs) Handles cmdPrint.Click
+        ' The report names the worker and lists the generated jobs; before both there is nothing to print.
+        If IsNothing(PayrollJobs) OrElse IsNothing(txtWorker.SelectedItem) Then Exit Sub
         Print()
     End Sub
 

@@ -341,7 +341,7 @@ Public Class frmReceipt
         rpt = New StiReport
         MyCompany.PrintSetup = MyCompany.Database.PrintSetupSelect()
         'Culture As Current Uculture info
-        rpt.GlobalizationManager.Culture = System.Windows.Forms.Application.CurrentCulture
+        rpt.GlobalizationManager.Culture = Threading.Thread.CurrentThread.CurrentCulture
         'inject data
         Dim ds As New DataSet
         Dim dt As New DataTable

@@ -44,7 +44,6 @@ Public Class frmVoucherRegister
                     Frm.Edit(Item)
                 Case VoucherEnum.CashInvoice
                     Dim Frm As New frmInvoice
-                    Frm.Owner = Me
                     Dim Item As ChildLinker = pLinker.AddChild(Frm)
                     Item.ContentID = R("Pkid")
                     Frm.Edit(Item, False)

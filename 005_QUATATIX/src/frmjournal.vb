@@ -349,7 +349,7 @@ Public Class frmJournal
     Private Sub PrintReport(WithPreview As Boolean)
         rpt = New StiReport
         MyCompany.PrintSetup = MyCompany.Database.PrintSetupSelect
-        rpt.GlobalizationManager.Culture = Application.CurrentCulture
+        rpt.GlobalizationManager.Culture = Threading.Thread.CurrentThread.CurrentCulture
 
 
         Dim ds As DataSet = New DataSet
