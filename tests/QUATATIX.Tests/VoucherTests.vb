@@ -241,10 +241,65 @@ Public Class VoucherTests
             Assert.That(Ctl(v, "dgPostings").Grid.Rows.Count, Iz.EqualTo(2))
             Ui.Click(Ctl(v, "cmdSave"))
             Ui.Click(Ctl(v, "cmdPrint"))
-            Assert.That(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text.Contains(titles(n)) AndAlso f.GetType.Namespace <> "QUATATIX"), Iz.True, titles(n))
+            Dim preview = Application.OpenForms.Cast(Of Form).Last(Function(f) f.Text.Contains(titles(n)) AndAlso f.GetType.Namespace <> "QUATATIX")
+            ' The page is printed in the company's culture.
+            Dim report = preview.GetType().GetField("report", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(preview)
+            Assert.That(report.GlobalizationManager.Culture.Name, Iz.EqualTo("en-GB"), titles(n))
         Next
         Assert.That(Ui.Messages, Iz.EqualTo(Enumerable.Repeat("Debits must equal credits!", 3)))
     End Sub
+
+    ''' <summary>
+    ''' Lets the shown windows lay out and paint for a moment.
+    ''' </summary>
+    Private Sub Pump()
+        For n = 1 To 10
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' In the main window a receipt and a journal from the dashboard are drawn, and closed they
+    ''' leave the dashboard filling the window; an invoice opened from the voucher register closes.
+    ''' </summary>
+    <Test>
+    Public Sub VouchersAreDrawnInTheMainWindowAndCloseToTheDashboard()
+        Dim dash = Global.QUATATIX.My.MyProject.Forms.frmDashboard
+        For Each tag In {"new_rec", "new_jour"}
+            Dim v = FromShortcut(Of Form)(tag), painted = False, resizes = 0
+            AddHandler v.Paint, Sub() painted = True
+            ' A form that resizes itself without end is never drawn (Mono's maximized child against
+            ' AutoSize); it is stopped so that the test ends.
+            AddHandler v.SizeChanged, Sub()
+                                          resizes += 1
+                                          If resizes = 100 Then v.BeginInvoke(New MethodInvoker(AddressOf v.Dispose))
+                                      End Sub
+            Pump()
+            Assert.That(painted, Iz.True, tag)
+            Ui.Click(Ctl(v, "cmdCancel"))
+            Pump()
+            Assert.That(dash.WindowState, Iz.EqualTo(FormWindowState.Maximized), tag)
+        Next
+        Dim inv = NewInvoice(Customer1)
+        AddLine(inv, Shirt, 1)
+        Ui.Click(inv.cmdSave)
+        inv.Dispose()
+        Dim reg As New frmVoucherRegister
+        Ui.WhenShown(Of frmConfigVoucherRegister)(Sub(c) Ui.Click(c.GbButton1))
+        reg.ShowReport(Main)
+        reg.dgRecords.Grid.CurrentCell = reg.dgRecords.Grid.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        Ui.Raise(reg.dgRecords.Grid, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+        inv = Main.MdiChildren.OfType(Of frmInvoice).Single()
+        Dim errors As New List(Of Exception)
+        Dim onError As Threading.ThreadExceptionEventHandler = Sub(s, e) errors.Add(e.Exception)
+        AddHandler Application.ThreadException, onError
+        Ui.Click(inv.cmdCancel)
+        RemoveHandler Application.ThreadException, onError
+        Assert.That(errors, Iz.Empty)
+        Assert.That(inv.IsDisposed, Iz.True)
+    End Sub
+
     ''' <summary>
     ''' A worker's stitching finished in the period is paid: wages credited to the worker and
     ''' debited to the wages account, the job marked paid; opened again and previewed.
@@ -263,6 +318,8 @@ Public Class VoucherTests
         MyCompany.Database.VoucherItemProcessUpdateFinish(job, 200, 400, today, 1)
 
         Dim pr = FromShortcut(Of frmPayroll)("new_payroll")
+        ' Nothing to print before the worker's jobs are generated.
+        Ui.Click(pr.cmdPrint)
         pr.txtWorker.SelectedValue = CInt(worker.PkId)
         pr.txtWagesAcc.SelectedValue = CInt(AccountsEnum.WagesPaid)
         Ui.Click(pr.cmdGenReport)
