@@ -29,6 +29,11 @@ Public Class gbNumBox
     Public Property AllowNegetive As Boolean = False
     Public Property CurrencySymbol As Boolean = True
     Public Event ValueChanging(E As ValueChangeEventArguent)
+    ''' <summary>
+    ''' A binding of Value with OnPropertyChanged writes back on this event: Mono, unlike .NET,
+    ''' does not fall back to the Validating event when the control has none.
+    ''' </summary>
+    Public Event ValueChanged As EventHandler
     Dim _value As Decimal
     <Bindable(True, BindingDirection.TwoWay)>
     Public Property Value As Decimal
@@ -47,6 +52,7 @@ Public Class gbNumBox
             If value <> _value Then
                 RaiseEvent ValueChanging(New ValueChangeEventArguent(value, False))
             End If
+            RaiseEvent ValueChanged(Me, EventArgs.Empty)
 
         End Set
     End Property

@@ -288,7 +288,8 @@ Public Class account
         ' A NULL column leaves the current value in place, so the declared defaults (for example
         ' gender Female, catid 1) remain for a fresh object.
         If Not IsDBNull(dr("code")) Then code = dr("code")
-        Stat = RowState.Unchanged
+        ' A loaded account is a stored row: a save updates it, and the forms delete only these.
+        Stat = RowState.UpdateRow
         ' Read without a NULL check. A NULL in acctype, title, StatusTag, isDefault, GroupNature
         ' or ReadOnly fails the conversion and stops the load part way through.
         acctype = dr("acctype")
@@ -345,7 +346,7 @@ Public Class account
         Dim drBal = Database.VoucherPostingGetBalance(PkId)
 
         With OpBalPost
-            .Stat = RowState.Unchanged
+            .Stat = RowState.Modified
             .PkID = drBal("PKID")
             .FyID = drBal("FyID")
             .PostType = drBal("PostType")

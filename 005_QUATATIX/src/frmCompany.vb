@@ -30,10 +30,10 @@ Public Class frmCompany
         ' Cancel is the result unless a save succeeds, so closing by Escape, Cancel or the window
         ' button returns Cancel.
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        ' The country starts at id 1 while PrvCnt is still 0, so the first selection counts as a
-        ' change and fills the currency fields.
-        CMP.cntID = 1
         BindControls()
+        ' The country becomes id 1 once every field is bound, while PrvCnt is still 0, so this
+        ' counts as a change and fills the currency fields and culture of that country.
+        CMP.cntID = 1
         Activate()
         ShowDialog()
         Return Me.DialogResult
@@ -140,13 +140,13 @@ Public Class frmCompany
             ' Each size is scaled from the chosen file, not from a smaller copy. EditCompany
             ' reloads the first file into picLogo.
             picLogo.Image = GetThumbnail(manager.GetImageFromPath(DlgOpen.FileName), New Size(100, 100))
-            picLogo.Image.Save(MyCompany.Database.GetWorkSpace("Quatatix Data\Assets\CMPLOGO96X96.JPG"))
+            SaveImageToPath(picLogo.Image, MyCompany.Database.GetWorkSpace("Quatatix Data\Assets\CMPLOGO96X96.JPG"))
 
             Dim IMG48x48 As Image = GetThumbnail(manager.GetImageFromPath(DlgOpen.FileName), New Size(50, 50))
-            IMG48x48.Save(MyCompany.Database.GetWorkSpace("Quatatix Data\Assets\CMPLOGO48X48.JPG"))
+            SaveImageToPath(IMG48x48, MyCompany.Database.GetWorkSpace("Quatatix Data\Assets\CMPLOGO48X48.JPG"))
 
             Dim IMG24X24 As Image = GetThumbnail(manager.GetImageFromPath(DlgOpen.FileName), New Size(24, 24))
-            IMG24X24.Save(MyCompany.Database.GetWorkSpace("Quatatix Data\Assets\CMPLOGO24X24.JPG"))
+            SaveImageToPath(IMG24X24, MyCompany.Database.GetWorkSpace("Quatatix Data\Assets\CMPLOGO24X24.JPG"))
 
 
         End If
@@ -165,8 +165,8 @@ Public Class frmCompany
             If CI.Name <> PrvCult Then
                 PrvCult = CI.Name
                 CMP.Culture = CI.Name
-                txtCurrencySymbol.Text = CI.NumberFormat.CurrencySymbol + " "
-                txtDateFormat.Text = CI.DateTimeFormat.ShortDatePattern
+                CMP.currencySymbol = CI.NumberFormat.CurrencySymbol + " "
+                CMP.DateFormat = CI.DateTimeFormat.ShortDatePattern
             End If
         End If
     End Sub

@@ -135,6 +135,15 @@ Module manager
         End Try
 
     End Function
+    ''' <summary>
+    ''' Writes an image as a JPEG file through a stream: Image.Save with a path goes to native code,
+    ''' where a backslash path is not mapped outside Windows.
+    ''' </summary>
+    Public Sub SaveImageToPath(ByVal img As Image, ByVal path As String)
+        Using stream As System.IO.Stream = System.IO.File.Create(path)
+            img.Save(stream, System.Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+    End Sub
     Public Function CurrentDateLabel() As String
         Return FormatDateTime(MyCompany.Company.CurrentDate, DateFormat.ShortDate) & ", " & WeekdayName(Weekday(MyCompany.Company.CurrentDate, FirstDayOfWeek.Monday))
     End Function

@@ -84,7 +84,8 @@ left join PreviousVisits on account.pkid =PreviousVisits.A_AccId
     End Function
     ''' <summary>
     ''' O.Stat chooses the statement. Only NewRow and UpdateRow build SQL here. After a successful
-    ''' run, O.Stat is reset to No_Change, and a new row also gets its PkId back through O.
+    ''' run, the row is UpdateRow, so a second save updates it, and a new row also gets its PkId
+    ''' back through O.
     ''' </summary>
     Public Sub AccountToDB(ByRef O As account)
         Dim csql As String = ""
@@ -169,14 +170,14 @@ TaxClassID=@TaxClassID,isDefault=@isDefault,GroupNature=@GroupNature,ReadOnly=@R
                     ' insert, before any other insert runs on dbConnection.
                     O.PkId = dbConnection.LastInsertRowId
 
-                    O.Stat = RowState.No_Change
+                    O.Stat = RowState.UpdateRow
                 Case RowState.DeleteRow
 
                     O.Stat = RowState.No_Change
 
                 Case RowState.UpdateRow
 
-                    O.Stat = RowState.No_Change
+                    O.Stat = RowState.UpdateRow
             End Select
 
         Catch ex As SQLiteException
