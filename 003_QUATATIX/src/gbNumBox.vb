@@ -41,6 +41,7 @@ Public Class gbNumBox
             Return _value
         End Get
         Set(value As Decimal)
+            Dim Changed As Boolean = value <> _value
             _value = value
             ' Formatting uses DecimalPlaces. FormatCurrency takes its symbol and grouping from
             ' the current culture.
@@ -52,7 +53,7 @@ Public Class gbNumBox
             If value <> _value Then
                 RaiseEvent ValueChanging(New ValueChangeEventArguent(value, False))
             End If
-            RaiseEvent ValueChanged(Me, EventArgs.Empty)
+            If Changed Then RaiseEvent ValueChanged(Me, EventArgs.Empty)
 
         End Set
     End Property

@@ -54,7 +54,8 @@ Public Class unit
 
         title = r("title")
 
-        Stat = RowState.Unchanged
+        ' A loaded unit is a stored row, so a save updates it.
+        Stat = RowState.RowEdited
 
     End Sub
 

@@ -231,7 +231,7 @@ Public Class frmCustomer
         ' C001 gives Pictures\C001.jpg, and taking another photo under the same code overwrites
         ' that file.
         cust.imageid = MyCompany.Database.GetWorkSpace("Quatatix Data\Pictures") & "\" & txtAccCode.Text & ".jpg"
-        picCustomer.Image.Save(cust.imageid)
+        SaveImageToPath(picCustomer.Image, cust.imageid)
     End Sub
     Private Sub LinkLabel7_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel7.LinkClicked
         StartCam()

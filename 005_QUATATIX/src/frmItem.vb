@@ -96,7 +96,7 @@ Public Class frmItem
         dgProcess.Columns("PkID").Visible = False
         dgProcess.Columns("itemid").Visible = False
         dgProcess.Columns("ProcessId").Visible = False
-        dgProcess.Columns("stat").Visible = False
+        dgProcess.Columns("Stat").Visible = False
         dgProcess.Columns("sr").HeaderText = "SR"
         dgProcess.Columns("ProcessName").HeaderText = "Process"
         dgProcess.Columns("ProcessName").AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
@@ -104,7 +104,7 @@ Public Class frmItem
         dgProcess.Columns("rate").HeaderText = "Rate"
         dgProcess.Columns("sr").DisplayIndex = 0
         dgProcess.Columns("ProcessName").DisplayIndex = 1
-        dgProcess.Columns("Rate").DisplayIndex = 2
+        dgProcess.Columns("rate").DisplayIndex = 2
         dgProcess.Columns("duration").DisplayIndex = 3
         ' This runs after all bindings, so a new item starts as a service and shows the process
         ' group. Edit loads the record after BindControls, so the stored value replaces this

@@ -14,12 +14,12 @@ Public Class frmViewCustomer
     Public Sub LoadData()
         BS.DataSource = MyCompany.Database.CustomerSelect()
         dgRecords.DataSource = Me.BS
-        Me.dgRecords.Columns("PkId").Visible = False
+        Me.dgRecords.Columns("PkID").Visible = False
         Me.dgRecords.Columns("title").HeaderText = "Customer Name"
         Me.dgRecords.Columns("email").HeaderText = "Email"
         Me.dgRecords.Columns("mobile").HeaderText = "Mobile"
         Me.dgRecords.Columns("code").HeaderText = "Account Code"
-        Me.dgRecords.Columns("company").HeaderText = "Company"
+        Me.dgRecords.Columns("Company").HeaderText = "Company"
         txtSearch.Focus()
     End Sub
 
@@ -94,7 +94,7 @@ Public Class frmViewCustomer
         If dgRecords.SelectedRows.Count > 0 Then
             Dim frm As New frmCustomer
             Dim tLinker = pLinker.AddChild(frm)
-            tLinker.ContentID = CLng(dgRecords.SelectedRows(0).Cells("pkid").Value)
+            tLinker.ContentID = CLng(dgRecords.SelectedRows(0).Cells("PkID").Value)
             frm.Edit(tLinker)
         End If
     End Sub

@@ -115,7 +115,7 @@ Partial Class frmViewWorkers
         Me.cmbSearchIn.DefaultValue = CType(0, Long)
         Me.cmbSearchIn.EndOFListRequired = False
         Me.cmbSearchIn.FormattingEnabled = True
-        Me.cmbSearchIn.Items.AddRange(New Object() {"Title", "mobile", "Company", "Code", "Email" & Global.Microsoft.VisualBasic.ChrW(9) & Global.Microsoft.VisualBasic.ChrW(9)})
+        Me.cmbSearchIn.Items.AddRange(New Object() {"Title", "mobile", "Category", "Code", "Email" & Global.Microsoft.VisualBasic.ChrW(9) & Global.Microsoft.VisualBasic.ChrW(9)})
         Me.cmbSearchIn.Location = New System.Drawing.Point(66, 9)
         Me.cmbSearchIn.MyLabel = Nothing
         Me.cmbSearchIn.Name = "cmbSearchIn"

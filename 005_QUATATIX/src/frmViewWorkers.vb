@@ -7,7 +7,7 @@ Public Class frmViewWorkers
         dgRecords.DataSource = BS
         ' These names must match the columns returned by WrokersSelect.
         dgRecords.Columns("PkID").Visible = False
-        dgRecords.Columns("Catid").Visible = False
+        dgRecords.Columns("catid").Visible = False
         dgRecords.Columns("title").HeaderText = "Customer Name"
         dgRecords.Columns("WrkCat").HeaderText = "Worker Category"
         dgRecords.Columns("email").HeaderText = "Email"
@@ -90,7 +90,7 @@ Public Class frmViewWorkers
     End Sub
 
     Private Sub txtSearch_TextChanged(sender As Object, e As EventArgs) Handles txtSearch.TextChanged
-        ' The cases follow the item order in cmbSearchIn: Title, mobile, Company, Code, Email.
+        ' The cases follow the item order in cmbSearchIn: Title, mobile, Category, Code, Email.
         ' Reordering the items changes which column is filtered.
         Select Case cmbSearchIn.SelectedIndex
 
@@ -100,7 +100,7 @@ Public Class frmViewWorkers
             Case 1
                 BS.Filter = "mobile like '%" & Me.txtSearch.EscapeSring & "%'"
             Case 2
-                BS.Filter = "company like '%" & Me.txtSearch.EscapeSring & "%'"
+                BS.Filter = "WrkCat like '%" & Me.txtSearch.EscapeSring & "%'"
 
             Case 3
                 BS.Filter = "code like '%" & Me.txtSearch.EscapeSring & "%'"

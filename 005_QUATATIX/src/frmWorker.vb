@@ -165,7 +165,7 @@ Public Class frmWorker
             ' The picture file is named after the current account code, so a later code change
             ' does not rename an existing file.
             Wrkr.imageid = MyCompany.Database.GetWorkSpace("Quatatix Data\Pictures") & "\" & txtAccountCode.Text & ".jpg"
-            picWorker.Image.Save(Wrkr.imageid)
+            SaveImageToPath(picWorker.Image, Wrkr.imageid)
         End If
     End Sub
 

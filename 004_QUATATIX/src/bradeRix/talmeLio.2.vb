@@ -214,6 +214,8 @@ set itemid=@itemid,ProcessId=@ProcessId,rate=@rate,duration=@duration,sr=@sr whe
             Case RowState.Deleted
                 Sql = "Delete from itemProcess where PkID=@PkID"
         End Select
+        ' A loaded step (Unchanged) has nothing to write.
+        If Sql = "" Then Exit Sub
 
         Dim c As New SQLiteCommand(Sql, dbConnection)
         If obj.Stat = RowState.NewRow Or obj.Stat Then
@@ -486,8 +488,8 @@ where PkId=@PkId
         c.Parameters.Add("msrfrmid", DbType.Int32).Value = q.msrfrmid
         c.Parameters.Add("title", DbType.String).Value = q.title
         ' The options are joined with ';' and then every ',' is doubled. For example, {"a", "b,c"}
-        ' is stored as "a;b,,c".
-        c.Parameters.Add("defaultopts", DbType.String).Value = Join(q.defaultopts.ToArray, ";").Replace(",", ",,")
+        ' is stored as "a;b,,c". String.Join gives "" for no options (Mono's Join gives Nothing).
+        c.Parameters.Add("defaultopts", DbType.String).Value = String.Join(";", q.defaultopts.ToArray).Replace(",", ",,")
         c.Parameters.Add("remark", DbType.String).Value = q.remark
         c.ExecuteNonQuery()
         c.Dispose()
@@ -502,7 +504,7 @@ where PkId=@PkId
         c.Parameters.Add("@id", DbType.Int32).Value = q.id
         c.Parameters.Add("@msrfrmid", DbType.Int32).Value = q.msrfrmid
         c.Parameters.Add("@title", DbType.String).Value = q.title
-        c.Parameters.Add("@defaultopts", DbType.String).Value = Join(q.defaultopts.ToArray, ";")
+        c.Parameters.Add("@defaultopts", DbType.String).Value = String.Join(";", q.defaultopts.ToArray)
         c.Parameters.Add("@remark", DbType.String).Value = q.remark
         c.ExecuteNonQuery()
         c.Dispose()
@@ -530,7 +532,8 @@ where PkId=@PkId
             ' The split drops empty entries, so "a;;b" gives two options. A NULL or empty column
             ' gives none, because DBNull converts to "".
             q.defaultopts.AddRange(r("defaultopts").ToString.Split({";"}, StringSplitOptions.RemoveEmptyEntries))
-            q.remark = r("remark")
+            ' A NULL remark (the column allows it) leaves the remark Nothing.
+            If Not IsDBNull(r("remark")) Then q.remark = r("remark")
             q.Stat = RowState.Edited
             msrfrmques_SelectBy_msrfrmid.Add(q)
 
