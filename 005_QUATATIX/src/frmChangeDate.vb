@@ -32,7 +32,9 @@ Public Class frmChangeDate
         Me.isDataUpdated = True
         MyCompany.Company.CurrentDate = txtCurrentDate.Value
         MyCompany.Database.CurrentDateUpdate(MyCompany.Company.CurrentDate)
-        Me.Dispose()
+        ' Closed, not disposed here: under Mono a dialog disposed inside its own ShowDialog leaves
+        ' every later dialog returning at once. FormClosing disposes it.
+        Me.Close()
     End Sub
 
     Private Sub txtCurrentDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
