@@ -32,8 +32,8 @@ Public Class itemProcessBL
         TrashedItems.Add(i)
     End Sub
     ''' <summary>
-    ''' Each column is converted implicitly, so a DBNull value in any column throws instead of
-    ''' loading.
+    ''' Each column but ProcessName is converted implicitly, so a DBNull value in another column
+    ''' throws instead of loading.
     ''' </summary>
     Public Sub Fill(DataTable As DataTable)
         For Each dr As DataRow In DataTable.Rows
@@ -45,7 +45,8 @@ Public Class itemProcessBL
             itm.rate = dr("rate")
             itm.duration = dr("duration")
             itm.sr = dr("sr")
-            itm.ProcessName = dr("ProcessName")
+            ' A step whose process was deleted comes with a NULL name and is listed without one.
+            If Not IsDBNull(dr("ProcessName")) Then itm.ProcessName = dr("ProcessName")
             Me.Add(itm)
         Next
     End Sub

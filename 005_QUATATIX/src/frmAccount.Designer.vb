@@ -293,7 +293,7 @@ Partial Class frmAccount
         '
         'pnlBalance
         '
-        Me.pnlBalance.AutoSize = True
+        Me.pnlBalance.AutoSize = False
         Me.pnlBalance.BackColor = System.Drawing.Color.Transparent
         Me.pnlBalance.Controls.Add(Me.lblBal)
         Me.pnlBalance.Controls.Add(Me.txtAmtType)
@@ -307,7 +307,7 @@ Partial Class frmAccount
         '
         'Panel2
         '
-        Me.Panel2.AutoSize = True
+        Me.Panel2.AutoSize = False
         Me.Panel2.BackColor = System.Drawing.Color.FromArgb(CType(CType(246, Byte), Integer), CType(CType(246, Byte), Integer), CType(CType(246, Byte), Integer))
         Me.Panel2.Controls.Add(Me.cmdConfig)
         Me.Panel2.Controls.Add(Me.cmdDelete)
@@ -767,7 +767,7 @@ Partial Class frmAccount
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.AutoSize = True
+        Me.AutoSize = False
         Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(246, Byte), Integer), CType(CType(246, Byte), Integer), CType(CType(246, Byte), Integer))
         Me.CancelButton = Me.cmdCancel

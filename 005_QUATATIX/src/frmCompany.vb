@@ -152,6 +152,15 @@ Public Class frmCompany
         End If
     End Sub
 
+    Private Sub lnkAddCnt_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkAddCnt.LinkClicked
+        If frmCountry.AddNew <> MasterStatus.Saved Then Exit Sub
+        ' The new country joins the list in place, so the chosen country and its currency stay.
+        Dim List As DataTable = txtCountry.DataSource
+        For Each r As DataRow In MyCompany.Database.CountriesSelect.Rows
+            If List.Select("id=" & r("id")).Length = 0 Then List.ImportRow(r)
+        Next
+    End Sub
+
     Private Sub CMP_PropertyChanged(sender As Object, e As System.ComponentModel.PropertyChangedEventArgs) Handles CMP.PropertyChanged
 
     End Sub

@@ -91,8 +91,18 @@ Public Class frmItem
         txtService.DataSource = EnumHelper.ToList(GetType(QUATATIX.bradeRix.Common.Common.YesNoEnum), False)
         txtPrdDuration.DataBindings.Add("Value", bs, "PrdDuration")
         txtprdCapPD.DataBindings.Add("Value", bs, "prdCapPD")
-        ' Grid columns are generated from the process objects once BSProcess is bound, so these
-        ' names must match the itemProcess properties.
+        ' This runs after all bindings, so a new item starts as a service and shows the process
+        ' group. Edit loads the record after BindControls, so the stored value replaces this
+        ' default.
+        Itm.isService = YesNoEnum.Yes
+    End Sub
+
+    ''' <summary>
+    ''' Grid columns are generated from the process objects once BSProcess is bound, so these
+    ''' names must match the itemProcess properties. They are set here, when the form is shown,
+    ''' because Mono builds the columns again then.
+    ''' </summary>
+    Private Sub SetProcessColumns()
         dgProcess.Columns("PkID").Visible = False
         dgProcess.Columns("itemid").Visible = False
         dgProcess.Columns("ProcessId").Visible = False
@@ -106,10 +116,6 @@ Public Class frmItem
         dgProcess.Columns("ProcessName").DisplayIndex = 1
         dgProcess.Columns("rate").DisplayIndex = 2
         dgProcess.Columns("duration").DisplayIndex = 3
-        ' This runs after all bindings, so a new item starts as a service and shows the process
-        ' group. Edit loads the record after BindControls, so the stored value replaces this
-        ' default.
-        Itm.isService = YesNoEnum.Yes
     End Sub
 
     Sub Add(ByRef C As ChildLinker)
@@ -144,6 +150,7 @@ Public Class frmItem
 
     Private Sub frmItem_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         lnkUnits.TabStop = False
+        SetProcessColumns()
     End Sub
 
     Private Sub txtService_SelectedValueChanged(sender As Object, e As System.EventArgs) Handles txtService.SelectedValueChanged

@@ -11,14 +11,6 @@ Public Class frmMsrForm
         ' Preset to Cancel so any close other than a successful save or delete returns Cancel.
         Me.DialogResult = DialogResult.Cancel
         BS.DataSource = frm.Questions
-        dgFields.DataSource = BS
-
-        dgFields.Columns("id").Visible = False
-        dgFields.Columns("msrfrmid").Visible = False
-        dgFields.Columns("Stat").Visible = False
-        dgFields.Columns("sr").Visible = False
-        dgFields.Columns("title").HeaderText = "Title"
-        dgFields.Columns("remark").HeaderText = "Discription"
 
         Me.ShowDialog()
         Return Me.DialogResult
@@ -32,14 +24,6 @@ Public Class frmMsrForm
         txtRemark.Text = frm.remark
 
         BS.DataSource = frm.Questions
-        dgFields.DataSource = BS
-
-        dgFields.Columns("id").Visible = False
-        dgFields.Columns("msrfrmid").Visible = False
-        dgFields.Columns("Stat").Visible = False
-        dgFields.Columns("title").HeaderText = "Title"
-        dgFields.Columns("sr").Visible = False
-        dgFields.Columns("remark").HeaderText = "Discription"
 
         Me.ShowDialog()
         Return Me.DialogResult
@@ -51,8 +35,19 @@ Public Class frmMsrForm
         ' form for each AddNew or Edit.
         Me.Dispose()
     End Sub
+    ''' <summary>
+    ''' The grid is bound here, once the dialog is shown: Mono builds a grid's columns again when
+    ''' its form is first shown, which would undo column settings made before ShowDialog.
+    ''' </summary>
     Private Sub frmMsrForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        dgFields.DataSource = BS
 
+        dgFields.Columns("id").Visible = False
+        dgFields.Columns("msrfrmid").Visible = False
+        dgFields.Columns("Stat").Visible = False
+        dgFields.Columns("sr").Visible = False
+        dgFields.Columns("title").HeaderText = "Title"
+        dgFields.Columns("remark").HeaderText = "Discription"
     End Sub
 
     Private Sub GroupBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox1.Enter
