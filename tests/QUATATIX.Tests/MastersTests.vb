@@ -34,19 +34,19 @@ Public Class MastersTests
         Ui.WhenShown(Of frmFY)(Sub(f) Ui.Click(f.cmdSave))
         ' The program's own main window, which the forms take as their MDI parent.
         Main = Global.QUATATIX.My.MyProject.Forms.frmMain
-        Dim Loaded As Boolean = Main.Created
         Main.Show()
-        If Loaded Then Main.IntCompany()
         Dash = CType(Application.OpenForms("frmDashboard"), frmDashboard)
         Ui.Messages.Clear()
     End Sub
 
     <TearDown>
     Public Sub CloseCompany()
-        For Each f As Form In Main.MdiChildren
-            If f IsNot Dash Then f.Dispose()
+        ' The next test or fixture gets a fresh main window, which reads its company on Load.
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot Main).ToList()
+            f.Dispose()
         Next
         Main.Hide()
+        Main.Dispose()
         MyCompany.Database.DisconnectDatabase()
         Directory.Delete(Folder, True)
     End Sub
