@@ -43,7 +43,8 @@ Public Class frmFY
             ' The new year starts the day after the last year ends, so a last end of 31 March
             ' gives a start of 1 April.
             F.FyStartDate = DateAdd(DateInterval.Day, 1, LastFyEndDate)
-            txtStartDate.MinDate = LastFyEndDate
+            ' Nor can it start earlier, which would put the last year's end in both years.
+            txtStartDate.MinDate = F.FyStartDate
         End If
 
 

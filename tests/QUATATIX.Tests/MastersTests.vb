@@ -158,9 +158,14 @@ Public Class MastersTests
     <Test>
     Public Sub YearIsAddedEditedAndSelected()
         Dim Listed As String = Nothing
+        Dim Earliest As Date
         Ui.WhenShown(Of frmViewFy)(
             Sub(f)
-                Ui.WhenShown(Of frmFY)(Sub(y) Ui.Click(y.cmdSave))
+                Ui.WhenShown(Of frmFY)(
+                    Sub(y)
+                        Earliest = y.txtStartDate.MinDate
+                        Ui.Click(y.cmdSave)
+                    End Sub)
                 Ui.Click(f.cmdAdd)
                 f.dgRecords.CurrentCell = f.dgRecords.Rows(1).Cells(0)
                 Ui.WhenShown(Of frmFY)(
@@ -174,8 +179,9 @@ Public Class MastersTests
             End Sub)
         Main.lblFY.PerformClick()
         Assert.That(Listed, Iz.EqualTo("FY : 2026-2027|Second year"))
-        ' The new year starts the day after the first one ends and becomes the active year.
+        ' The new year starts the day after the first one ends, not earlier, and becomes the active year.
         Assert.That(MyCompany.ActiveFY.FyStartDate, Iz.EqualTo(MyCompany.FirstFY.FyEndDate.AddDays(1)))
+        Assert.That(Earliest, Iz.EqualTo(MyCompany.ActiveFY.FyStartDate))
         Assert.That(MyCompany.Company.CurrentDate, Iz.EqualTo(MyCompany.ActiveFY.FyStartDate))
         Assert.That(Main.lblFY.Text, Iz.EqualTo("Financial Year : Second year"))
     End Sub
