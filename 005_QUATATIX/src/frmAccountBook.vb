@@ -239,7 +239,6 @@ Public Class frmAccountBook
                     frm.Edit(cl)
                 Case VoucherEnum.PurchaseInvoice
                     Dim frm = New frmInvoice
-                    frm.Owner = Me
                     Dim cl = pLinker.AddChild(frm)
                     cl.ContentID = CLng(DRV.Item("VID"))
                     frm.Edit(cl, False)

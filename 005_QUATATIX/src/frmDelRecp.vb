@@ -316,7 +316,7 @@ Public Class frmDelRecp
 
         Dim report As New Stimulsoft.Report.StiReport
         MyCompany.PrintSetup = MyCompany.Database.PrintSetupSelect
-        report.GlobalizationManager.Culture = System.Windows.Forms.Application.CurrentCulture
+        report.GlobalizationManager.Culture = Threading.Thread.CurrentThread.CurrentCulture
 
         Dim dsData As New DataSet
         Dim dtHead As New DataTable
