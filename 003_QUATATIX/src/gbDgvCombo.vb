@@ -29,9 +29,26 @@ Public Class gbDgvCombo
 
         'Add any initialization after the InitializeComponent() call
         SetupRecords()
+        AddHandler DataBindings.CollectionChanged, AddressOf DataBindings_CollectionChanged
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' A binding on Value writes the picked id in the bound property's number type (an Int64 id
+    ''' to an Integer property), as the bindings of .NET convert it; Mono's leave the property
+    ''' unset. gbComboBox's bindings on SelectedValue take it too.
+    ''' </summary>
+    Friend Shared Sub DataBindings_CollectionChanged(sender As Object, e As CollectionChangeEventArgs)
+        Dim b As Binding = TryCast(e.Element, Binding)
+        If e.Action = CollectionChangeAction.Add AndAlso b IsNot Nothing Then AddHandler b.Parse, AddressOf ParseValue
+    End Sub
+
+    Private Shared Sub ParseValue(sender As Object, e As ConvertEventArgs)
+        If e.Value Is Nothing OrElse IsDBNull(e.Value) OrElse e.DesiredType Is Nothing Then Exit Sub
+        Dim t As Type = If(Nullable.GetUnderlyingType(e.DesiredType), e.DesiredType)
+        If t.IsPrimitive AndAlso TypeOf e.Value Is IConvertible Then e.Value = Convert.ChangeType(e.Value, t)
+    End Sub
 
     ''' <summary>
     ''' Raised when the user picks a row, with that row. Setting Value or SelectedItem from code
@@ -419,6 +436,11 @@ Public Class gbDgvCombo
         ' Offset (0, Height) puts the list directly under the box, aligned to its left edge.
         TsDropDown.Show(Me, New Point(0, Height))
         TsDropDown.AutoClose = False
+        ' Mono's drop-down takes every key of the program until a menu dismisses it, which this
+        ' one never is (after its form is gone the next key ends the program); the keys stay with
+        ' the box, as on .NET. The property is Mono's own and missing on .NET.
+        Dim KeyboardActive As Reflection.PropertyInfo = GetType(ToolStrip).GetProperty("KeyboardActive", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        If KeyboardActive IsNot Nothing Then KeyboardActive.SetValue(TsDropDown, False, Nothing)
         ShowCurrent()
     End Sub
 
