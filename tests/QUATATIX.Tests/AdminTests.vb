@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Net.Sockets
-Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
@@ -22,7 +21,13 @@ Public Class AdminTests
 
     <TearDown>
     Public Sub DropCompany()
-        DefaultMain().Hide()
+        ' The next test or fixture gets a fresh main window, which reads its company on Load.
+        Dim main = DefaultMain()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot main).ToList()
+            f.Dispose()
+        Next
+        main.Hide()
+        main.Dispose()
         MyCompany.Database.DisconnectDatabase()
         Directory.Delete(Folder, True)
     End Sub
@@ -32,8 +37,7 @@ Public Class AdminTests
     ''' The program's own frmMain (My.Forms), which the forms call by name, with its window made.
     ''' </summary>
     Private Shared Function DefaultMain() As frmMain
-        Dim forms = GetType(frmMain).Assembly.GetType("QUATATIX.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
-        Dim main As frmMain = forms.GetType().GetProperty("frmMain").GetValue(forms)
+        Dim main = Global.QUATATIX.My.MyProject.Forms.frmMain
         If Not main.IsHandleCreated Then main.Handle.ToString()
         Return main
     End Function
