@@ -37,7 +37,8 @@ Public Class QuickInvoice
 
     End Sub
 
-    Private Sub lnkSearch_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkSearch.LinkClicked
+    Private Sub lnkSearch_Click(sender As Object, e As EventArgs) Handles lnkSearch.Click
+        ' The link has an image and no text, so no link area: under Mono a click raises Click only.
         ' Raises the text as typed, even when empty; the host runs the lookup and sets DataSource.
         RaiseEvent SearchClick(Me.txtInvoice.Text)
     End Sub

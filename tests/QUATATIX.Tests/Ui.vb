@@ -74,6 +74,17 @@ Public Module Ui
     End Sub
 
     ''' <summary>
+    ''' A left click at a point of a control (in its client coordinates), sent to it as the window
+    ''' system's button down and up messages, so that the control finds what lies at that place.
+    ''' </summary>
+    Public Sub ClickAt(ByVal c As Control, ByVal x As Integer, ByVal y As Integer)
+        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic)
+        For Each msg In {&H201, &H202}
+            wndProc.Invoke(c, {System.Windows.Forms.Message.Create(c.Handle, msg, New IntPtr(If(msg = &H201, 1, 0)), New IntPtr(y << 16 Or x))})
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Raises one of a control's events through its protected On... method, e.g. a double click:
     ''' Raise(list, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)).
     ''' </summary>

@@ -345,13 +345,14 @@ Public Class VoucherTests
         inv.Dispose()
         Dim q = Global.QUATATIX.My.MyProject.Forms.frmDashboard.QuickInvoice1
         q.txtInvoice.Text = "INV00001"
-        ClickLink(q.lnkSearch)
+        ' A click on the search image, where it stands.
+        Ui.ClickAt(q.lnkSearch, 13, 13)
         Assert.That(q.lblCustomer.Text, Does.Contain("Ravi"))
         ClickLink(q.lnkInvoice)
         Dim opened = Application.OpenForms.OfType(Of frmInvoice).Single()
         Assert.That(opened.Text, Iz.EqualTo("Invoice : INV00001"))
         q.txtInvoice.Text = "INV00009"
-        ClickLink(q.lnkSearch)
+        Ui.ClickAt(q.lnkSearch, 13, 13)
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved.", "Invoice not found."}))
     End Sub
 
