@@ -23,7 +23,7 @@ Public Class frmItemSelect
         txtTaxAmount.DataBindings.Add("Value", BS, "TaxAmount", False, DataSourceUpdateMode.OnPropertyChanged)
         txtQnt.DataBindings.Add("Value", BS, "OQnt", False, DataSourceUpdateMode.OnPropertyChanged)
         txtTotal.DataBindings.Add("Value", BS, "lineTotal", False, DataSourceUpdateMode.OnPropertyChanged)
-        txtRemark.DataBindings.Add("text", BS, "remark", False, DataSourceUpdateMode.OnPropertyChanged)
+        txtRemark.DataBindings.Add("Text", BS, "remark", False, DataSourceUpdateMode.OnPropertyChanged)
         dgRecords.DataBindings.Add("Datasource", BS, "MeasurementProfile", False, DataSourceUpdateMode.OnPropertyChanged)
 
         bsAttachments.DataSource = itm.attachments
@@ -341,8 +341,9 @@ order by item.title
     End Sub
     Private Sub LoadMsrFrmTemplate(ItemID As Integer, Optional isClear As Boolean = False)
         Dim m As PreviousMsr = Nothing
-        ' msrFrmId is taken from the row currently selected in txtItem, not from itm.
-        m.msrFrmId = txtItem.SelectedItem("msrFrmId")
+        ' msrFrmId is taken from the row currently selected in txtItem, not from itm; an item with
+        ' no measurement form (NULL) has no questions.
+        m.msrFrmId = If(IsDBNull(txtItem.SelectedItem("msrFrmId")), 0, txtItem.SelectedItem("msrFrmId"))
         m.ItemId = ItemID
         m.A_AccId = itm.CustId
         m.ClearForm = isClear

@@ -51,6 +51,20 @@ Public Class frmJobReg
         Rpt.ReportPeriod = MyCompany.SysConfig.Item(SysConfigEnum.DateSearchField).IntVal
         QuickFindReportDialog1.CustomersDatasource = MyCompany.Database.CustomerSelect()
         If QuickFindReportDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            QuickFindRows()
+            Me.MdiParent = Parn
+            Me.Show()
+            Me.WindowState = FormWindowState.Maximized
+        Else
+            Dispose()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The rows of the quick find's answer; ExecuteReport reads them again while the register has
+    ''' no filter of its own (Rpt.SQL is Nothing).
+    ''' </summary>
+    Private Sub QuickFindRows()
             Select Case QuickFindReportDialog1.ReportConfig.LookIN
                 Case QuickFindLookINEnum.InvoiceNumber
                     MyCompany.Database.VoucherItemSelectByInvoiceNumber(Rpt.Table, QuickFindReportDialog1.ReportConfig.InvoiceNumber)
@@ -68,13 +82,6 @@ Public Class frmJobReg
                     dgRecords.DataSource = BS
 
             End Select
-
-            Me.MdiParent = Parn
-            Me.Show()
-            Me.WindowState = FormWindowState.Maximized
-        Else
-            Dispose()
-        End If
     End Sub
 
     ''' <summary>
@@ -186,6 +193,7 @@ Public Class frmJobReg
     End Sub
 
     Private Sub ExecuteReport()
+        If IsNothing(Rpt.SQL) Then QuickFindRows() : Exit Sub
 
         manager.DoubleBuffered(dgRecords.Grid, True)
         lblPeriod.Text = manager.ReportTitle(Rpt, False)

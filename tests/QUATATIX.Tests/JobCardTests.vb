@@ -263,6 +263,17 @@ Public Class JobCardTests
         Dim found = Application.OpenForms.OfType(Of frmJobReg).Last
         Assert.That(Listed(found), Iz.EqualTo({"INV00002"}))
         Assert.That(found.lblBalance.Text, Does.StartWith("Balance"))
+        ' A process allotted from the found row: the register reads its own rows again.
+        Ui.WhenShown(Of frmWorkAllocation)(
+            Sub(f)
+                f.txtWorkerCategory.SelectedValue = WorkerLookupEnum.ShowAllWorkers
+                f.txtWorker.SelectedValue = Tailor
+                Ui.Click(f.cmdUpdateProcess)
+                Ui.Click(f.cmdCLose)
+            End Sub)
+        Ui.Raise(found.dgRecords.Grid, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.That(Listed(found), Iz.EqualTo({"INV00002"}))
+        Assert.That(found.dgRecords.Grid.Rows(0).DataBoundItem("CurrentWorker"), Iz.EqualTo("Ravi"))
 
         Ui.WhenShown(Of frmQuickFind)(
             Sub(f)

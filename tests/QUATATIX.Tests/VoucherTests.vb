@@ -79,11 +79,12 @@ Public Class VoucherTests
     ''' <summary>
     ''' Adds a line through the item dialog: picks the item by id and sets the quantity.
     ''' </summary>
-    Private Sub AddLine(inv As frmInvoice, itemId As Integer, qty As Decimal)
+    Private Sub AddLine(inv As frmInvoice, itemId As Integer, qty As Decimal, Optional remark As String = "")
         Ui.WhenShown(Of frmItemSelect)(
             Sub(f)
                 Pick(f.txtItem, itemId)
                 Enter(f.txtQnt, qty.ToString)
+                f.txtRemark.Text = remark
                 Ui.Click(f.GbButton1)
             End Sub)
         Ui.Click(inv.GbButton1)
@@ -145,7 +146,7 @@ Public Class VoucherTests
             b.Save(pic)
         End Using
         Dim inv = NewInvoice(Customer1)
-        AddLine(inv, Shirt, 2)
+        AddLine(inv, Shirt, 2, "Cotton white")
         Ui.WhenShown(Of frmItemSelect)(
             Sub(f)
                 Pick(f.txtItem, Alteration)
@@ -170,18 +171,22 @@ Public Class VoucherTests
         Assert.That(vc.ItemArray.Select(Function(v) CStr(v)), Iz.EqualTo({"2200", "Main Road", "9000000001"}))
         Assert.That(Scalar("select answervalue from VoucherItemMsr where quesid = 1"), Iz.EqualTo("40"))
         Assert.That(Scalar("select remark from VoucherItemAttachment"), Iz.EqualTo("Cloth"))
+        Assert.That(Scalar("select remark from VoucherItem where ItemId = " & Shirt), Iz.EqualTo("Cotton white"))
 
         inv = OpenInvoice(1)
         Assert.That(inv.dgItems.Grid.Rows.Count, Iz.EqualTo(2))
         Assert.That(inv.txtGtotal.Value, Iz.EqualTo(2200D))
         Assert.That(inv.txtReceiptAmount.Value, Iz.EqualTo(400D))
+        Dim remark As String = Nothing
         Ui.WhenShown(Of frmItemSelect)(
             Sub(f)
+                remark = f.txtRemark.Text
                 Enter(f.txtQnt, "3")
                 Ui.Click(f.GbButton1)
             End Sub)
         inv.dgItems.Grid.CurrentCell = inv.dgItems.Grid.Rows(0).Cells(inv.dgItems.Grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
         Ui.Raise(inv.dgItems, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.That(remark, Iz.EqualTo("Cotton white"))
         Ui.Click(inv.cmdSave)
         ' The customer owes the total less the advance taken into cash.
         Dim today = MyCompany.Company.CurrentDate
@@ -354,6 +359,20 @@ Public Class VoucherTests
         q.txtInvoice.Text = "INV00009"
         Ui.ClickAt(q.lnkSearch, 13, 13)
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved.", "Invoice not found."}))
+    End Sub
+
+    ''' <summary>
+    ''' A service item with no measurement form goes on the invoice like any other, with no
+    ''' measurement questions.
+    ''' </summary>
+    <Test>
+    Public Sub ServiceItemWithoutMeasurementFormIsInvoiced()
+        Dim kurta = NewItem("Kurta", 300, YesNoEnum.Yes, Nothing)
+        Dim inv = NewInvoice(Customer1)
+        AddLine(inv, kurta, 1)
+        Ui.Click(inv.cmdSave)
+        Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
+        Assert.That(Scalar("select count(*) from VoucherItem where ItemId = " & kurta), Iz.EqualTo(1))
     End Sub
 
     ''' <summary>
