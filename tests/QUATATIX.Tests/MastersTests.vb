@@ -298,8 +298,9 @@ Public Class MastersTests
         c.txtMobile.Text = "98450"
         Enter(c.txtOpeningBalance, "250")
         Ui.Click(c.cmdSave)
-        Ui.Click(v.cmdNew)
+        ' "Save" opens the blank form for the next customer in front.
         c = Child(Of frmCustomer)()
+        Assert.That(Main.ActiveMdiChild, Iz.SameAs(c))
         Assert.That(c.txtAccCode.Text, Iz.EqualTo("C00002"))
         c.txtTitle.Text = "Bina Das"
         Ui.Click(c.cmdSave)

@@ -261,7 +261,8 @@ Public Class VoucherTests
 
     ''' <summary>
     ''' In the main window a receipt and a journal from the dashboard are drawn, and closed they
-    ''' leave the dashboard filling the window; an invoice opened from the voucher register closes.
+    ''' leave the dashboard filling the window; an invoice opened from the voucher register closes
+    ''' back to the register.
     ''' </summary>
     <Test>
     Public Sub VouchersAreDrawnInTheMainWindowAndCloseToTheDashboard()
@@ -298,6 +299,7 @@ Public Class VoucherTests
         RemoveHandler Application.ThreadException, onError
         Assert.That(errors, Iz.Empty)
         Assert.That(inv.IsDisposed, Iz.True)
+        Assert.That(Main.ActiveMdiChild, Iz.SameAs(reg))
     End Sub
 
     ''' <summary>
