@@ -201,6 +201,7 @@ Public Class frmDashboard
         Select Case e.TaskPerform
             Case gbLinker.gbTask.UpdateParentDG
                 RefreshHighlights()
+                ShowSalesChart()
             Case gbLinker.gbTask.OpenNewForm
                 ' A voucher saved with "save and new" asks for a fresh form of its own type.
                 Dim f As Form = CType(Activator.CreateInstance(e.Child.Form.GetType), Form)

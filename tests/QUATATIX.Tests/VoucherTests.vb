@@ -165,6 +165,9 @@ Public Class VoucherTests
         Enter(inv.txtReceiptAmount, "400")
         Ui.Click(inv.cmdSave)
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
+        ' The dashboard's month chart has the invoice's bar at once.
+        Dim bars = CType(Global.QUATATIX.My.MyProject.Forms.frmDashboard.SalesChart1.chartStat.DataSource, DataTable)
+        Assert.That(bars.Rows.Cast(Of DataRow).Select(Function(r) CDec(r("TotalSales"))), Iz.EqualTo({2200D}))
         inv.Dispose()
         Dim vc = MyCompany.Database.ExecuteSql("select gtotal, Address, contact from Voucher").Rows(0)
         Assert.That(vc.ItemArray.Select(Function(v) CStr(v)), Iz.EqualTo({"2200", "Main Road", "9000000001"}))
