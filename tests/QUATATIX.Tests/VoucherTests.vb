@@ -166,6 +166,9 @@ Public Class VoucherTests
         Enter(inv.txtReceiptAmount, "400")
         Ui.Click(inv.cmdSave)
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
+        ' The dashboard's month chart has the invoice's bar at once.
+        Dim bars = CType(Global.QUATATIX.My.MyProject.Forms.frmDashboard.SalesChart1.chartStat.DataSource, DataTable)
+        Assert.That(bars.Rows.Cast(Of DataRow).Select(Function(r) CDec(r("TotalSales"))), Iz.EqualTo({2200D}))
         inv.Dispose()
         Dim vc = MyCompany.Database.ExecuteSql("select gtotal, Address, contact from Voucher").Rows(0)
         Assert.That(vc.ItemArray.Select(Function(v) CStr(v)), Iz.EqualTo({"2200", "Main Road", "9000000001"}))
@@ -266,7 +269,8 @@ Public Class VoucherTests
 
     ''' <summary>
     ''' In the main window a receipt and a journal from the dashboard are drawn, and closed they
-    ''' leave the dashboard filling the window; an invoice opened from the voucher register closes.
+    ''' leave the dashboard filling the window; an invoice opened from the voucher register closes
+    ''' back to the register.
     ''' </summary>
     <Test>
     Public Sub VouchersAreDrawnInTheMainWindowAndCloseToTheDashboard()
@@ -303,6 +307,7 @@ Public Class VoucherTests
         RemoveHandler Application.ThreadException, onError
         Assert.That(errors, Iz.Empty)
         Assert.That(inv.IsDisposed, Iz.True)
+        Assert.That(Main.ActiveMdiChild, Iz.SameAs(reg))
     End Sub
 
     ''' <summary>
