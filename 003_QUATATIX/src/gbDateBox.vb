@@ -51,6 +51,10 @@ Public Class gbDateBox
             Return Thread.CurrentThread.CurrentCulture.DateTimeFormat.ShortDatePattern
         End Get
     End Property
+    ' Raised when the user types, empties or picks a date, so a binding on Value with
+    ' OnPropertyChanged writes it back: .NET's bindings write on validation too, Mono's only on this
+    ' event.
+    Public Event ValueChanged As EventHandler
     Private _Val As Date? = Nothing
     Public Property Value As Date?
         Get
@@ -198,6 +202,7 @@ Public Class gbDateBox
             ' parsing it again.
             Me.Value = e.Start
             ManualEdit = False
+            RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End If
         If Not TsDropDown Is Nothing Then
             TsDropDown.Close()
@@ -234,6 +239,7 @@ Public Class gbDateBox
                 _Val = Nothing
                 ShowError()
             End If
+            RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End If
     End Sub
 

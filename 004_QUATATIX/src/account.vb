@@ -302,7 +302,7 @@ Public Class account
         If Not IsDBNull(dr("contact")) Then contact = dr("contact")
         If Not IsDBNull(dr("mobile")) Then mobile = dr("mobile")
         If Not IsDBNull(dr("email")) Then email = dr("email")
-        If Not IsDBNull(dr("dob")) Then dob = dr("dob")
+        If Not IsDBNull(dr("dob")) Then dob = CDate(dr("dob"))
         If Not IsDBNull(dr("imageid")) Then imageid = dr("imageid")
         If Not IsDBNull(dr("remark")) Then remark = dr("remark")
         If Not IsDBNull(dr("custom1")) Then Custom1 = dr("custom1")

@@ -38,9 +38,9 @@ Public Class frmCustomer
         txtContact.DataBindings.Add("Text", BS, "contact", False, DataSourceUpdateMode.OnPropertyChanged)
         txtMobile.DataBindings.Add("Text", BS, "mobile", False, DataSourceUpdateMode.OnPropertyChanged)
         txtEmail.DataBindings.Add("Text", BS, "email", False, DataSourceUpdateMode.OnPropertyChanged)
-        ' Formatting is enabled and Nothing is the null value, so an account without a date of
-        ' birth shows an empty box and does not raise a binding error.
-        txtDOB.DataBindings.Add("Value", BS, "dob", True, DataSourceUpdateMode.OnPropertyChanged, Nothing)
+        ' Formatting is enabled and Nothing is the null value both ways, so an account without a date
+        ' of birth shows an empty box and an emptied box writes no date (Mono's default is DBNull).
+        txtDOB.DataBindings.Add("Value", BS, "dob", True, DataSourceUpdateMode.OnPropertyChanged, Nothing).DataSourceNullValue = Nothing
         txtRemark.DataBindings.Add("Text", BS, "remark", False, DataSourceUpdateMode.OnPropertyChanged)
         txtCountry.DataBindings.Add("SelectedValue", BS, "CountryId", False, DataSourceUpdateMode.OnPropertyChanged)
         txtState.DataBindings.Add("SelectedValue", BS, "StateId", False, DataSourceUpdateMode.OnPropertyChanged)

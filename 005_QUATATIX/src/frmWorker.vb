@@ -76,8 +76,9 @@ Public Class frmWorker
         txtMobile.DataBindings.Add("Text", BS, "mobile", False, DataSourceUpdateMode.OnPropertyChanged)
         txtEmail.DataBindings.Add("Text", BS, "email", False, DataSourceUpdateMode.OnPropertyChanged)
 
-        ' Formatting is on with a Nothing null value, so a cleared date box writes Nothing to dob.
-        txtDOB.DataBindings.Add("Value", BS, "dob", True, DataSourceUpdateMode.OnPropertyChanged, Nothing)
+        ' Formatting is on with Nothing as the null value on both sides, so a cleared date box
+        ' writes Nothing to dob (Mono's default data source null value, DBNull, fails on dob).
+        txtDOB.DataBindings.Add("Value", BS, "dob", True, DataSourceUpdateMode.OnPropertyChanged, Nothing).DataSourceNullValue = Nothing
         txtRemark.DataBindings.Add("Text", BS, "remark", False, DataSourceUpdateMode.OnPropertyChanged)
 
         txtCountry.DataBindings.Add("SelectedValue", BS, "CountryId", False, DataSourceUpdateMode.OnPropertyChanged)

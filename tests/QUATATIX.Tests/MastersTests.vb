@@ -69,10 +69,11 @@ Public Class MastersTests
     End Sub
 
     ''' <summary>
-    ''' Types an amount and leaves the box, which is when it takes the value.
+    ''' Types into a number or date box and leaves it, which is when it takes the value.
     ''' </summary>
-    Private Sub Enter(ByVal Box As gbNumBox, ByVal Amount As String)
-        Box.Text = Amount
+    Private Sub Enter(ByVal Box As gbTextBox, ByVal Typed As String)
+        Ui.Raise(Box, "OnKeyDown", New KeyEventArgs(Keys.D1))
+        Box.Text = Typed
         GetType(Control).GetMethod("OnValidating", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Box, {New CancelEventArgs})
     End Sub
 
@@ -296,6 +297,7 @@ Public Class MastersTests
         Assert.That(Ui.Messages, Iz.EqualTo({"Customer title is required!"}))
         c.txtTitle.Text = "Asha Rao"
         c.txtMobile.Text = "98450"
+        Enter(c.txtDOB, "12/05/1990")
         Enter(c.txtOpeningBalance, "250")
         Ui.Click(c.cmdSave)
         Ui.Click(v.cmdNew)
@@ -309,8 +311,11 @@ Public Class MastersTests
         Ui.Click(v.cmdEdit)
         c = Child(Of frmCustomer)()
         Assert.That(c.txtOpeningBalance.Value, Iz.EqualTo(250))
+        Assert.That(c.txtDOB.Value, Iz.EqualTo(New Date(1990, 5, 12)))
         c.txtTitle.Text = "Asha R. Rao"
+        Enter(c.txtDOB, "")
         Ui.Click(c.cmdSave)
+        Assert.That(Scalar("select count(*) from account where dob is null and title='Asha R. Rao'"), Iz.EqualTo(1))
         v.txtSearch.Text = ""
         Assert.That(Titles(v.dgRecords), Iz.EqualTo({"Asha R. Rao", "Bina Das"}))
 
@@ -452,20 +457,26 @@ Public Class MastersTests
                 f.txtTitle.Text = "Ravi"
                 f.txtCategory.SelectedValue = 2
                 Enter(f.txtOpeningBalance, "300")
+                ' A date picked in the box's calendar.
+                Dim Cal = GetType(gbDateBox).GetProperty("DatePick", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f.txtDOB)
+                Ui.Raise(Cal, "OnDateSelected", New DateRangeEventArgs(New Date(1985, 3, 9), New Date(1985, 3, 9)))
                 Ui.Click(f.cmdSave)
             End Sub)
         Ui.Click(v.cmdNew)
         Assert.That(Ui.Messages, Iz.EqualTo({"Customer title is required!"}))
         v.txtSearch.Text = "Ravi"
         Dim Balance As Decimal
+        Dim Dob As Date?
         Ui.WhenShown(Of frmWorker)(
             Sub(f)
                 Balance = f.txtOpeningBalance.Value
+                Dob = f.txtDOB.Value
                 f.txtTitle.Text = "Ravi Kumar"
                 Ui.Click(f.cmdSave)
             End Sub)
         Ui.Click(v.cmdEdit)
         Assert.That(Balance, Iz.EqualTo(300))
+        Assert.That(Dob, Iz.EqualTo(New Date(1985, 3, 9)))
         ' Search in the third field, the worker's category.
         v.cmbSearchIn.SelectedIndex = 2
         v.txtSearch.Text = "Stitch"
