@@ -263,6 +263,26 @@ Public Class MastersTests
         v.txtSearch.Text = ""
         Assert.That(Titles(v.dgRecords), Has.Member("Shop Rent").And.Member("Rent").And.No.Member("Office Rent"))
         Assert.That(Scalar("select p.amount from account a join VoucherPosting p on p.AccId=a.PkID where a.code='officerent'"), Iz.EqualTo(-200))
+
+        ' A bank account keeps the bank details of its form, given and edited.
+        Ui.Click(a.cmdCancel)
+        Ui.Click(v.cmdNew)
+        a = Child(Of frmAccount)()
+        a.txtTitle.Text = "HDFC Bank Current AC"
+        a.txtType.SelectedValue = 19
+        Assert.That(a.grpBankDetails.Visible, Iz.True)
+        a.txtBankName.Text = "HDFC Bank"
+        a.txtBankAccNum.Text = "50100123"
+        a.txtBankCode.Text = "HDFC0000240"
+        Ui.Click(a.cmdSave)
+        v.txtSearch.Text = "HDFC"
+        Ui.Click(v.cmdEdit)
+        a = Child(Of frmAccount)()
+        Assert.That({a.txtBankName.Text, a.txtBankAccNum.Text, a.txtBankCode.Text}, Iz.EqualTo({"HDFC Bank", "50100123", "HDFC0000240"}))
+        a.txtBankAccNum.Text = "50100999"
+        Ui.Click(a.cmdSave)
+        Assert.That(MyCompany.Database.ExecuteSql("select BankName, BankAccountNumber, BankCode from account where code='hdfcbankcurrentac'").Rows(0).ItemArray,
+                    Iz.EqualTo({"HDFC Bank", "50100999", "HDFC0000240"}))
     End Sub
 
     <Test>

@@ -96,11 +96,11 @@ left join PreviousVisits on account.pkid =PreviousVisits.A_AccId
                 Insert into account
 (code,acctype,catid,gender,honorific,maritalstatus,title,address,contact,mobile,email,dob,remark,imageid,
 CountryId,StateId,CityId,StatusTag,Company,custom1,custom2,custom3,custom4,custom5,
-AllowedDiscount,CreditLimit,CreditDays,MngBB,preferred_PL_ID,TaxRate,TaxClassID,isDefault,GroupNature,ReadOnly)
+AllowedDiscount,CreditLimit,CreditDays,MngBB,preferred_PL_ID,TaxRate,TaxClassID,isDefault,GroupNature,ReadOnly,BankName,BankAccountNumber,BankCode)
 values
 (@code,@acctype,@catid,@gender,@honorific,@maritalstatus,@title,@address,@contact,@mobile,@email,@dob,@remark,@imageid,
 @CountryId,@StateId,@CityId,@StatusTag,@company,@custom1,@custom2,@custom3,@custom4,@custom5,
-@AllowedDiscount,@CreditLimit,@CreditDays,@MngBB,@preferred_PL_ID,@TaxRate,@TaxClassID,@isDefault,@GroupNature,@ReadOnly)
+@AllowedDiscount,@CreditLimit,@CreditDays,@MngBB,@preferred_PL_ID,@TaxRate,@TaxClassID,@isDefault,@GroupNature,@ReadOnly,@BankName,@BankAccountNumber,@BankCode)
               </c>
                 csql = xelem.Value
 
@@ -112,7 +112,7 @@ title=@title,address=@address,contact=@contact,mobile=@mobile,email=@email,dob=@
 CountryId=@CountryId,StateId=@StateId,CityId=@CityId,StatusTag=@StatusTag,company=@company,
 custom1=@custom1,custom2=@custom2,custom3=@custom3,custom4=@custom4,custom5=@custom5,AllowedDiscount=@AllowedDiscount,
 CreditLimit=@CreditLimit,CreditDays=@CreditDays,MngBB=@MngBB,preferred_PL_ID=@preferred_PL_ID,TaxRate=@TaxRate,
-TaxClassID=@TaxClassID,isDefault=@isDefault,GroupNature=@GroupNature,ReadOnly=@ReadOnly
+TaxClassID=@TaxClassID,isDefault=@isDefault,GroupNature=@GroupNature,ReadOnly=@ReadOnly,BankName=@BankName,BankAccountNumber=@BankAccountNumber,BankCode=@BankCode
  where PkId=@PkId
               </c>
                 csql = xelem.Value
@@ -161,6 +161,9 @@ TaxClassID=@TaxClassID,isDefault=@isDefault,GroupNature=@GroupNature,ReadOnly=@R
             SqlCommand.Parameters.Add("isDefault", DbType.Single).Value = O.isDefault
             SqlCommand.Parameters.Add("GroupNature", DbType.Single).Value = O.GroupNature
             SqlCommand.Parameters.Add("ReadOnly", DbType.Single).Value = O.ReadOnlyAcc
+            SqlCommand.Parameters.Add("BankName", DbType.String).Value = O.BankName
+            SqlCommand.Parameters.Add("BankAccountNumber", DbType.String).Value = O.BankAccountNumber
+            SqlCommand.Parameters.Add("BankCode", DbType.String).Value = O.BankCode
         End If
         Try
             SqlCommand.ExecuteNonQuery()
