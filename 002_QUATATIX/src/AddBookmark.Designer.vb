@@ -28,6 +28,7 @@ Partial Class AddBookmark
         '
         'lnkAdd
         '
+        Me.lnkAdd.AutoSize = True
         Me.lnkAdd.Image = CType(resources.GetObject("lnkAdd.Image"), System.Drawing.Image)
         Me.lnkAdd.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.lnkAdd.Location = New System.Drawing.Point(3, 0)
@@ -36,7 +37,7 @@ Partial Class AddBookmark
         Me.lnkAdd.TabIndex = 0
         Me.lnkAdd.TabStop = True
         Me.lnkAdd.Text = "Add to bookmarks"
-        Me.lnkAdd.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.lnkAdd.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'AddBookmark
         '

@@ -62,7 +62,9 @@ Public Class StartTests
         Dim list = dash.Shortcuts1.lvShortCuts
         list.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = "master_customers").Selected = True
         Ui.Raise(list, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-        Ui.Raise(dash.AddBookmark1.lnkAdd, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(dash.AddBookmark1.lnkAdd.Links(0)))
+        ' A mouse click in the middle of the link.
+        Dim lnk = dash.AddBookmark1.lnkAdd
+        Ui.ClickAt(lnk, lnk.Width \ 2, lnk.Height \ 2)
 
         Dim reloaded As New BookmarkBL With {.FilePath = MyBookmarks.FilePath}
         reloaded.Load()
