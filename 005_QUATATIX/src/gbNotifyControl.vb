@@ -33,13 +33,16 @@ Public Class gbNotifyControl : Implements IDisposable
         Me.Sender = s
 
         TsHost = New ToolStripControlHost(G)
-        TsHost.AutoSize = False
+        TsHost.AutoSize = True
 
         TsDropDown = New ToolStripDropDown
         TsDropDown.AutoClose = False
         TsDropDown.Items.Add(TsHost)
         TsDropDown.AllowTransparency = True
         TsDropDown.Opacity = 0
+        ' Laid out, the drop-down takes the guest in and scales it to its font (under Mono to about
+        ' 1.4 times its designed size); the host follows it and the place is taken from that size.
+        TsDropDown.PerformLayout()
 
         Dim ws As Rectangle = Screen.PrimaryScreen.WorkingArea
         Dim Y As Integer = ws.Bottom - G.Height

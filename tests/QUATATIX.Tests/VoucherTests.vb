@@ -426,6 +426,20 @@ Public Class VoucherTests
         Assert.That(query, Does.Contain("to=9000000001&&"))
         Assert.That(query, Does.Contain("text=Hi Asha, Inv. INV00001 is genrated. Of Amount Rs 1000"))
     End Sub
+
+    ''' <summary>
+    ''' Picked in a new invoice, a customer's panel, scaled to the screen's font, stands whole on
+    ''' the screen.
+    ''' </summary>
+    <Test>
+    Public Sub CustomerPanelStandsWholeOnScreen()
+        Dim inv = NewInvoice(Customer1)
+        Dim panel = CType(GetType(frmInvoice).GetField("CustomerInfoPopup", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(inv), Control)
+        Dim shown = panel.Parent.RectangleToScreen(panel.Parent.ClientRectangle)
+        Assert.That(shown.Contains(panel.RectangleToScreen(panel.ClientRectangle)), Iz.True)
+        Assert.That(Screen.PrimaryScreen.WorkingArea.Contains(shown), Iz.True)
+    End Sub
+
     Private Sub Mouse(c As Control, what As String, x As Integer, y As Integer)
         Ui.Raise(c, what, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
