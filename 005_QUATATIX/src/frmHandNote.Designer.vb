@@ -157,7 +157,7 @@ Partial Class frmHandNote
         '
         'ToolStripButton1
         '
-        Me.ToolStripButton1.BackColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.ToolStripButton1.BackColor = System.Drawing.Color.Black
         Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton1.Name = "ToolStripButton1"
         Me.ToolStripButton1.Size = New System.Drawing.Size(23, 36)

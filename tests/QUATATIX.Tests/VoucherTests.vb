@@ -506,6 +506,8 @@ Public Class VoucherTests
         For Each r As DataRow In files.Rows
             Using b As New Drawing.Bitmap(CStr(r("path")).Replace("\", "/"))
                 Assert.That(b.Width, Iz.GreaterThan(0))
+                ' The hand note's first stroke, from (10, 10), in the pen's black.
+                If CStr(r("remark")) = "Hand Note" Then Assert.That(b.GetPixel(10, 10).ToArgb, Iz.EqualTo(Drawing.Color.Black.ToArgb))
             End Using
         Next
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
