@@ -450,6 +450,20 @@ Public Class VoucherTests
         Assert.That(query, Does.Contain("to=9000000001&&"))
         Assert.That(query, Does.Contain("text=Hi Asha, Inv. INV00001 is genrated. Of Amount Rs 1000"))
     End Sub
+
+    ''' <summary>
+    ''' Picked in a new invoice, a customer's panel, scaled to the screen's font, stands whole on
+    ''' the screen.
+    ''' </summary>
+    <Test>
+    Public Sub CustomerPanelStandsWholeOnScreen()
+        Dim inv = NewInvoice(Customer1)
+        Dim panel = CType(GetType(frmInvoice).GetField("CustomerInfoPopup", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(inv), Control)
+        Dim shown = panel.Parent.RectangleToScreen(panel.Parent.ClientRectangle)
+        Assert.That(shown.Contains(panel.RectangleToScreen(panel.ClientRectangle)), Iz.True)
+        Assert.That(Screen.PrimaryScreen.WorkingArea.Contains(shown), Iz.True)
+    End Sub
+
     Private Sub Mouse(c As Control, what As String, x As Integer, y As Integer)
         Ui.Raise(c, what, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
@@ -516,6 +530,8 @@ Public Class VoucherTests
         For Each r As DataRow In files.Rows
             Using b As New Drawing.Bitmap(CStr(r("path")).Replace("\", "/"))
                 Assert.That(b.Width, Iz.GreaterThan(0))
+                ' The hand note's first stroke, from (10, 10), in the pen's black.
+                If CStr(r("remark")) = "Hand Note" Then Assert.That(b.GetPixel(10, 10).ToArgb, Iz.EqualTo(Drawing.Color.Black.ToArgb))
             End Using
         Next
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
