@@ -145,7 +145,7 @@ Module manager
         End Using
     End Sub
     Public Function CurrentDateLabel() As String
-        Return FormatDateTime(MyCompany.Company.CurrentDate, DateFormat.ShortDate) & ", " & WeekdayName(Weekday(MyCompany.Company.CurrentDate, FirstDayOfWeek.Monday))
+        Return FormatDateTime(MyCompany.Company.CurrentDate, DateFormat.ShortDate) & ", " & WeekdayName(Weekday(MyCompany.Company.CurrentDate, FirstDayOfWeek.Monday), False, FirstDayOfWeek.Monday)
     End Function
 
     Private Function ThumbnailCallback() As Boolean

@@ -202,6 +202,9 @@ Public Class MastersTests
 
     <Test>
     Public Sub CurrentDateIsChangedWithinTheYear()
+        ' In India's culture, the new company's default, the week starts on Sunday.
+        MyCompany.Company.Culture = "en-IN"
+        MyCompany.Company.SendToDB(MyCompany.Database)
         Dim NewDate = MyCompany.ActiveFY.FyStartDate.AddDays(10)
         Dim MaxDate As Date
         Ui.WhenShown(Of frmChangeDate)(
@@ -215,7 +218,7 @@ Public Class MastersTests
         Dim c As New company
         MyCompany.Database.CompanySelect(c)
         Assert.That(c.CurrentDate, Iz.EqualTo(NewDate))
-        Assert.That(Main.lblCurrentDate.Text, Does.StartWith("Current Date : " & NewDate.ToString("dd/MM/yyyy")))
+        Assert.That(Main.lblCurrentDate.Text, Iz.EqualTo("Current Date : " & NewDate.ToString("dd/MM/yyyy, dddd")))
         ' The next dialog still waits for its user.
         Dim Shown As Boolean
         Ui.WhenShown(Of frmViewFy)(
