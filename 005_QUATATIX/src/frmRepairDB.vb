@@ -25,10 +25,11 @@ Public Class frmRepairDB
         Try
             Dim request As HttpWebRequest = HttpWebRequest.Create(address)
             request.KeepAlive = False
-            Dim response As HttpWebResponse = request.GetResponse()
-            Dim strm As Stream = response.GetResponseStream()
-            Dim reader As New StreamReader(strm)
-            CheckResponse(reader.ReadToEnd())
+            Using response As HttpWebResponse = request.GetResponse()
+                Dim strm As Stream = response.GetResponseStream()
+                Dim reader As New StreamReader(strm)
+                CheckResponse(reader.ReadToEnd())
+            End Using
         Catch ex As Exception
             manager.MsgBox(ex.Message, MsgBoxStyle.OkOnly, "")
         End Try

@@ -237,23 +237,31 @@ Public Class AdminTests
         Dim gateway = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "..", "..", "stubs", "Gateway", "bin", "Release", "net48", "Gateway.exe")
         Dim server = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", """" & gateway & """ " & port & " """ & Path.Combine(Folder, "sms.log") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim url = Global.QUATATIX.My.MySettings.Default("LicenseServerUrl")
+        Dim started As Date
         Try
             WaitFor(Function() server.StandardOutput.Peek() >= 0)
+            started = Now
             Global.QUATATIX.My.MySettings.Default("LicenseServerUrl") = "http://127.0.0.1:" & port
             Ui.WhenShown(Of frmRepairDB)(
                 Sub(f)
                     f.txtEmail.Text = "owner@shop"
                     f.txtPassword.Text = "secret"
                     f.txtLicenseNumber.Text = "LIC-0001"
-                    Ui.Click(f.GbButton1)
+                    For n = 1 To 3
+                        Ui.Click(f.GbButton1)
+                    Next
                     Ui.Click(f.GbButton2)
                 End Sub)
-            Call New frmRepairDB().ShowRepair()
+            Using Ui.FreeConnectionsLater("http://127.0.0.1:" & port)
+                Call New frmRepairDB().ShowRepair()
+            End Using
         Finally
             Global.QUATATIX.My.MySettings.Default("LicenseServerUrl") = url
             server.Kill()
         End Try
-        Assert.That(Ui.Messages, Iz.EqualTo({"Invalid license number!"}))
+        ' Each try is refused at once, the third too.
+        Assert.That(Ui.Messages, Iz.EqualTo(Enumerable.Repeat("Invalid license number!", 3)))
+        Assert.That(Now, Iz.LessThan(started.AddSeconds(5)), "The third try waited for a connection.")
         Assert.That(IsRegistered, Iz.False)
         Ui.WhenShown(Of frmAbout)(
             Sub(f)

@@ -94,6 +94,15 @@ Public Module Ui
     End Sub
 
     ''' <summary>
+    ''' Unless disposed first, lets the program open more connections to a server after 5 seconds:
+    ''' a request still waiting there for one of its two connections then goes on instead of
+    ''' failing after its 100 s timeout, so a test that checks the time fails fast.
+    ''' </summary>
+    Public Function FreeConnectionsLater(ByVal url As String) As IDisposable
+        Return New Threading.Timer(Sub(s) Net.ServicePointManager.FindServicePoint(New Uri(url)).ConnectionLimit = 100, Nothing, 5000, Threading.Timeout.Infinite)
+    End Function
+
+    ''' <summary>
     ''' An empty folder for the program's data.
     ''' </summary>
     Public Function NewFolder() As String
