@@ -258,10 +258,11 @@ Public Class SmsSender
             ' as they are when the thread runs.
             Dim RESTful As System.Net.HttpWebRequest = System.Net.WebRequest.Create(Connection.ConnectionString(M))
             RESTful.KeepAlive = False
-            Dim RESTfulResponse As System.Net.HttpWebResponse = RESTful.GetResponse
-            Dim responseStream As System.IO.Stream = RESTfulResponse.GetResponseStream()
-            Dim responseStreamReader As New System.IO.StreamReader(responseStream)
-            SetGlobalMessage(responseStreamReader.ReadToEnd())
+            Using RESTfulResponse As System.Net.HttpWebResponse = RESTful.GetResponse
+                Dim responseStream As System.IO.Stream = RESTfulResponse.GetResponseStream()
+                Dim responseStreamReader As New System.IO.StreamReader(responseStream)
+                SetGlobalMessage(responseStreamReader.ReadToEnd())
+            End Using
         Catch ex As Exception
             ' GetResponse throws WebException on an HTTP error status, so gateway rejections also
             ' end up here.

@@ -401,7 +401,6 @@ Public Class VoucherTests
         Dim gateway As New Net.HttpListener
         gateway.Prefixes.Add("http://127.0.0.1:" & port & "/")
         gateway.Start()
-        Dim received = gateway.BeginGetContext(Nothing, Nothing)
         sSender.Connection.BaseUrl = "http://127.0.0.1:" & port & "/sms/send"
         Dim inv = NewInvoice(Customer1)
         Ui.WhenShown(Of frmFormConfig)(
@@ -415,16 +414,31 @@ Public Class VoucherTests
         AddLine(inv, Shirt, 2)
         Ui.Click(inv.cmdSave)
         Assert.That(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text.Contains("Invoice") AndAlso Not TypeOf f Is frmInvoice), Iz.True)
-        Dim until = Now.AddSeconds(10)
-        While Not received.IsCompleted AndAlso Now < until
-            Application.DoEvents()
-        End While
-        Dim ctx = gateway.EndGetContext(received)
-        Dim query = Uri.UnescapeDataString(ctx.Request.Url.Query)
-        ctx.Response.Close()
+        ' Each of three invoices in a row sends its SMS.
+        For n = 2 To 3
+            inv = NewInvoice(Customer1)
+            AddLine(inv, Shirt, 2)
+            Ui.Click(inv.cmdSave)
+        Next
+        Dim queries As New List(Of String)
+        Dim sent = Now
+        Dim received = gateway.BeginGetContext(Nothing, Nothing)
+        Using Ui.FreeConnectionsLater(sSender.Connection.BaseUrl)
+            While queries.Count < 3 AndAlso Now < sent.AddSeconds(10)
+                Application.DoEvents()
+                If received.IsCompleted Then
+                    Dim ctx = gateway.EndGetContext(received)
+                    queries.Add(Uri.UnescapeDataString(ctx.Request.Url.Query))
+                    ctx.Response.Close()
+                    received = gateway.BeginGetContext(Nothing, Nothing)
+                End If
+            End While
+        End Using
         gateway.Stop()
-        Assert.That(query, Does.Contain("to=9000000001&&"))
-        Assert.That(query, Does.Contain("text=Hi Asha, Inv. INV00001 is genrated. Of Amount Rs 1000"))
+        Assert.That(Now, Iz.LessThan(sent.AddSeconds(5)), "The third SMS waited for a connection.")
+        For n = 1 To 3
+            Assert.That(queries, Has.Exactly(1).Contains("to=9000000001&&text=Hi Asha, Inv. INV0000" & n & " is genrated. Of Amount Rs 1000"))
+        Next
     End Sub
     Private Sub Mouse(c As Control, what As String, x As Integer, y As Integer)
         Ui.Raise(c, what, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
