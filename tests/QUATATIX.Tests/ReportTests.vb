@@ -33,6 +33,9 @@ Public Class ReportTests
                 Ui.Click(f.cmdSave)
             End Sub)
         Ui.WhenShown(Of frmFY)(Sub(f) Ui.Click(f.cmdSave))
+        ' The reports run from the stored current date, the year's first day, whatever the
+        ' computer's date.
+        MyCompany.SysConfig(SysConfigEnum.RealTimeCurrentDate).IntVal = 0
         Main = Global.QUATATIX.My.MyProject.Forms.frmMain
         Main.Show()
         Day1 = MyCompany.ActiveFY.FyStartDate

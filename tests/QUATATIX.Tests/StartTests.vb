@@ -37,13 +37,30 @@ Public Class StartTests
 
     <TearDown>
     Public Sub LeaveMain()
+        CloseProgram()
+        Directory.Delete(Folder, True)
+    End Sub
+
+    ''' <summary>
+    ''' Closes the windows and the database, as the program's end does.
+    ''' </summary>
+    Private Sub CloseProgram()
         For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot Main).ToList()
             f.Dispose()
         Next
         Main.Hide()
         Main.Dispose()
         MyCompany.Database.DisconnectDatabase()
-        Directory.Delete(Folder, True)
+    End Sub
+
+    ''' <summary>
+    ''' Starts the program again on the company: it opens, then shows its main window.
+    ''' </summary>
+    Private Sub Restart()
+        CloseProgram()
+        Assert.That(OpenCompany(Folder), Iz.True)
+        Main = QUATATIX.My.MyProject.Forms.frmMain
+        Main.Show()
     End Sub
 
     <Test>
@@ -54,6 +71,29 @@ Public Class StartTests
         Assert.That(MyCompany.Company.ActiveFyID, Iz.EqualTo(1))
         Assert.That(MyCompany.ActiveFY.BookName, Iz.EqualTo("First year"))
         Assert.That(Main.ActiveMdiChild.Name, Iz.EqualTo("frmDashboard"))
+    End Sub
+
+    ''' <summary>
+    ''' With "Use the computer's date as the current date" on, as a new company has it, the program
+    ''' opens on the computer's date when the active year holds it; with it off, on the stored date.
+    ''' </summary>
+    <Test>
+    Public Sub StartTakesTheComputersDateWhenSet()
+        Dim fy = MyCompany.ActiveFY
+        fy.FyStartDate = Today.AddDays(-1)
+        MyCompany.Database.FyUpdateByID(fy)
+        MyCompany.Database.CurrentDateUpdate(fy.FyStartDate)
+        Restart()
+        Assert.That(Main.lblCurrentDate.Text, Iz.EqualTo("Current Date : " & Today.ToString("dd/MM/yyyy, dddd")))
+        Ui.WhenShown(Of frmConfig)(
+            Sub(c)
+                c.chkRealTimeDate.Checked = False
+                Ui.Click(c.cmdSave)
+            End Sub)
+        Call New frmConfig().ShowDialog()
+        MyCompany.Database.CurrentDateUpdate(fy.FyStartDate)
+        Restart()
+        Assert.That(MyCompany.Company.CurrentDate, Iz.EqualTo(fy.FyStartDate))
     End Sub
 
     <Test>
