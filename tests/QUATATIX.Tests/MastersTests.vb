@@ -179,7 +179,7 @@ Public Class MastersTests
                 Ui.Click(f.cmdSelect)
             End Sub)
         Main.lblFY.PerformClick()
-        Assert.That(Listed, Iz.EqualTo("FY : 2026-2027|Second year"))
+        Assert.That(Listed, Iz.EqualTo("FY : " & MyCompany.FirstFY.FyStartDate.Year & "-" & MyCompany.FirstFY.FyEndDate.Year & "|Second year"))
         ' The new year starts the day after the first one ends, not earlier, and becomes the active year.
         Assert.That(MyCompany.ActiveFY.FyStartDate, Iz.EqualTo(MyCompany.FirstFY.FyEndDate.AddDays(1)))
         Assert.That(Earliest, Iz.EqualTo(MyCompany.ActiveFY.FyStartDate))
