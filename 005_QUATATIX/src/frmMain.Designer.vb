@@ -255,6 +255,7 @@ Partial Class frmMain
         '
         'StatusStrip1
         '
+        Me.StatusStrip1.AutoSize = False
         Me.StatusStrip1.BackColor = System.Drawing.Color.WhiteSmoke
         Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.lblMessage, Me.lblMessage2, Me.lblMessage3, Me.lblProductInfo})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 415)

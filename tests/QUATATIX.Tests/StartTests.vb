@@ -121,4 +121,20 @@ Public Class StartTests
         reloaded.Load()
         Assert.That(reloaded.Count, Iz.EqualTo(0))
     End Sub
+
+    ''' <summary>
+    ''' A saved record's message blinks in the status strip; the strip keeps its height, so the
+    ''' windows above it stay in place.
+    ''' </summary>
+    <Test>
+    Public Sub BlinkingMessageKeepsTheStripsHeight()
+        SetGlobalMessage("Customer account '{0}' created.", "Asha")
+        Dim heights As New List(Of Integer)
+        For tick = 1 To 2
+            Ui.Raise(Main.tmrMessage, "OnTick", EventArgs.Empty)
+            Main.PerformLayout()
+            heights.Add(Main.StatusStrip1.Height)
+        Next
+        Assert.That(heights(1), Iz.EqualTo(heights(0)))
+    End Sub
 End Class
