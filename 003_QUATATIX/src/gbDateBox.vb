@@ -153,7 +153,9 @@ Public Class gbDateBox
             End If
 
             TsHost = New ToolStripControlHost(DatePick)
-            TsHost.AutoSize = False
+            ' The drop-down gives the calendar its own font (under Mono a larger one); the host
+            ' follows the calendar's size, so the whole calendar shows.
+            TsHost.AutoSize = True
             TsDropDown = New ToolStripDropDown
             TsDropDown.AutoClose = False
             TsDropDown.Items.Add(TsHost)

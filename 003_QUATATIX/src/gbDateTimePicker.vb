@@ -29,6 +29,7 @@ Public Class gbDateTimePicker
 
         'Add any initialization after the InitializeComponent() call
         Me.Format = DateTimePickerFormat.Custom
+        Me.CalendarFont = Drawing.SystemFonts.MenuFont
     End Sub
 
 #End Region
@@ -59,6 +60,15 @@ Public Class gbDateTimePicker
     Public Property MyLabel As Label
     Private lblPrvBackColor As Drawing.Color
     Private PrvBackColor As Drawing.Color
+
+    ''' <summary>
+    ''' The drop-down calendar takes the menu font, as gbDateBox's calendar does in its drop-down.
+    ''' Under Mono the picker gives its calendar its own font whenever that changes, and a day's
+    ''' number at 8.25 pt is a pixel taller than its cell, so no day is drawn.
+    ''' </summary>
+    Private Sub gbDateTimePicker_FontChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FontChanged
+        Me.CalendarFont = Drawing.SystemFonts.MenuFont
+    End Sub
 
     Private Sub gbDateTimePicker_ControlAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles Me.ControlAdded
 

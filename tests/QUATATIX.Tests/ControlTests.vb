@@ -429,5 +429,44 @@ Public Class ControlTests
         Assert.That(db.Value, Iz.EqualTo(New Date(2026, 6, 1)))
     End Sub
 
+    ''' <summary>
+    ''' The date box's calendar stands whole in its drop-down, which gives it its own font.
+    ''' </summary>
+    <Test>
+    Public Sub DateBoxCalendarStandsWholeInItsDropDown()
+        Dim db As New gbDateBox
+        Host.Controls.Add(db)
+        Host.Show()
+        Invoke(db, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Dim cal = CType(GetType(gbDateBox).GetProperty("DatePick", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(db), MonthCalendar)
+        Assert.That(cal.Parent.ClientRectangle.Contains(cal.Bounds), Iz.True)
+    End Sub
+
+    ''' <summary>
+    ''' The date picker's drop-down calendar draws the numbers of its days, on a form with its own
+    ''' font as the program's forms have.
+    ''' </summary>
+    <Test>
+    Public Sub PickerCalendarDrawsItsDays()
+        Dim dtp As New gbDateTimePicker
+        Host.Font = New Drawing.Font("Microsoft Sans Serif", 8.25!)
+        Host.Controls.Add(dtp)
+        Host.Show()
+        Press(dtp, Keys.F4)
+        ' Mono's picker drops down a calendar of its own.
+        Dim cal = CType(GetType(DateTimePicker).GetField("month_calendar", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dtp), MonthCalendar)
+        Assert.That(cal.Visible, Iz.True)
+        Using bmp As New Drawing.Bitmap(cal.Width, cal.Height)
+            cal.DrawToBitmap(bmp, New Drawing.Rectangle(Drawing.Point.Empty, cal.Size))
+            Dim inked = 0
+            For x = 0 To cal.Width - 1
+                For y = 0 To cal.Height - 1
+                    If cal.HitTest(x, y).HitArea = MonthCalendar.HitArea.Date AndAlso bmp.GetPixel(x, y).GetBrightness() < 0.3 Then inked += 1
+                Next
+            Next
+            Assert.That(inked, Iz.GreaterThan(100))
+        End Using
+    End Sub
+
 #End Region
 End Class
