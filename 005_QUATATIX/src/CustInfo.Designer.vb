@@ -129,12 +129,12 @@ Partial Class CustInfo
         Me.txtEmail.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.txtEmail.Location = New System.Drawing.Point(11, 125)
         Me.txtEmail.Name = "txtEmail"
-        Me.txtEmail.Padding = New System.Windows.Forms.Padding(18, 0, 0, 0)
+        Me.txtEmail.Padding = New System.Windows.Forms.Padding(0)
         Me.txtEmail.Size = New System.Drawing.Size(123, 19)
         Me.txtEmail.TabIndex = 10
         Me.txtEmail.TabStop = True
         Me.txtEmail.Text = "Send Email"
-        Me.txtEmail.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.txtEmail.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'txtMobile
         '
@@ -143,12 +143,12 @@ Partial Class CustInfo
         Me.txtMobile.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.txtMobile.Location = New System.Drawing.Point(11, 105)
         Me.txtMobile.Name = "txtMobile"
-        Me.txtMobile.Padding = New System.Windows.Forms.Padding(18, 0, 0, 0)
+        Me.txtMobile.Padding = New System.Windows.Forms.Padding(0)
         Me.txtMobile.Size = New System.Drawing.Size(123, 20)
         Me.txtMobile.TabIndex = 11
         Me.txtMobile.TabStop = True
         Me.txtMobile.Text = "Send SMS"
-        Me.txtMobile.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.txtMobile.TextAlign = System.Drawing.ContentAlignment.TopLeft
         '
         'CustInfo
         '

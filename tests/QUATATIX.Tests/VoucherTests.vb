@@ -467,15 +467,26 @@ Public Class VoucherTests
 
     ''' <summary>
     ''' Picked in a new invoice, a customer's panel, scaled to the screen's font, stands whole on
-    ''' the screen.
+    ''' the screen. Its mobile and e-mail links show their whole text: the text fits the link, and
+    ''' a click at its top left and bottom right, where the link aligns it, reaches the link.
     ''' </summary>
     <Test>
     Public Sub CustomerPanelStandsWholeOnScreen()
         Dim inv = NewInvoice(Customer1)
-        Dim panel = CType(GetType(frmInvoice).GetField("CustomerInfoPopup", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(inv), Control)
+        Dim panel = CType(GetType(frmInvoice).GetField("CustomerInfoPopup", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(inv), CustInfo)
         Dim shown = panel.Parent.RectangleToScreen(panel.Parent.ClientRectangle)
         Assert.That(shown.Contains(panel.RectangleToScreen(panel.ClientRectangle)), Iz.True)
         Assert.That(Screen.PrimaryScreen.WorkingArea.Contains(shown), Iz.True)
+        For Each lnk In {panel.txtMobile, panel.txtEmail}
+            Dim clicks = 0
+            AddHandler lnk.LinkClicked, Sub() clicks += 1
+            Dim text = TextRenderer.MeasureText(lnk.Text, lnk.Font, Drawing.Size.Empty, TextFormatFlags.NoPadding)
+            Assert.That(lnk.Padding.Left + text.Width, Iz.LessThanOrEqualTo(lnk.Width), lnk.Text)
+            Dim top = If(lnk.TextAlign = Drawing.ContentAlignment.TopLeft, 0, (lnk.Height - text.Height) \ 2)
+            Ui.ClickAt(lnk, lnk.Padding.Left + 2, top + 2)
+            Ui.ClickAt(lnk, lnk.Padding.Left + text.Width - 2, top + text.Height - 2)
+            Assert.That(clicks, Iz.EqualTo(2), lnk.Text)
+        Next
     End Sub
 
     Private Sub Mouse(c As Control, what As String, x As Integer, y As Integer)
