@@ -7,7 +7,9 @@ dotnet build stubs/Gateway -c Release -nologo -v q
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/nunit.consolerunner/3.22.0/tools/nunit3-console.exe"
 out=tests/QUATATIX.Tests/bin/Release/net48
 status=0
-MONO_IOMAP=all xvfb-run -a mono "$runner" "$out/QUATATIX.Tests.dll" --inprocess --work="$out" || status=$?
+# Mono keeps its file dialogs' last folder under the home folder, so the tests get a home of their own.
+home=$(mktemp -d); trap 'rm -rf "$home"' EXIT
+HOME="$home" MONO_IOMAP=all xvfb-run -a mono "$runner" "$out/QUATATIX.Tests.dll" --inprocess --work="$out" || status=$?
 python3 - "$out/TestResult.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 run = ET.parse(sys.argv[1]).getroot()
