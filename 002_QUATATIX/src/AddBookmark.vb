@@ -23,6 +23,7 @@ Public Class AddBookmark
             BookmarkInfo.Order = Me.Bookmarks.Count + 1
             Me.Bookmarks.Add(BookmarkInfo)
             Me.Bookmarks.Save()
+            RaiseEvent AddToBookmarkClick(BookmarkInfo)
         End If
     End Sub
 
