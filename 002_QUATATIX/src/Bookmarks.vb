@@ -37,7 +37,7 @@ Public Class BookmarkBL
         ' Default Order is one past the current count, so with 3 items the new one gets Order 4.
         Items.Add(bkm)
 
-        OnListChanged(New ListChangedEventArgs(ListChangedType.ItemAdded, bkm.Order))
+        OnListChanged(New ListChangedEventArgs(ListChangedType.ItemAdded, Items.Count - 1))
         Return bkm
     End Function
 
