@@ -27,8 +27,8 @@ Public Class shortcuts
 
     End Property
     Private Sub lvShortCuts_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvShortCuts.GotFocus
-        If IsNothing(CurrentItem) Then
-            ' Assumes the list holds at least one shortcut. The first focus with nothing current
+        If IsNothing(CurrentItem) AndAlso lvShortCuts.Items.Count > 0 Then
+            ' Skipped while the list is empty. The first focus with nothing current
             ' selects the first item.
             CurrentItem = lvShortCuts.Items(0)
             CurrentItem.Selected = True
