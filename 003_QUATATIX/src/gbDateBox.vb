@@ -120,10 +120,10 @@ Public Class gbDateBox
 
         If Not TsDropDown Is Nothing Then
             If Not IsNothing(Me.Value) Then
-                DatePick.SetDate(Me.Value)
+                If isValidDate(Me.Value) Then DatePick.SetDate(Me.Value)
             Else
                 ' With no value, the calendar opens on today's date.
-                DatePick.SetDate(Today)
+                If isValidDate(Today) Then DatePick.SetDate(Today)
             End If
             ' Offset (0, Height) puts the drop-down directly under the box, aligned to its left
             ' edge.
@@ -226,6 +226,7 @@ Public Class gbDateBox
             ManualEdit = False
             If Me.Text = "" Then
                 _Val = Nothing
+                ErrorProvider1.Clear()
             ElseIf IsDate(Me.Text) Then
                 ' IsDate and CDate parse using the current culture.
                 If isValidDate(CDate(Me.Text)) Then
