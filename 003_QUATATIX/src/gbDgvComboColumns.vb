@@ -87,6 +87,6 @@ Public Class gbDgvComboColumns
         theNewCol.IncludeInSearch = IncludeInSearch
         theNewCol.DisplayIndex = displayIndex
         theNewCol.SearchMethod = Search
-        Items.Add(theNewCol)
+        MyBase.Add(theNewCol)
     End Sub
 End Class
