@@ -94,7 +94,7 @@ Public Class gbTextBox
                 Case Keys.Back
                     ' Backspace with the caret at the start moves to the previous field
                     ' instead of deleting.
-                    If CType(sender, gbTextBox).SelectionStart = 0 Then
+                    If CType(sender, gbTextBox).SelectionStart = 0 AndAlso CType(sender, gbTextBox).SelectionLength = 0 Then
                         e.Handled = True
                         e.SuppressKeyPress = True
                         Windows.Forms.SendKeys.Send("+{tab}")
