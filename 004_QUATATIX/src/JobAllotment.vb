@@ -99,8 +99,8 @@ Public Class JobAllotmentBL
 
     End Sub
     Public Sub AddBatchFromDataTable(ByRef DT As DataTable, ByVal CurDate As Date, ByVal WorkerID As Integer, ByVal LocId As Integer)
-        ' Clearing Items directly raises no ListChanged, so bound controls only see the adds.
-        Items.Clear()
+        ' Clear raises a reset ListChanged, so bound controls drop the old rows before the adds.
+        Clear()
         For Each dr As DataRow In DT.Rows
             Dim TmpJobAllotment As New JobAllotment(dr)
             TmpJobAllotment.CompletedDate = CurDate
