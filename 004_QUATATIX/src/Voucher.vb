@@ -184,7 +184,7 @@ Public Class Voucher
         End Get
         Set(value As gbData.Common.Common.priorityEnum)
             _Priority = value
-            OnPropertyChanged("priority")
+            OnPropertyChanged("Priority")
         End Set
     End Property
 
