@@ -373,7 +373,7 @@ Public Class VoucherItem
         End Get
         Set(ByVal pValue As String)
             CurrentData.remark = pValue
-            PropertyChanged("Remark")
+            PropertyChanged("remark")
         End Set
     End Property
     Public Property TaxClass() As String
