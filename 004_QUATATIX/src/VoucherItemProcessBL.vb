@@ -105,7 +105,7 @@ Public Class VoucherItemProcessBL
             Pocess.Rate = r("rate")
             Pocess.wages = r("wages")
             Pocess.status = r("status")
-            Pocess.remark = r("remark")
+            Pocess.remark = IIf(IsDBNull(r("remark")), "", r("remark"))
             Pocess.AssignDate = IIf(IsDBNull(r("AssignDate")), Nothing, r("AssignDate"))
             Pocess.WorkerDelDate = IIf(IsDBNull(r("WorkerDelDate")), Nothing, r("WorkerDelDate"))
             Pocess.CompletedDate = IIf(IsDBNull(r("CompletedDate")), Nothing, r("CompletedDate"))
