@@ -335,7 +335,6 @@ Public Class account
         If Not IsDBNull(dr("CreationDate")) Then CreationDate = dr("CreationDate")
         If Not IsDBNull(dr("EditedBy")) Then EditedBy = dr("EditedBy")
         If Not IsDBNull(dr("EditedDate")) Then EditedDate = dr("EditedDate")
-        If Not IsDBNull(dr("EditedDate")) Then BankID = dr("EditedDate")
 
 
         GroupNature = dr("GroupNature")
