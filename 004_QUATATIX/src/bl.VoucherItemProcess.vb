@@ -55,7 +55,7 @@ Public Class VoucherItemProcess
             .isPaid = YesNoEnum.No
             .VCNumber = VCNumber
             .VcDate = VcDate
-            .Customer = CStr(CustomerID)
+            .Customer = Customer
             .ItemName = ItemName
             .ProcessName = ProcessName
             .duration = duration
