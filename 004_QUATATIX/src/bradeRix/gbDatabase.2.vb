@@ -180,8 +180,12 @@ Partial Public Class gbDatabase
             usr.isAdmin = r.Item("isAdmin")
             usr.pwd = If(IsDBNull(r.Item("pwd")), "", r.Item("pwd"))
             usr.Stat = RowState.RowEdited
+            r.Close()
+            cmd.Dispose()
             Return 1
         End If
+        r.Close()
+        cmd.Dispose()
 
         Sql = "Select * from User where mobile=@mobile and pwd=@pwd"
 
@@ -201,8 +205,12 @@ Partial Public Class gbDatabase
             usr.isAdmin = r.Item("isAdmin")
             usr.pwd = If(IsDBNull(r.Item("pwd")), "", r.Item("pwd"))
             usr.Stat = RowState.RowEdited
+            r.Close()
+            cmd.Dispose()
             Return 2
         End If
+        r.Close()
+        cmd.Dispose()
 
         Return 3
     End Function
@@ -370,6 +378,7 @@ VoucherID=@VoucherID,print_in_report=@print_in_report,remark=@remark where id=@i
             sql = <c>
 Select * from VoucherItemAttachment where VoucherID=@VoucherID
     </c>
+            If OnlyPrintAllowed Then sql = sql & " and print_in_report=1"
             param = New SQLiteParameter("VoucherID", DbType.Int32)
             param.Value = VoucherID
         End If
@@ -435,6 +444,8 @@ Select * from VoucherItemAttachment where VoucherLineId=@VoucherLineId
             End If
 
         Catch ex As SQLiteException
+            cmd.Dispose()
+            Throw New quasaVan(ex.Message, "")
         End Try
 
 
