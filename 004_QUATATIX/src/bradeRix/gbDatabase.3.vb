@@ -30,6 +30,8 @@ Partial Public Class gbDatabase
             Res.MsrData = Me.VoucherItemMs_ByMsrFrmID(Res.msrFrmId)
 
         End If
+        R.Close()
+        C.Dispose()
         R = Nothing
 
     End Sub
@@ -278,7 +280,8 @@ left join locations on VoucherItemProcess.LocId= locations.id
         Dim q1 = <c>select sum(VoucherPosting.amount) from VoucherPosting where VoucherPosting.VcType=12</c>.Value
 
         Dim C As New SQLiteCommand(q1, dbConnection)
-        VoucherPostingGetOpBalDiff = C.ExecuteScalar
+        Dim r As Object = C.ExecuteScalar
+        If Not IsDBNull(r) Then VoucherPostingGetOpBalDiff = r
         C.Dispose()
 
     End Function
