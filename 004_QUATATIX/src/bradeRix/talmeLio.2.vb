@@ -102,6 +102,7 @@ left join BookStats on books.id=BookStats.BookId order by books.id
         ' The script statements and the row updates share one transaction. The commit only comes
         ' after the last row, so a failure before that leaves nothing committed.
         Dim t As SQLiteTransaction = Me.dbConnection.BeginTransaction
+        Try
 
         For Each sql As String In stms
             Dim c As New SQLiteCommand(sql, Me.dbConnection)
@@ -123,10 +124,16 @@ left join BookStats on books.id=BookStats.BookId order by books.id
             ucmd.Parameters.Add("CustomerID", DbType.Int32).Value = r("ItemID")
             ucmd.Parameters.Add("id", DbType.Int32).Value = r("id")
             ucmd.ExecuteNonQuery()
-
+            ucmd.Dispose()
         Next
 
         t.Commit()
+        Catch
+            t.Rollback()
+            Throw
+        Finally
+            t.Dispose()
+        End Try
 
         MsgBox("DB updated.")
 
@@ -142,6 +149,7 @@ left join BookStats on books.id=BookStats.BookId order by books.id
         Dim c As SQLiteCommand
         With db.dbConnection
             Dim t As SQLiteTransaction = .BeginTransaction
+            Try
 
 
             Dim cmd As New SQLiteCommand("Select * from VoucherItemProcess", db.dbConnection)
@@ -159,6 +167,12 @@ left join BookStats on books.id=BookStats.BookId order by books.id
             Next
 
             t.Commit()
+            Catch
+                t.Rollback()
+                Throw
+            Finally
+                t.Dispose()
+            End Try
         End With
         MsgBox("Patch applied.")
 
@@ -351,6 +365,8 @@ where PkId=@PkId
             Else
                 Throw New quasaVan(ex.Message, "")
             End If
+        Finally
+            c.Dispose()
         End Try
 
 
@@ -405,11 +421,13 @@ where PkId=@PkId
             Next
             t.Commit()
         Catch ex As SQLiteException
-            Throw New quasaVan("Unable to update!", ex.InnerException)
+            t.Rollback()
+            Throw New quasaVan("Unable to update!", ex)
+        Finally
+            t.Dispose()
+            c.Dispose()
         End Try
 
-
-        c.Dispose()
 
     End Sub
 
@@ -566,7 +584,9 @@ where PkId=@PkId
 
     Function VoucherCount() As Integer
         Dim c As New SQLiteCommand("Select Count(*) from Voucher", Me.dbConnection)
-        Return c.ExecuteScalar
+        Dim o = c.ExecuteScalar
+        c.Dispose()
+        Return o
     End Function
 
 #End Region
