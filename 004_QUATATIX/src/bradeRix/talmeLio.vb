@@ -53,12 +53,14 @@ left join TaxClass on account.TaxClassID = TaxClass.id where  acctype in (@accty
             Dim SqlCommand As New SQLiteCommand(csql, dbConnection)
             SqlCommand.Parameters.Add("pkid", DbType.Int32).Value = pkid
             SqlCommand.ExecuteNonQuery()
+            SqlCommand.Dispose()
 
             xelem = <c> delete from  VoucherPosting  where AccId=@pkid</c>
             csql = xelem.Value
             SqlCommand = New SQLiteCommand(csql, dbConnection)
             SqlCommand.Parameters.Add("pkid", DbType.Int32).Value = pkid
             SqlCommand.ExecuteNonQuery()
+            SqlCommand.Dispose()
         Catch ex As Exception
             Throw New quasaVan("Unable to execute this action!", "")
         End Try
