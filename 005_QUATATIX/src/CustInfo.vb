@@ -17,9 +17,9 @@ Public Class CustInfo
         ' value.
         Dim h As Common.HonorificsEum = r("honorific")
         Me.txtName.Text = EnumHelper.GetDescription(h) + " " & r("title")
-        ' A null mobile or email leaves the link's current text unchanged.
-        If Not IsDBNull(r("mobile")) Then txtMobile.Text = r("mobile")
-        If Not IsDBNull(r("email")) Then txtEmail.Text = r("email")
+        ' A null mobile or email clears the link's text.
+        If Not IsDBNull(r("mobile")) Then txtMobile.Text = r("mobile") Else txtMobile.Text = String.Empty
+        If Not IsDBNull(r("email")) Then txtEmail.Text = r("email") Else txtEmail.Text = String.Empty
         If Not IsDBNull(r("dob")) Then
             txtAge.Text = GetCurrentAge(r("dob")) & " Yrs."
         Else
