@@ -37,8 +37,8 @@ Public Class InvoiceConfiguration
 
 #Region "Properties"
     ''' <summary>
-    ''' Reset leaves FormGUID untouched and sets the popup timeout to 10, whereas a new instance
-    ''' starts at 5. ReportPath is assigned before EditMode is cleared, so a reset in edit mode
+    ''' Reset leaves FormGUID untouched and sets the popup timeout to 5, as a new instance
+    ''' does. ReportPath is assigned before EditMode is cleared, so a reset in edit mode
     ''' sends the default path through the compatibility check.
     ''' </summary>
     Public Overrides Sub ResetConfig() Handles Me.ResetConfiguration
@@ -52,7 +52,7 @@ Public Class InvoiceConfiguration
         Me.PrintCopies = 1
         Me.ReportPath = "Default\Reports\INV002.mrt"
         Me.CustInfoPopup = YesNoEnum.Yes
-        Me.CustInfoPopupTimeOut = 10
+        Me.CustInfoPopupTimeOut = 5
         Me.ReportTitle = "Invoice"
         Me.TOS = <c><![CDATA[Goods once sold will be not taken back.
 20% interest will be charged after 15 days on due invoice.]]></c>
