@@ -129,10 +129,10 @@ Public Class frmAccountBook
                     aRpt.CloseingBalance = MyCompany.Database.VoucherPostingAccBalByAccID(SysOpBalDate, .EndDate, .AccountID)
                 Case AccTypes.GroupNatureEnum.PL
                     ' A profit and loss account restarts each financial year, so its opening
-                    ' balance only counts from FyStartDate. Its closing balance is the movement
-                    ' between StartDate and EndDate alone and does not include the opening amount.
+                    ' balance only counts from FyStartDate. Its closing balance also counts from
+                    ' FyStartDate up to EndDate, so it includes the opening amount.
                     aRpt.OpeningBalance = MyCompany.Database.VoucherPostingAccBalByAccID(MyCompany.ActiveFY.FyStartDate, DateAdd(DateInterval.Day, -1, .StartDate), .AccountID)
-                    aRpt.CloseingBalance = MyCompany.Database.VoucherPostingAccBalByAccID(.StartDate, .EndDate, .AccountID)
+                    aRpt.CloseingBalance = MyCompany.Database.VoucherPostingAccBalByAccID(MyCompany.ActiveFY.FyStartDate, .EndDate, .AccountID)
             End Select
 
             ' Compute returns DBNull when the table has no rows, so an empty period gives totals
