@@ -15,9 +15,11 @@ Public Class frmAddProcess
         txtWages.DataBindings.Add("Value", BS, "rate")
         txtDuration.DataBindings.Add("Value", BS, "duration")
         Me.ShowDialog()
-        ' Runs after the dialog closes, on every exit path; PName stays Nothing if no item was
-        ' ever validated.
-        Pro.ProcessName = PName
+        ' Runs after the dialog closes, only when OK was pressed and an item was validated;
+        ' PName stays Nothing if no item was ever validated.
+        If isDataUpdated = gbData.Common.Common.MasterStatus.DataAdded AndAlso PName IsNot Nothing Then
+            Pro.ProcessName = PName
+        End If
         Return isDataUpdated
     End Function
 
