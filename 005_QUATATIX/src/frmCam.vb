@@ -105,6 +105,7 @@ Public Class frmCam
     Private Sub bntVideoSource_Click(sender As Object, e As EventArgs) Handles bntVideoSource.Click
         ' Use another preferred video resolution, if supported
         ' Create/setup the video device
+        CameraStop()
         CameraStart()
 
         ' Lock in on the selected resoulution we want in the combo box.
@@ -125,9 +126,11 @@ Public Class frmCam
         ' that owns picPreview.
         If Me.picPreview.InvokeRequired Then
             Dim d As New SetImageCallBack(AddressOf SetImage)
-            Me.picPreview.Invoke(d, New Object() {Img})
+            Me.picPreview.BeginInvoke(d, New Object() {Img})
         Else
+            Dim oldImage As Image = picPreview.Image
             picPreview.Image = Img
+            If oldImage IsNot Nothing AndAlso oldImage IsNot Me.Img Then oldImage.Dispose()
             picPreview.Refresh()
         End If
 
