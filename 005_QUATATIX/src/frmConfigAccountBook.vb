@@ -72,6 +72,7 @@ Public Class frmConfigAccountBook
     End Sub
 
     Private Sub frmConfigAccountBook_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If Me.DialogResult <> Windows.Forms.DialogResult.OK Then BS.CancelEdit()
         Me.Dispose()
     End Sub
 
