@@ -114,6 +114,9 @@ Public Class frmConfigJobRegister
         Return Me.DialogResult
     End Function
     Private Sub frmConfigJobRegister_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If Me.DialogResult <> Windows.Forms.DialogResult.OK Then
+            RPT.CancelEdit()
+        End If
         Me.Dispose()
     End Sub
     Private Sub frmConfigJobRegister_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
