@@ -22,6 +22,7 @@ Public Class frmConfigReceivables
         Me.txtReportPeriod.DataBindings.Add("SelectedValue", BS, "ReportPeriod", False, DataSourceUpdateMode.OnPropertyChanged)
     End Sub
     Private Sub frmConfigReceivables_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If Me.DialogResult <> Windows.Forms.DialogResult.OK Then RPT.CancelEdit()
         Me.Dispose()
     End Sub
 
