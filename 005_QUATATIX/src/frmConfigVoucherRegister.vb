@@ -80,6 +80,7 @@ Public Class frmConfigVoucherRegister
     End Sub
 
     Private Sub frmConfigVoucherRegister_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+        If Me.DialogResult <> DialogResult.OK Then RPT.CancelEdit()
         Me.Dispose()
     End Sub
 End Class
