@@ -7,6 +7,7 @@ Public Class frmCustomer
     Dim WithEvents BS As New BindingSource
     Dim BSOpBal As New BindingSource
     Dim cLinker As ChildLinker
+    Dim PendingImageDelete As String = ""
 
     ''' <summary>
     ''' MyLog reads cust.PkId and cust.title. It is called from the save-completed handler, so a new
@@ -160,6 +161,8 @@ Public Class frmCustomer
         If txtAccCode.Text = "" Then cust.code = MyCompany.MasterSetup.GetUid(gbData.Common.Common.MasterUIDEnum.CustomerUID, MyCompany.Database)
         Try
             cust.SendToDB(MyCompany.Database)
+            If PendingImageDelete <> "" AndAlso PendingImageDelete <> cust.imageid AndAlso IO.File.Exists(PendingImageDelete) Then IO.File.Delete(PendingImageDelete)
+            PendingImageDelete = ""
             cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
             AfterSaveTask()
         Catch ex As quasaVan
@@ -219,12 +222,13 @@ Public Class frmCustomer
         If frmCam.ShowCam(cus) <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         'Write Text on Image
-        Dim g As Graphics = Graphics.FromImage(cus)
-        ' The title and the current time are drawn onto the bitmap itself, so they become part of
-        ' the saved file.
-        g.DrawString(cust.title, New Font("Arial", 12, FontStyle.Bold), Brushes.Black, New Rectangle(10, 10, 200, 50))
-        g.DrawString(Now, New Font("Arial", 8), Brushes.Black, New Rectangle(10, 30, 200, 50))
-        g.Save() : g.Dispose()
+        Using g As Graphics = Graphics.FromImage(cus), f1 As New Font("Arial", 12, FontStyle.Bold), f2 As New Font("Arial", 8)
+            ' The title and the current time are drawn onto the bitmap itself, so they become part of
+            ' the saved file.
+            g.DrawString(cust.title, f1, Brushes.Black, New Rectangle(10, 10, 200, 50))
+            g.DrawString(Now, f2, Brushes.Black, New Rectangle(10, 30, 200, 50))
+            g.Save()
+        End Using
         'Show on the picture box and update the customer picture path
         picCustomer.Image = cus
         ' The photo file is named after the account code currently in the box. For example, code
@@ -243,9 +247,9 @@ Public Class frmCustomer
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         If (manager.MsgBox("Are you sure?", MsgBoxStyle.YesNo, "") = Windows.Forms.DialogResult.No) Then Exit Sub
-        ClearImage()
-        ' Clearing imageid changes only the in-memory account. The record stops pointing at the
-        ' deleted file only after the next save.
+        If cust.Stat = gbData.Common.Common.RowState.NewRow Then ClearImage() Else PendingImageDelete = cust.imageid
+        ' Clearing imageid changes only the in-memory account. The file of a saved account is
+        ' deleted only after the next save, when the record stops pointing at it.
         cust.imageid = ""
         picCustomer.Image = Nothing
     End Sub
