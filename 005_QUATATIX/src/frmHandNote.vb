@@ -15,6 +15,7 @@ Public Class frmHandNote
     Private tmpSize As Size
     Private UndoList As New List(Of Bitmap)
     Private EnableUndoList As Boolean
+    Private penCursor As Cursor, eraserCursor As Cursor
 #End Region
 
 #Region " methods "
@@ -94,9 +95,9 @@ Public Class frmHandNote
                     End Using
                 End If
             Case 4 ' Insert Image
-                EnableUndoList = True
-                AddToUndoList()
                 If e.Button = Windows.Forms.MouseButtons.Left Then
+                    EnableUndoList = True
+                    AddToUndoList()
                     p = e.Location
                     ' Moving back 16 pixels puts the image's top-left corner under the corner of
                     ' the 32x32 thumbnail cursor, not under the hotspot.
@@ -161,8 +162,12 @@ Public Class frmHandNote
     Private Sub PicPaintArea_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PicPaintArea.MouseMove
         Select Case CurrentToolID
             Case 1 ' Pen Icon
-                Dim ms = New System.IO.MemoryStream(My.Resources.files.pen)
-                PicPaintArea.Cursor = New Cursor(ms)
+                If penCursor Is Nothing Then
+                    Using ms = New System.IO.MemoryStream(My.Resources.files.pen)
+                        penCursor = New Cursor(ms)
+                    End Using
+                End If
+                PicPaintArea.Cursor = penCursor
                 If _Previous.HasValue Then
                     Using g As Graphics = Graphics.FromImage(PicPaintArea.Image)
                         myPen.Color = ToolStripButton1.BackColor
@@ -172,8 +177,12 @@ Public Class frmHandNote
                     _Previous = e.Location
                 End If
             Case 2 ' Eraser Icon
-                Dim ms As New System.IO.MemoryStream(My.Resources.files.eraser)
-                PicPaintArea.Cursor = New Cursor(ms)
+                If eraserCursor Is Nothing Then
+                    Using ms As New System.IO.MemoryStream(My.Resources.files.eraser)
+                        eraserCursor = New Cursor(ms)
+                    End Using
+                End If
+                PicPaintArea.Cursor = eraserCursor
                 If _Previous.HasValue Then
                     Using g As Graphics = Graphics.FromImage(PicPaintArea.Image)
                         ' The eraser fills a fixed 10x10 square with myBrush at the previous
@@ -249,17 +258,19 @@ Public Class frmHandNote
 
     End Sub
     Private Sub ToolStripButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        CurrentToolID = 4 ' IDs command (1=Pen Tool , 2=Eraser Tool , 3=Text Tool , 4=Image Tool)
         Dim myCallBack As System.Drawing.Image.GetThumbnailImageAbort
         Dim myThumbnail As Image
         If dlgOpenFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            CurrentToolID = 4 ' IDs command (1=Pen Tool , 2=Eraser Tool , 3=Text Tool , 4=Image Tool)
             Dim mybmp As Bitmap
             myCallBack = AddressOf ThumbnailCallback
+            If tmpBitmap IsNot Nothing Then tmpBitmap.Dispose()
             tmpBitmap = New Bitmap(dlgOpenFile.FileName)
             ' GetThumbnailImage requires the abort callback. The 32x32 thumbnail only previews the
             ' image as the cursor.
             myThumbnail = tmpBitmap.GetThumbnailImage(32, 32, myCallBack, IntPtr.Zero)
             mybmp = New Bitmap(myThumbnail)
+            myThumbnail.Dispose()
             PicPaintArea.Cursor = New Cursor(mybmp.GetHicon)
             mybmp.Dispose()
         End If
@@ -283,6 +294,7 @@ Public Class frmHandNote
         Dim mybmp As Bitmap
         mybmp = New Bitmap(ToolStripButton4.Image)
         PicPaintArea.Cursor = New Cursor(mybmp.GetHicon)
+        mybmp.Dispose()
         CurrentToolID = 3
     End Sub
 
