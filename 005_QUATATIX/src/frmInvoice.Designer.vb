@@ -501,7 +501,7 @@ Partial Class frmInvoice
     Me.txtReceiptAccount.FormattingEnabled = True
     Me.txtReceiptAccount.Items.AddRange(New Object() {"Items and Services", "Items Only", "Services Only"})
     Me.txtReceiptAccount.Location = New System.Drawing.Point(114, 21)
-    Me.txtReceiptAccount.MyLabel = Me.lblInvStatusED
+    Me.txtReceiptAccount.MyLabel = Me.Label1
     Me.txtReceiptAccount.Name = "txtReceiptAccount"
     Me.txtReceiptAccount.Size = New System.Drawing.Size(180, 21)
     Me.txtReceiptAccount.TabIndex = 0
