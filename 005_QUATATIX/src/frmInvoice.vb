@@ -237,8 +237,8 @@ Partial Public Class frmInvoice
     dgTax.SummaryCellSetValue(0, 1, VC.TaxAmount, True)
     dgSales.SummaryCellSetValue(0, 1, VC.SubTotal, True)
     If ShowModal Then
-      ShowDialog()
       cmdDelete.Enabled = False
+      ShowDialog()
     Else
       Me.MdiParent = My.Forms.frmMain
       Me.Show()
@@ -546,6 +546,7 @@ Partial Public Class frmInvoice
         P.Stat = RowState.Delete
         P.SendToDB(MyCompany.Database)
       Next
+      VC.TaxPostings.TrashedItems.Clear()
 
       sr = 0
       'save To sundries
@@ -644,6 +645,7 @@ Partial Public Class frmInvoice
     ' The flag ignores a second print call while one is running.
     If isPrinting Then Exit Sub
     isPrinting = True
+    Try
     MyCompany.PrintSetup = MyCompany.Database.PrintSetupSelect()
     Dim ds As New DataSet
     Dim dt As New DataTable
@@ -682,7 +684,9 @@ Partial Public Class frmInvoice
 
     ' A logo set in print setup replaces the workspace logo loaded above.
     If IO.File.Exists(MyCompany.PrintSetup.LogoPath) Then
-      rpt("companylogo") = Image.FromFile(MyCompany.PrintSetup.LogoPath)
+      Using logoImg As Image = Image.FromFile(MyCompany.PrintSetup.LogoPath)
+        rpt("companylogo") = New Bitmap(logoImg)
+      End Using
     End If
 
     rpt.RegData(ds)
@@ -695,7 +699,9 @@ Partial Public Class frmInvoice
 
     dt.Dispose()
     ds.Dispose()
-    isPrinting = False
+    Finally
+      isPrinting = False
+    End Try
   End Sub
 
   Private Sub cmdPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
@@ -759,7 +765,7 @@ Partial Public Class frmInvoice
     Try
       VC.Delete(MyCompany.Database)
       cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
-      Me.Dispose()
+      Me.Close()
     Catch ex As quasaVan
       manager.MsgBox(ex.Message, MsgBoxStyle.Critical, "")
     End Try
@@ -1008,7 +1014,9 @@ Partial Public Class frmInvoice
 
   Private Sub frmInvoice_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     ' Falls back to 2 when nothing has been stored before.
-    txtReceiptAccount.SelectedValue = GetSetting(Application.ProductName, "Genral", "DefaultReceiptAccount", 2)
+    If VC.Stat = RowState.NewRow Then
+      txtReceiptAccount.SelectedValue = GetSetting(Application.ProductName, "Genral", "DefaultReceiptAccount", 2)
+    End If
     Call SetupSMS()
   End Sub
 
