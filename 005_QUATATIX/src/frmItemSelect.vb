@@ -175,8 +175,8 @@ order by item.title
             itm.taxId = r("taxId")
             itm.discRate = r("discRate")
 
-            itm.DefaultRevenueAcc = CInt(r("DefaultRevenueAcc"))
-            itm.DefaultRevenueAccName = CStr(r("DefaultRevenueAccName"))
+            itm.DefaultRevenueAcc = If(IsDBNull(r("DefaultRevenueAcc")), 0, CInt(r("DefaultRevenueAcc")))
+            itm.DefaultRevenueAccName = If(IsDBNull(r("DefaultRevenueAccName")), "", CStr(r("DefaultRevenueAccName")))
 
             itm.discAmunt = 0
             itm.OQnt = 0
