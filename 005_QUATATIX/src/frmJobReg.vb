@@ -459,7 +459,7 @@ Public Class frmJobReg
 
                 ' The whole current selection of dgRecords is the payload, and DragDropEffects.All
                 ' lets the target choose Copy.
-                dgChildProcess.DoDragDrop(dgRecords.Grid.SelectedRows, DragDropEffects.All)
+                dgRecords.Grid.DoDragDrop(dgRecords.Grid.SelectedRows, DragDropEffects.All)
             End If
         End If
     End Sub
@@ -515,7 +515,7 @@ Public Class frmJobReg
         If WithPreview Then
             rp.Show(frmMain)
         Else
-            rp.Show(True)
+            rp.Print()
         End If
 
     End Sub
@@ -693,8 +693,8 @@ Public Class frmJobReg
     ''' <summary>
     ''' Drop handler for the allotment grid. It applies the same rules as SendToActiveWorker: rows
     ''' already in the batch and rows whose workerId is above 0 are reported and skipped, and the
-    ''' rest are added with the company's current date and the selected worker. Unlike
-    ''' SendToActiveWorker, it leaves isAlloted unchanged.
+    ''' rest are added with the company's current date and the selected worker. Like
+    ''' SendToActiveWorker, it sets isAlloted to False.
     ''' </summary>
     Private Sub RennoMex1_GridDragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgAllotment.GridDragDrop
         ' The payload is read by type, so it must stay the DataGridViewSelectedRowCollection that
@@ -719,6 +719,7 @@ Public Class frmJobReg
             End If
         Next
         dgRecords.Grid.ClearSelection()
+        BatchJobAllotment.isAlloted = False
 
     End Sub
 
