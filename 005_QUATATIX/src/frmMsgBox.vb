@@ -52,8 +52,8 @@ Public Class frmMsgBox
             Case MsgBoxStyle.YesNo
                 cmdYes.Visible = 1
                 cmdNo.Visible = 1
-                Me.AcceptButton = cmdNo
-                Me.CancelButton = cmdYes
+                Me.AcceptButton = cmdYes
+                Me.CancelButton = cmdNo
                 msgIcon.Image = msgIcons.Images(1)
             ' DefaultButton2 here selects the Ignore and Ok pair, not a default button.
             Case MsgBoxStyle.DefaultButton2
@@ -63,7 +63,7 @@ Public Class frmMsgBox
                 Me.CancelButton = cmdOk
                 msgIcon.Image = msgIcons.Images(1)
             Case MsgBoxStyle.RetryCancel
-                cmdIgnore.Visible = 1
+                cmdCancel.Visible = 1
                 cmdOk.Visible = 1
                 ' The Retry button is cmdOk relabelled, so choosing Retry returns OK.
                 cmdOk.Text = "Retry"
