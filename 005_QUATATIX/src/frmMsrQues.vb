@@ -14,7 +14,12 @@ Public Class frmMsrQues
         Me.txtQuestion.Text = ques.title
         Me.txtRemark.Text = ques.remark
         If Not IsNothing(ques.defaultopts) Then lstOptions.Items.AddRange(ques.defaultopts.ToArray)
+        Dim origOpts = If(IsNothing(ques.defaultopts), Nothing, ques.defaultopts.ToArray)
         Me.ShowDialog()
+        If isDataUpdated <> MasterStatus.IS_SAVED AndAlso Not IsNothing(origOpts) Then
+            ques.defaultopts.Clear()
+            ques.defaultopts.AddRange(origOpts)
+        End If
         m = ques
         Return isDataUpdated
     End Function
