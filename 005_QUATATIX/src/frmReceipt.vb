@@ -261,7 +261,10 @@ Public Class frmReceipt
 
         ' The first posting (sr 1) takes the second posting's account as its reference account,
         ' and every other posting takes the first posting's account.
+        Dim SrNo As Integer = 0
         For Each P As VoucherPosting In VC.SundryPostings
+            SrNo += 1
+            P.sr = SrNo
             If P.sr = 1 Then
                 P.RefAccID = AccBank
             Else
