@@ -62,11 +62,13 @@ Public Class frmSalesRegister
         Rpt.Table = MyCompany.Database.InvoicesSelectRptSalesRegister(Rpt.StartDate, Rpt.EndDate, MyCompany.Company)
         dgRecords.DataSource = Rpt.Table
         lblPeriod.Text = ReportTitle(Rpt, False)
-        ' Compute on an empty table gives DBNull, so the total is set only when rows exist.
+        ' Compute on an empty table gives DBNull, so the sum is computed only when rows exist.
         ' Summary column 8 must stay in step with the column layout.
         If Rpt.Table.Rows.Count > 0 Then
             dgRecords.SummaryCell(0, 8).TextAlign = ContentAlignment.MiddleRight
             dgRecords.SummaryCellSetValue(0, 8, Rpt.Table.Compute("Sum(gtotal)", ""))
+        Else
+            dgRecords.SummaryCellSetValue(0, 8, 0)
         End If
         dgRecords.Focus()
     End Sub
