@@ -40,6 +40,8 @@ Public Class frmUnit
             DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         Catch ex As Exception
+            MyCompany.log.AddEvent(Me.Name, MyCompany.User.id, U.Stat, U.title & ":" & ex.Message, U.id)
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
 
         End Try
     End Sub
