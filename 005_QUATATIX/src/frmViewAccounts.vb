@@ -107,10 +107,10 @@ Public Class frmViewAccounts
         ' type condition.
         If txtAcctype.SelectedValue > 0 Then
             AccTypeFilter = "and acctype =" & txtAcctype.SelectedValue
-            BS.Filter = "title like '%" & txtSearch.Text.Replace("'", "''") & "%' " & AccTypeFilter
+            BS.Filter = "title like '%" & txtSearch.EscapeSring & "%' " & AccTypeFilter
         Else
             AccTypeFilter = ""
-            BS.Filter = "title like '%" & txtSearch.Text.Replace("'", "''") & "%' " & AccTypeFilter
+            BS.Filter = "title like '%" & txtSearch.EscapeSring & "%' " & AccTypeFilter
         End If
 
     End Sub
