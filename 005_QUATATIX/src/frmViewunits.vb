@@ -154,7 +154,7 @@ Public Class frmViewunits
 
     Private Sub pLinker_ChildNotifying(ByVal e As gbLinkerUpdateEvent) Handles pLinker.ChildNotifying
         Select Case e.TaskPerform
-            Case gbLinker.gbTask.Create : Dim frm As New frmItem : frm.Add(pLinker.AddChild(frm))
+            Case gbLinker.gbTask.Create : Dim frm As New frmUnit : frm.Add()
             Case gbLinker.gbTask.Update : LoadData()
             Case gbLinker.gbTask.Close : pLinker.RemoveChild(e.Child)
         End Select
