@@ -244,7 +244,11 @@ Public Class frmWorkAllocation
         txtPaid.SelectedValue = CType(CInt(DataRowView.Item("isPaid")), YesNoEnum)
 
         txtWorkerCategory.SelectedValue = CType(CInt(DataRowView.Item("WrkCat")), WorkerLookupEnum)
-        txtLocation.SelectedValue = If(IsDBNull(DataRowView.Item("LocId")), Nothing, DataRowView.Item("LocId"))
+        If IsDBNull(DataRowView.Item("LocId")) Then
+            txtLocation.SelectedIndex = -1
+        Else
+            txtLocation.SelectedValue = DataRowView.Item("LocId")
+        End If
 
         txtWorkerDelDate.Value = If(IsDBNull(DataRowView.Item("WorkerDelDate")), Nothing, CType(CDate(DataRowView.Item("WorkerDelDate")), Date?))
         txtAssignDate.Value = If(IsDBNull(DataRowView.Item("AssignDate")), Nothing, CType(CDate(DataRowView.Item("AssignDate")), Date?))
@@ -529,7 +533,17 @@ Public Class frmWorkAllocation
         ' ControlCollection lookup by name ignores case, so "txtpath" finds txtPath. A clone is
         ' assigned so each repeater item holds its own image object.
         Dim Img As Image = manager.GetImageFromPath(e.DataRepeaterItem.Controls.Item("txtpath").Text)
-        CType(e.DataRepeaterItem.Controls.Item("picAttachment"), PictureBox).Image = CType(Img.Clone, Image)
+        Dim Pic As PictureBox = CType(e.DataRepeaterItem.Controls.Item("picAttachment"), PictureBox)
+        Dim OldImg As Image = Pic.Image
+        If Img Is Nothing Then
+            Pic.Image = Nothing
+        Else
+            Pic.Image = CType(Img.Clone, Image)
+            Img.Dispose()
+        End If
+        If OldImg IsNot Nothing Then
+            OldImg.Dispose()
+        End If
 
     End Sub
 
