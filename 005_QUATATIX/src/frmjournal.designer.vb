@@ -87,7 +87,7 @@ Partial Class frmJournal
         Me.txtReceiptNum.BackColor = System.Drawing.Color.White
         Me.txtReceiptNum.ForeColor = System.Drawing.SystemColors.WindowText
         Me.txtReceiptNum.Location = New System.Drawing.Point(103, 11)
-        Me.txtReceiptNum.MyLabel = Me.lblRemark
+        Me.txtReceiptNum.MyLabel = Me.lblReceipt
         Me.txtReceiptNum.Name = "txtReceiptNum"
         Me.txtReceiptNum.ReadOnly = True
         Me.txtReceiptNum.Size = New System.Drawing.Size(145, 20)
