@@ -256,14 +256,14 @@ Public Class frmJournal
         ' The header is sent first because the lines need VC.PkID.
         VC.SendToDB(MyCompany.Database)
         Dim EdrAccID, ErAccID As Integer
-        ' Each line's RefAccID names a counterpart. Line sr 1 points to the second line's account,
+        ' Each line's RefAccID names a counterpart. The first line points to the second line's account,
         ' and every other line points to the first line's.
         EdrAccID = VC.SundryPostings(0).AccId
         ErAccID = VC.SundryPostings(1).AccId
 
         Dim sp As VoucherPosting
         For Each sp In VC.SundryPostings
-            If sp.sr = 1 Then
+            If sp Is VC.SundryPostings(0) Then
                 sp.RefAccID = ErAccID
             Else
                 sp.RefAccID = EdrAccID
