@@ -76,12 +76,12 @@ Public MustInherit Class gbLocalConfiguration
 
   Public Shared Sub Save(ByVal Path As String, ByVal GUID As String, ByRef Cfg As gbLocalConfiguration)
 
-    Dim sw As New IO.StreamWriter(Path & "\" & GUID & FileExt)
+    Using sw As New IO.StreamWriter(Path & "\" & GUID & FileExt)
     ' Uses the runtime type so properties of the derived configuration class are written too.
     Dim sSerial As New Xml.Serialization.XmlSerializer(Cfg.GetType())
     sSerial.Serialize(sw, Cfg)
 
-    sw.Close()
+    End Using
 
   End Sub
 
@@ -91,13 +91,13 @@ Public MustInherit Class gbLocalConfiguration
   ''' </summary>
   Public Shared Function LoadFromFile(ByVal Path As String, ByVal GUID As String, ByVal T As Type) As Object
     If IO.File.Exists(Path & "\" & GUID & FileExt) Then
-      Dim sr As New IO.StreamReader(Path & "\" & GUID & FileExt)
+      Using sr As New IO.StreamReader(Path & "\" & GUID & FileExt)
       Dim Cfg As Object = Activator.CreateInstance(T)
       Dim sSerial As New Xml.Serialization.XmlSerializer(T)
 
       Cfg = sSerial.Deserialize(sr)
-      sr.Close()
       Return Cfg
+      End Using
     Else
       Return Nothing
     End If
@@ -114,7 +114,6 @@ Public MustInherit Class gbLocalConfiguration
       sReport.Compile()
 
       Dim FormGUID As Boolean = IIf(sReport.Item("FormGuid") = Uid, True, False)
-      sReport.Dispose()
       If Not FormGUID Then
         MsgBox("Report is not compatible to this form!")
       End If
@@ -124,6 +123,8 @@ Public MustInherit Class gbLocalConfiguration
     Catch ex As Exception
       MsgBox("Invalid file selected")
       Return False
+    Finally
+      sReport.Dispose()
     End Try
 
   End Function
