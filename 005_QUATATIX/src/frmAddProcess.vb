@@ -10,7 +10,7 @@ Public Class frmAddProcess
         BS.DataSource = Pro
         ' Kept so Validating can write rate and duration.
         p = Pro
-        manager.SetDataSource(txtProcess, MyCompany.Database.ProcessSelect, "title", "Pkid", True)
+        manager.SetDataSource(txtProcess, MyCompany.Database.ProcessSelect, "Pkid", "title", True)
         txtProcess.DataBindings.Add("SelectedValue", BS, "ProcessId")
         txtWages.DataBindings.Add("Value", BS, "rate")
         txtDuration.DataBindings.Add("Value", BS, "duration")

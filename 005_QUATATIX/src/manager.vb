@@ -91,9 +91,9 @@ Module manager
         Next
     End Sub
     Public Sub SetDataSource(ByRef cmb As gbComboBox, ByVal DS As Object, ByVal ValueMember As String, ByVal DisplayMember As String, Optional ByVal isFinish As Boolean = False)
-        cmb.DataSource = MyCompany.Database.ProcessSelect
-        cmb.DisplayMember = "title"
-        cmb.ValueMember = "Pkid"
+        cmb.DataSource = DS
+        cmb.DisplayMember = DisplayMember
+        cmb.ValueMember = ValueMember
         If isFinish Then cmb.Text = "-End Of List"
     End Sub
     Public Function AutoInvoiceNumber(ByVal Inv As String) As String
@@ -221,7 +221,7 @@ Module manager
     End Sub
     Public Function FindInGbDef(ByVal ItemValue As String, ByVal Def As String) As String
         Dim ds As New gbComboItems(Def, False)
-        Return ds.Where(Function(x) x.ItemValue = ItemValue).ElementAtOrDefault(0).ItemName
+        Return ds.Where(Function(x) x.ItemValue = ItemValue).Select(Function(x) x.ItemName).FirstOrDefault()
 
     End Function
     Function ConvertToDataTable(Of t)(ByVal list As IList(Of t)) As DataTable
