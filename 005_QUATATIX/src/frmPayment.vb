@@ -167,7 +167,7 @@ Public Class frmPayment
         Dim LPOSTING As New VoucherPosting
 
 
-        ' sr is 1-based, and sr 1 marks the line that cmdSave treats specially.
+        ' sr is 1-based; cmdSave treats the first line specially.
         LPOSTING.sr = VC.SundryPostings.Count + 1
 
         LPOSTING.PostType = gbData.Common.Common.PostEnum.PaymentPostings
@@ -271,10 +271,10 @@ Public Class frmPayment
 
         For Each vpost As VoucherPosting In VC.SundryPostings
 
-            ' The line with sr 1 points to the second line's account, and every other line points
+            ' The first line points to the second line's account, and every other line points
             ' to the first line's account. Example: lines Cash(sr 1), Rent(sr 2), Fees(sr 3) give
             ' Cash→Rent, Rent→Cash, Fees→Cash.
-            If (vpost.sr = 1) Then
+            If vpost Is VC.SundryPostings(0) Then
                 vpost.RefAccID = FROMPaymentAc
             Else
                 vpost.RefAccID = TOPaymentAc
