@@ -66,7 +66,7 @@ Public Class account
     Public Property title As String
         Set(value As String)
             _title = value
-            NotifyPropertyChanged("Title")
+            NotifyPropertyChanged("title")
         End Set
         Get
             Return _title
