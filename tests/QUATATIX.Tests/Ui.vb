@@ -29,11 +29,12 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Answers every message box of the program with its default button and keeps its text.
+    ''' Answers every message box of the program with its default button, a question with No, and
+    ''' keeps its text.
     ''' </summary>
     Public Messages As New List(Of String)
     ''' <summary>
-    ''' When set, a question (Yes and No) is answered Yes instead of its default No.
+    ''' When set, a question (Yes and No) is answered Yes instead of No.
     ''' </summary>
     Public SayYes As Boolean
     Private WithEvents MsgTimer As Timer
@@ -52,6 +53,8 @@ Public Module Ui
                 Messages.Add(m.lblMessage.Text)
                 If SayYes AndAlso m.cmdYes.Visible Then
                     m.cmdYes.PerformClick()
+                ElseIf m.cmdNo.Visible Then
+                    m.cmdNo.PerformClick()
                 ElseIf f.AcceptButton IsNot Nothing Then
                     f.AcceptButton.PerformClick()
                 Else
