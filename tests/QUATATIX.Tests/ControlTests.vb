@@ -396,6 +396,19 @@ Public Class ControlTests
         Assert.That(ok.SuppressKeyPress, Iz.False)
     End Sub
 
+    ''' <summary>
+    ''' Backspace on a text box whose text is all selected deletes the text, though the selection
+    ''' starts at the beginning.
+    ''' </summary>
+    <Test>
+    Public Sub TextBoxBackspaceDeletesTheSelectedText()
+        Dim box As New gbTextBox With {.Text = "Cotton"}
+        box.SelectAll()
+        Dim e As New KeyEventArgs(Keys.Back)
+        Invoke(box, "OnKeyDown", e)
+        Assert.That(e.SuppressKeyPress, Iz.False)
+    End Sub
+
     <Test>
     Public Sub DateBoxKeepsTypedDatesWithinItsRange()
         Dim db As New gbDateBox With {.MinDate = New Date(2026, 4, 1), .MaxDate = New Date(2027, 3, 31)}
@@ -466,6 +479,22 @@ Public Class ControlTests
             Next
             Assert.That(inked, Iz.GreaterThan(100))
         End Using
+    End Sub
+
+#End Region
+
+#Region " frmMsgBox "
+
+    ''' <summary>
+    ''' A question is answered No by Escape and Yes by Enter.
+    ''' </summary>
+    <Test>
+    Public Sub QuestionAnswersNoToEscapeAndYesToEnter()
+        Ui.AnswerMessages()
+        Dim m As New frmMsgBox
+        m.ShowMessage("Delete this invoice?", MsgBoxStyle.YesNo, "")
+        Assert.That(m.CancelButton, Iz.SameAs(m.cmdNo))
+        Assert.That(m.AcceptButton, Iz.SameAs(m.cmdYes))
     End Sub
 
 #End Region

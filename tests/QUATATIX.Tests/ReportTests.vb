@@ -225,6 +225,12 @@ Public Class ReportTests
         Assert.That(f.dgRecords.Grid.Rows.Count, Iz.EqualTo(0))
         Assert.That(f.dgRecords.SummaryCell(0, 4).Tag, Iz.EqualTo(1400D))
         Assert.That(f.dgRecords.SummaryCell(2, 4).Tag, Iz.EqualTo(1400D))
+
+        ' Rent, a profit and loss account, was paid 100 in quarter 1: quarter 2 opens and closes
+        ' on that 100 Dr.
+        Dim r As New frmAccountBook
+        r.OpenAccountByID(Rent.PkId, Global.QUATATIX.My.MyProject.Forms.frmDashboard.pLinker.AddChild(r), ReportPeriodEnum.Quarter2)
+        Assert.That({r.dgRecords.SummaryCell(0, 4).Tag, r.dgRecords.SummaryCell(2, 4).Tag}, Iz.EqualTo({100D, 100D}))
     End Sub
 
     <Test>

@@ -213,6 +213,28 @@ Public Class VoucherTests
         Assert.That(Ui.Messages, Iz.EqualTo({"Invoice saved."}))
     End Sub
     ''' <summary>
+    ''' An invoice opened again keeps the receipt account of its advance, though a later invoice
+    ''' took its advance into another account.
+    ''' </summary>
+    <Test>
+    Public Sub ReopenedInvoiceKeepsItsReceiptAccount()
+        Dim bank As New account With {.title = "Bank", .code = "bank", .acctype = AccTypesEnum.BankAccounts}
+        bank.SendToDB(MyCompany.Database)
+        For Each receipt In {CInt(AccountsEnum.Cash), CInt(bank.PkId)}
+            Dim inv = NewInvoice(Customer1)
+            AddLine(inv, Shirt, 1)
+            inv.txtReceiptAccount.SelectedValue = receipt
+            Enter(inv.txtReceiptAmount, "100")
+            Ui.Click(inv.cmdSave)
+            inv.Dispose()
+        Next
+        Ui.Click(OpenInvoice(1).cmdSave)
+        Dim today = MyCompany.Company.CurrentDate
+        Assert.That(MyCompany.Database.VoucherPostingAccBalByAccID(SysOpBalDate, today, AccountsEnum.Cash), Iz.EqualTo(-100D))
+        Assert.That(MyCompany.Database.VoucherPostingAccBalByAccID(SysOpBalDate, today, CInt(bank.PkId)), Iz.EqualTo(-100D))
+    End Sub
+
+    ''' <summary>
     ''' Adds a posting through the posting dialog that the button opens.
     ''' </summary>
     Private Sub AddPosting(button As Control, acc As Integer, side As AmountEnum, amount As Decimal)
@@ -255,6 +277,29 @@ Public Class VoucherTests
             Assert.That(report.GlobalizationManager.Culture.Name, Iz.EqualTo("en-GB"), titles(n))
         Next
         Assert.That(Ui.Messages, Iz.EqualTo(Enumerable.Repeat("Debits must equal credits!", 3)))
+    End Sub
+
+    ''' <summary>
+    ''' Receipt, payment and journal: with the first posting removed and another added, the posting
+    ''' now first still refers to the other account, not to its own.
+    ''' </summary>
+    <Test>
+    Public Sub PostingsReferToTheOtherAccountAfterTheFirstIsRemoved()
+        Dim sides = {AmountEnum.Dr, AmountEnum.Cr, AmountEnum.Dr}
+        For n = 0 To 2
+            Dim v As Object = FromShortcut(Of Form)({"new_rec", "new_pay", "new_jour"}(n))
+            AddPosting(Ctl(v, "GbButton1"), AccountsEnum.Cash, sides(n), 500)
+            AddPosting(Ctl(v, "GbButton1"), Customer1, 3 - sides(n), 500)
+            Dim grid As DataGridView = Ctl(v, "dgPostings").Grid
+            grid.CurrentCell = grid.Rows(0).Cells(grid.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
+            Ui.Click(Ctl(v, "cmdRemove"))
+            AddPosting(Ctl(v, "GbButton1"), AccountsEnum.Cash, sides(n), 500)
+            Ui.Click(Ctl(v, "cmdSave"))
+            v.Dispose()
+        Next
+        Dim vouchers = MyCompany.Database.ExecuteSql("select AccId, RefAccID from VoucherPosting where VcType <> " & CInt(VoucherEnum.OpeningBalance)).Rows.Cast(Of DataRow)
+        Assert.That(vouchers.Select(Function(r) CInt(r("AccId")) & ">" & CInt(r("RefAccID"))),
+                    Iz.EqualTo(Enumerable.Repeat({Customer1 & ">" & CInt(AccountsEnum.Cash), CInt(AccountsEnum.Cash) & ">" & Customer1}, 3).SelectMany(Function(x) x)))
     End Sub
 
     ''' <summary>
