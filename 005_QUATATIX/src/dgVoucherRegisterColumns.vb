@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 ''' bound row's pkid and VcType.
 ''' </summary>
 Public Class dgVoucherRegisterColumns
-    Public Shared Sub CreateColumns(ByRef DG As rennoMex)
+    Public Shared Sub CreateColumns(ByRef DG As gbDataGrid)
         DG.Grid.AutoGenerateColumns = False
         DG.Grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         DG.Grid.SelectionMode = DataGridViewSelectionMode.FullRowSelect

@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 ''' amount before tax, because frmInvoice puts the subtotal in summary cell 8.
 ''' </summary>
 Public Class dgvInvoiceItemsColumns
-    Public Shared Sub CreateColumns(ByRef DG As rennoMex, ByVal currencySymbol As String)
+    Public Shared Sub CreateColumns(ByRef DG As gbDataGrid, ByVal currencySymbol As String)
         Dim Cur As String = " (" & currencySymbol & ")"
 
         DG.Grid.AutoGenerateColumns = False

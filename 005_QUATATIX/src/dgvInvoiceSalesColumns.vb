@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 ''' revenue account. frmInvoice puts the subtotal in summary cell 1.
 ''' </summary>
 Public Class dgvInvoiceSalesColumns
-    Public Shared Sub CreateColumns(ByRef DG As rennoMex)
+    Public Shared Sub CreateColumns(ByRef DG As gbDataGrid)
         DG.Grid.AutoGenerateColumns = False
         DG.Grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
 

@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 ''' account. frmInvoice puts the tax total in summary cell 1.
 ''' </summary>
 Public Class dgvInvoiceTaxColumns
-    Public Shared Sub CreateColumns(ByRef DG As rennoMex)
+    Public Shared Sub CreateColumns(ByRef DG As gbDataGrid)
         DG.Grid.AutoGenerateColumns = False
         DG.Grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
 

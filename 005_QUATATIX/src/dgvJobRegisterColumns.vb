@@ -38,7 +38,7 @@ Public Class dgvJobRegisterColumns
     ''' <summary>
     ''' Job register. Rows are picked several at a time and dragged to the allotment grid.
     ''' </summary>
-    Public Shared Sub CreateColumns(ByRef DG As rennoMex)
+    Public Shared Sub CreateColumns(ByRef DG As gbDataGrid)
         Prepare(DG.Grid)
         DG.Grid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         DG.Grid.MultiSelect = True
@@ -63,7 +63,7 @@ Public Class dgvJobRegisterColumns
     ''' <summary>
     ''' Job status tab of frmInvoice, bound to VoucherItemStatusByVoucherID.
     ''' </summary>
-    Public Shared Sub CreateColumns2(ByRef DG As rennoMex)
+    Public Shared Sub CreateColumns2(ByRef DG As gbDataGrid)
         Prepare(DG.Grid)
         With DG.Grid.Columns
             .Add(Col("ItemName", "Item", 150))
@@ -81,7 +81,7 @@ Public Class dgvJobRegisterColumns
     ''' <summary>
     ''' Steps of the job selected in the register.
     ''' </summary>
-    Public Shared Sub CreateColumnsDgChildProcess(ByRef DG As rennoMex)
+    Public Shared Sub CreateColumnsDgChildProcess(ByRef DG As gbDataGrid)
         Prepare(DG.Grid)
         With DG.Grid.Columns
             .Add(Col("ProcessName", "Process"))
@@ -98,7 +98,7 @@ Public Class dgvJobRegisterColumns
     ''' Jobs queued for the active worker. The due date and wages can be changed before the batch
     ''' is allotted.
     ''' </summary>
-    Public Shared Sub CreateColumnsDgAllotments(ByRef DG As rennoMex)
+    Public Shared Sub CreateColumnsDgAllotments(ByRef DG As gbDataGrid)
         Prepare(DG.Grid)
         DG.Grid.ReadOnly = False
         With DG.Grid.Columns
@@ -121,7 +121,7 @@ Public Class dgvJobRegisterColumns
     ''' Jobs collected from the active worker. BulkProcessFinish finishes the jobs whose status is
     ''' 1, with the wages as entered here; the Finish tick sets that status.
     ''' </summary>
-    Public Shared Sub CreateColumnsDgCollections(ByRef DG As rennoMex)
+    Public Shared Sub CreateColumnsDgCollections(ByRef DG As gbDataGrid)
         Dim G As DataGridView = DG.Grid
         Prepare(G)
         G.ReadOnly = False

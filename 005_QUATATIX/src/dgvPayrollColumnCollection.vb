@@ -6,7 +6,7 @@ Namespace DGV
     ''' summary cell 9 where frmPayroll puts the total.
     ''' </summary>
     Public Class dgvPayrollColumnCollection
-        Public Shared Sub CreateColumns(ByRef DG As rennoMex)
+        Public Shared Sub CreateColumns(ByRef DG As gbDataGrid)
             DG.Grid.AutoGenerateColumns = False
             DG.Grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
 

@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 ''' summary cell 1 starts a new invoice.
 ''' </summary>
 Public Class dgvSalesRegisterColumns
-    Public Shared Sub CreateColumns(ByRef DG As rennoMex)
+    Public Shared Sub CreateColumns(ByRef DG As gbDataGrid)
         DG.Grid.AutoGenerateColumns = False
         DG.Grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         DG.Grid.SelectionMode = DataGridViewSelectionMode.FullRowSelect

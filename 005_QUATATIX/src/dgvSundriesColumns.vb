@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 
 Public Class dgvSundriesColumns
-    Public Shared Sub CreateColumns(ByRef DG As rennoMex)
+    Public Shared Sub CreateColumns(ByRef DG As gbDataGrid)
         Dim AmtType As DataGridViewTextBoxColumn
         Dim AccName As DataGridViewTextBoxColumn
         Dim DrAmt As DataGridViewTextBoxColumn

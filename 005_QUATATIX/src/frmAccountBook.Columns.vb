@@ -6,7 +6,7 @@ Partial Class frmAccountBook
     ''' summary cells where ExecuteSQL puts the opening balance (row 0), the totals (row 1) and the
     ''' closing balance (row 2); summary cell (0, 0) shows the record count.
     ''' </summary>
-    Private Sub CreateColumns(ByRef DG As rennoMex)
+    Private Sub CreateColumns(ByRef DG As gbDataGrid)
         DG.Grid.AutoGenerateColumns = False
         DG.Grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         DG.Grid.SelectionMode = DataGridViewSelectionMode.FullRowSelect

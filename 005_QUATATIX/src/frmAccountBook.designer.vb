@@ -33,7 +33,7 @@ Partial Class frmAccountBook
         Me.Label1 = New System.Windows.Forms.Label()
         Me.lblPeriod = New System.Windows.Forms.Label()
         Me.lblAccount = New System.Windows.Forms.Label()
-        Me.dgRecords = New rennoMex()
+        Me.dgRecords = New gbDataGrid()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -212,7 +212,7 @@ Partial Class frmAccountBook
     Friend WithEvents cmdConfig As QUATATIX.gbButton
     Friend WithEvents lblAccount As System.Windows.Forms.Label
     Friend WithEvents lblPeriod As System.Windows.Forms.Label
-    Friend WithEvents dgRecords As QUATATIX.rennoMex
+    Friend WithEvents dgRecords As QUATATIX.gbDataGrid
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents cmdCancel As QUATATIX.gbButton

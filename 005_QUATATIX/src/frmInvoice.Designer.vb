@@ -79,17 +79,17 @@ Partial Class frmInvoice
     Me.pnlLines = New System.Windows.Forms.Panel()
     Me.tbMain = New System.Windows.Forms.TabControl()
     Me.TabPage1 = New System.Windows.Forms.TabPage()
-    Me.dgItems = New gbControls.rennoMex()
+    Me.dgItems = New gbControls.gbDataGrid()
     Me.Panel1 = New System.Windows.Forms.Panel()
     Me.cmdCopy = New gbControls.gbButton(Me.components)
     Me.GbButton1 = New gbControls.gbButton(Me.components)
     Me.GbButton6 = New gbControls.gbButton(Me.components)
     Me.TabPage2 = New System.Windows.Forms.TabPage()
     Me.pnlTaxNSalesDetails = New System.Windows.Forms.TableLayoutPanel()
-    Me.dgTax = New gbControls.rennoMex()
-    Me.dgSales = New gbControls.rennoMex()
+    Me.dgTax = New gbControls.gbDataGrid()
+    Me.dgSales = New gbControls.gbDataGrid()
     Me.TabPage3 = New System.Windows.Forms.TabPage()
-    Me.dgJobStatus = New gbControls.rennoMex()
+    Me.dgJobStatus = New gbControls.gbDataGrid()
     Me.MyToolHelp = New System.Windows.Forms.ToolTip(Me.components)
     Me.pnlMeta.SuspendLayout()
     Me.mnuQuickTask.SuspendLayout()
@@ -1079,14 +1079,14 @@ Partial Class frmInvoice
   Friend WithEvents pnlLines As System.Windows.Forms.Panel
   Friend WithEvents tbMain As System.Windows.Forms.TabControl
   Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
-  Friend WithEvents dgItems As gbControls.rennoMex
+  Friend WithEvents dgItems As gbControls.gbDataGrid
   Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
   Friend WithEvents pnlTaxNSalesDetails As System.Windows.Forms.TableLayoutPanel
-  Friend WithEvents dgTax As gbControls.rennoMex
-  Friend WithEvents dgSales As gbControls.rennoMex
+  Friend WithEvents dgTax As gbControls.gbDataGrid
+  Friend WithEvents dgSales As gbControls.gbDataGrid
   Friend WithEvents MyToolHelp As System.Windows.Forms.ToolTip
   Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
-  Friend WithEvents dgJobStatus As gbControls.rennoMex
+  Friend WithEvents dgJobStatus As gbControls.gbDataGrid
   Friend WithEvents lblReportCaption As System.Windows.Forms.Label
   Friend WithEvents cmdCopy As gbControls.gbButton
   Friend WithEvents Panel1 As System.Windows.Forms.Panel

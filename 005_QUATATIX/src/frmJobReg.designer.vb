@@ -31,7 +31,7 @@ Partial Class frmJobReg
         Me.cmdCancel = New QUATATIX.gbButton(Me.components)
         Me.cmdGenerate = New QUATATIX.gbButton(Me.components)
         Me.lblReportCaption = New System.Windows.Forms.Label
-        Me.dgRecords = New QUATATIX.rennoMex
+        Me.dgRecords = New QUATATIX.gbDataGrid
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuOpenInvoice = New System.Windows.Forms.ToolStripMenuItem
         Me.MarkItemAsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -48,18 +48,18 @@ Partial Class frmJobReg
         Me.lblRecords = New System.Windows.Forms.ToolStripStatusLabel
         Me.cnrRecords = New System.Windows.Forms.SplitContainer
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer
-        Me.dgChildProcess = New QUATATIX.rennoMex
+        Me.dgChildProcess = New QUATATIX.gbDataGrid
         Me.pnlWorkerDropBox = New System.Windows.Forms.Panel
         Me.TabControl1 = New System.Windows.Forms.TabControl
         Me.TabPage1 = New System.Windows.Forms.TabPage
-        Me.dgAllotment = New QUATATIX.rennoMex
+        Me.dgAllotment = New QUATATIX.gbDataGrid
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
         Me.cmdAllitAll = New System.Windows.Forms.ToolStripSplitButton
         Me.TodaysAllotmentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.cmdPrintAllotmentSlip = New System.Windows.Forms.ToolStripSplitButton
         Me.WithoutMeasurementToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TabPage2 = New System.Windows.Forms.TabPage
-        Me.dgCollection = New QUATATIX.rennoMex
+        Me.dgCollection = New QUATATIX.gbDataGrid
         Me.ToolStrip2 = New System.Windows.Forms.ToolStrip
         Me.cmdTodayDelv = New System.Windows.Forms.ToolStripSplitButton
         Me.cmdAllDlv = New System.Windows.Forms.ToolStripMenuItem
@@ -629,7 +629,7 @@ Partial Class frmJobReg
 
     End Sub
     Friend WithEvents lblReportCaption As System.Windows.Forms.Label
-    Friend WithEvents dgRecords As rennoMex
+    Friend WithEvents dgRecords As gbDataGrid
     Friend WithEvents cmdGenerate As gbButton
     Friend WithEvents QuickFindReportDialog1 As QUATATIX.QuickFindReportDialog
     Friend WithEvents cmdCancel As gbButton
@@ -646,7 +646,7 @@ Partial Class frmJobReg
     Friend WithEvents lblCompleted As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblAllotmentDate As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents cnrRecords As System.Windows.Forms.SplitContainer
-    Friend WithEvents dgChildProcess As QUATATIX.rennoMex
+    Friend WithEvents dgChildProcess As QUATATIX.gbDataGrid
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents MarkItemAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -658,10 +658,10 @@ Partial Class frmJobReg
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents dgAllotment As QUATATIX.rennoMex
+    Friend WithEvents dgAllotment As QUATATIX.gbDataGrid
     Friend WithEvents MyIcons As System.Windows.Forms.ImageList
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
-    Friend WithEvents dgCollection As QUATATIX.rennoMex
+    Friend WithEvents dgCollection As QUATATIX.gbDataGrid
     Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
     Friend WithEvents cmdTodayDelv As System.Windows.Forms.ToolStripSplitButton
     Friend WithEvents cmdAllDlv As System.Windows.Forms.ToolStripMenuItem

@@ -696,7 +696,7 @@ Public Class frmJobReg
     ''' rest are added with the company's current date and the selected worker. Like
     ''' SendToActiveWorker, it sets isAlloted to False.
     ''' </summary>
-    Private Sub RennoMex1_GridDragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgAllotment.GridDragDrop
+    Private Sub GbDataGrid1_GridDragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgAllotment.GridDragDrop
         ' The payload is read by type, so it must stay the DataGridViewSelectedRowCollection that
         ' dgRecords_GridMouseDown/GridMouseMove hand to DoDragDrop.
         Dim mySelectedRows As DataGridViewSelectedRowCollection = e.Data.GetData(GetType(DataGridViewSelectedRowCollection))
@@ -727,7 +727,7 @@ Public Class frmJobReg
     ''' Copy is offered only when a worker is selected. Left unset, the effect refuses the drop and
     ''' GridDragDrop never runs.
     ''' </summary>
-    Private Sub RennoMex1_GridDragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgAllotment.GridDragEnter
+    Private Sub GbDataGrid1_GridDragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgAllotment.GridDragEnter
         If IsNothing(txtActiveWorker.SelectedItem) Then Exit Sub
         e.Effect = DragDropEffects.Copy
 
@@ -737,7 +737,7 @@ Public Class frmJobReg
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub RennoMex1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgAllotment.Load
+    Private Sub GbDataGrid1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgAllotment.Load
 
     End Sub
 

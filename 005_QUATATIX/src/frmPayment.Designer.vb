@@ -29,7 +29,7 @@ Partial Class frmPayment
         Me.lblDate = New System.Windows.Forms.Label()
         Me.txtPaymentNum = New QUATATIX.gbTextBox(Me.components)
         Me.lblPayment = New System.Windows.Forms.Label()
-        Me.dgPostings = New QUATATIX.rennoMex()
+        Me.dgPostings = New QUATATIX.gbDataGrid()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.cmdConfig = New QUATATIX.gbButton(Me.components)
         Me.cmdRemove = New QUATATIX.gbButton(Me.components)
@@ -325,7 +325,7 @@ Partial Class frmPayment
     Friend WithEvents txtPaymentNum As QUATATIX.gbTextBox
     Friend WithEvents lblDate As System.Windows.Forms.Label
     Friend WithEvents lblPayment As System.Windows.Forms.Label
-    Friend WithEvents dgPostings As QUATATIX.rennoMex
+    Friend WithEvents dgPostings As QUATATIX.gbDataGrid
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents lblRemark As System.Windows.Forms.Label
     Friend WithEvents GbButton1 As QUATATIX.gbButton

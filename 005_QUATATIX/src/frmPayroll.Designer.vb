@@ -48,11 +48,11 @@ Partial Class frmPayroll
         Me.cmdPrint = New QUATATIX.gbButton(Me.components)
         Me.cmdCancel = New QUATATIX.gbButton(Me.components)
         Me.cmdSave = New QUATATIX.gbButton(Me.components)
-        Me.dgRecords = New QUATATIX.rennoMex()
+        Me.dgRecords = New QUATATIX.gbDataGrid()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
-        Me.dgSummary = New QUATATIX.rennoMex()
+        Me.dgSummary = New QUATATIX.gbDataGrid()
         Me.Panel1.SuspendLayout()
         Me.Panel2.SuspendLayout()
         Me.TabControl1.SuspendLayout()
@@ -485,7 +485,7 @@ Partial Class frmPayroll
     Friend WithEvents txtPR_TO_Date As gbDateTimePicker
     Friend WithEvents cmdGenReport As gbButton
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents dgRecords As QUATATIX.rennoMex
+    Friend WithEvents dgRecords As QUATATIX.gbDataGrid
     Friend WithEvents txtPR_Period As gbComboBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents txtWagesAcc As gbComboBox
@@ -497,6 +497,6 @@ Partial Class frmPayroll
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents dgSummary As QUATATIX.rennoMex
+    Friend WithEvents dgSummary As QUATATIX.gbDataGrid
     Friend WithEvents lblReportCaption As System.Windows.Forms.Label
 End Class

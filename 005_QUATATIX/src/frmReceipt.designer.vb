@@ -31,7 +31,7 @@ Partial Class frmReceipt
         Me.txtReceiptNum = New QUATATIX.gbTextBox(Me.components)
         Me.lblRemark = New System.Windows.Forms.Label()
         Me.lblReceipt = New System.Windows.Forms.Label()
-        Me.dgPostings = New QUATATIX.rennoMex()
+        Me.dgPostings = New QUATATIX.gbDataGrid()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.cmdConfig = New QUATATIX.gbButton(Me.components)
         Me.cmdRemove = New QUATATIX.gbButton(Me.components)
@@ -330,7 +330,7 @@ Partial Class frmReceipt
     Friend WithEvents cmdSave As QUATATIX.gbButton
     Friend WithEvents cmdCancel As QUATATIX.gbButton
     Friend WithEvents cmdDelete As QUATATIX.gbButton
-    Friend WithEvents dgPostings As QUATATIX.rennoMex
+    Friend WithEvents dgPostings As QUATATIX.gbDataGrid
     Friend WithEvents GbButton1 As QUATATIX.gbButton
     Friend WithEvents txtRemark As QUATATIX.gbTextBox
     Friend WithEvents lblRemark As System.Windows.Forms.Label

@@ -26,7 +26,7 @@ Partial Class frmSalesRegister
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmSalesRegister))
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.Panel2 = New System.Windows.Forms.Panel()
-        Me.dgRecords = New QUATATIX.rennoMex()
+        Me.dgRecords = New QUATATIX.gbDataGrid()
         Me.Panel4 = New System.Windows.Forms.Panel()
         Me.lblPeriod = New System.Windows.Forms.Label()
         Me.GbButton2 = New QUATATIX.gbButton(Me.components)
@@ -186,7 +186,7 @@ Partial Class frmSalesRegister
     Friend WithEvents GbButton2 As QUATATIX.gbButton
     Friend WithEvents cmdCancel As QUATATIX.gbButton
     Friend WithEvents lblReportCaption As System.Windows.Forms.Label
-    Friend WithEvents dgRecords As QUATATIX.rennoMex
+    Friend WithEvents dgRecords As QUATATIX.gbDataGrid
     Friend WithEvents lblPeriod As System.Windows.Forms.Label
     Friend WithEvents cmdGenerate As QUATATIX.gbButton
 End Class

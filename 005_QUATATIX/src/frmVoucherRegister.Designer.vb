@@ -32,7 +32,7 @@ Partial Class frmVoucherRegister
         Me.cmdGenerate = New gbButton(Me.components)
         Me.lblReportCaption = New System.Windows.Forms.Label()
         Me.imgList = New System.Windows.Forms.ImageList(Me.components)
-        Me.dgRecords = New rennoMex()
+        Me.dgRecords = New gbDataGrid()
         Me.QuickFindReportDialog1 = New QuickFindReportDialog(Me.components)
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
@@ -179,7 +179,7 @@ Partial Class frmVoucherRegister
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents dgRecords As rennoMex
+    Friend WithEvents dgRecords As gbDataGrid
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents lblPeriod As System.Windows.Forms.Label
     Friend WithEvents cmdPrint As gbButton

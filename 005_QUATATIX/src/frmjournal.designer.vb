@@ -30,7 +30,7 @@ Partial Class frmJournal
         Me.txtReceiptNum = New QUATATIX.gbTextBox(Me.components)
         Me.lblRemark = New System.Windows.Forms.Label()
         Me.lblReceipt = New System.Windows.Forms.Label()
-        Me.dgPostings = New QUATATIX.rennoMex()
+        Me.dgPostings = New QUATATIX.gbDataGrid()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.cmdConfig = New QUATATIX.gbButton(Me.components)
         Me.cmdRemove = New QUATATIX.gbButton(Me.components)
@@ -330,7 +330,7 @@ Partial Class frmJournal
     Friend WithEvents cmdSave As gbButton
     Friend WithEvents cmdCancel As gbButton
     Friend WithEvents cmdDelete As gbButton
-    Friend WithEvents dgPostings As rennoMex
+    Friend WithEvents dgPostings As gbDataGrid
     Friend WithEvents GbButton1 As gbButton
     Friend WithEvents txtRemark As gbTextBox
     Friend WithEvents lblRemark As System.Windows.Forms.Label

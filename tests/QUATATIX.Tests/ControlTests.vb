@@ -53,10 +53,10 @@ Public Class ControlTests
         Return t
     End Function
 
-#Region " rennoMex "
+#Region " gbDataGrid "
 
-    Private Function NewSummaryGrid() As rennoMex
-        Dim g As New rennoMex With {.Dock = DockStyle.Fill}
+    Private Function NewSummaryGrid() As gbDataGrid
+        Dim g As New gbDataGrid With {.Dock = DockStyle.Fill}
         Host.Controls.Add(g)
         For Each name As String In {"title", "dr", "cr"}
             g.Grid.Columns.Add(name, name)

@@ -5,7 +5,7 @@ Imports System.ComponentModel
 ''' and cell n sits under the grid's column n, following its width, order, visibility and
 ''' horizontal scroll. The grid's events are raised again under Grid* names.
 ''' </summary>
-Public Class rennoMex
+Public Class gbDataGrid
 
     Public Sub New()
 
@@ -263,7 +263,7 @@ Public Class rennoMex
         LayoutSummary()
     End Sub
 
-    Private Sub rennoMex_FontChanged(sender As Object, e As EventArgs) Handles Me.FontChanged
+    Private Sub gbDataGrid_FontChanged(sender As Object, e As EventArgs) Handles Me.FontChanged
         ApplySummaryStyle()
         LayoutSummary()
     End Sub

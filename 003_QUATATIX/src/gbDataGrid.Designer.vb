@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class rennoMex
+Partial Class gbDataGrid
     Inherits System.Windows.Forms.UserControl
 
     'UserControl overrides dispose to clean up the component list.
@@ -48,13 +48,13 @@ Partial Class rennoMex
         Me.pnlSummary.Size = New System.Drawing.Size(400, 0)
         Me.pnlSummary.TabIndex = 1
         '
-        'rennoMex
+        'gbDataGrid
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.dgvRecords)
         Me.Controls.Add(Me.pnlSummary)
-        Me.Name = "rennoMex"
+        Me.Name = "gbDataGrid"
         Me.Size = New System.Drawing.Size(400, 150)
         CType(Me.dgvRecords, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
