@@ -52,7 +52,7 @@ Public Class ErrorDetailDiscription
         End Select
     End Function
 End Class
-Public Class quasaVan
+Public Class gbException
     Inherits System.Exception
     Public Property ErrorCode As Integer
     Public Sub New()

@@ -142,20 +142,20 @@ Private Sub GenFyDates()
 End Sub
 
 ''' <summary>
-''' Throws quasaVan with code 1 for the start, 2 for the end or 3 for the order, plus the failing
+''' Throws gbException with code 1 for the start, 2 for the end or 3 for the order, plus the failing
 ''' property name. Both dates must fall from 1 Jan 2015 through 31 Dec 2099, and the end must be
 ''' strictly after the start.
 ''' </summary>
 Public Sub Validate()
     If (FyStartDate<=New Date(2014,12,31)) Or (FyStartDate > New Date(2099,12,31)) Then 
-        Throw New quasaVan("Financial Start Date should between 2015 to 2099",1,"FyStartDate")  
+        Throw New gbException("Financial Start Date should between 2015 to 2099",1,"FyStartDate")  
     End If 
 
     If (FyEndDate<=New Date(2014,12,31)) Or (FyEndDate > New Date(2099,12,31)) Then 
-        Throw New quasaVan("Financial End Date should start from 2015",2,"FyEndDate")  
+        Throw New gbException("Financial End Date should start from 2015",2,"FyEndDate")  
     End If 
     If FyEndDate <= FyStartDate Then
-        Throw New quasaVan("Financial End Date should after Start Date",3,"FyEndDate")  
+        Throw New gbException("Financial End Date should after Start Date",3,"FyEndDate")  
     End If 
 End Sub
 

@@ -243,10 +243,10 @@ Public Class account
         ' In VB a Nothing string compares equal to String.Empty, so a title that was never set
         ' fails here as well. Checks run in order and stop at the first failure, so a record
         ' missing both fields reports only the title.
-        If title = String.Empty Then Throw New quasaVan("Account title is required!", 1, "Title")
+        If title = String.Empty Then Throw New gbException("Account title is required!", 1, "Title")
         ' 0 is the Integer default, so an account type that was never assigned is treated as
         ' missing.
-        If acctype = 0 Then Throw New quasaVan("Account type is required!", 2, "AccType")
+        If acctype = 0 Then Throw New gbException("Account type is required!", 2, "AccType")
     End Sub
     ''' <summary>
     ''' Every account owns one opening balance posting. It is created with the account, filled by

@@ -189,7 +189,7 @@ Public Class frmAccount
             AfterSaveTask()
 
 
-        Catch gb As quasaVan
+        Catch gb As gbException
             manager.MsgBox(gb.Message, MsgBoxStyle.OkOnly, "")
 
             ' Codes 1, 2 and 3 move focus to title, type and tax rate; any other code leaves focus
@@ -277,7 +277,7 @@ Public Class frmAccount
                     Acc.Delete(MyCompany.Database)
                     cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
                     Me.Close()
-                Catch gb As quasaVan
+                Catch gb As gbException
                     MyCompany.log.AddEvent(Me.Name, MyCompany.User.id, Acc.Stat, Acc.title & ":" & gb.Message, Acc.PkId)
                     manager.MsgBox(gb.Message, MsgBoxStyle.Critical, "")
                 End Try

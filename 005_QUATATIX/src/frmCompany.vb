@@ -116,13 +116,13 @@ Public Class frmCompany
             txtCurrencySymbol.Focus()
             Exit Sub
         End If
-        ' SendToDB raises SendToDBCompleted, which writes the log entry. Only quasaVan is
+        ' SendToDB raises SendToDBCompleted, which writes the log entry. Only gbException is
         ' caught; on one the dialog stays open and the result stays Cancel.
         Try
             CMP.SendToDB(MyCompany.Database)
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
-        Catch ex As quasaVan
+        Catch ex As gbException
             MsgBox(ex.Message, MsgBoxStyle.OkOnly, "")
         End Try
 

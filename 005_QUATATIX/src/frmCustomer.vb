@@ -165,7 +165,7 @@ Public Class frmCustomer
             PendingImageDelete = ""
             cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
             AfterSaveTask()
-        Catch ex As quasaVan
+        Catch ex As gbException
             manager.MsgBox(ex.Message, MsgBoxStyle.OkOnly, "")
         End Try
     End Sub
@@ -209,7 +209,7 @@ Public Class frmCustomer
         If cust.ReadOnlyAcc = 1 Then manager.MsgBox("Read only account!", MsgBoxStyle.Critical, "") : Exit Sub
         If manager.MsgBox("Are you sure to delete this account?", MsgBoxStyle.YesNo, "") <> Windows.Forms.DialogResult.Yes Then Exit Sub
         Try : cust.Delete(MyCompany.Database) : cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing) : Me.Close()
-        Catch ex As quasaVan
+        Catch ex As gbException
             MyCompany.log.AddEvent(Me.Name, MyCompany.User.id, cust.Stat, cust.title & ":" & ex.Message, cust.PkId)
             manager.MsgBox(ex.Message, MsgBoxStyle.Critical, "")
         End Try

@@ -88,7 +88,7 @@ Public Class frmFY
                     isDataUpdated = True
                     Me.Close()
             End Select
-        Catch ex As quasaVan
+        Catch ex As gbException
             manager.MsgBox(ex.Message, MsgBoxStyle.Critical)
             ' The error code is carried in HResult and decides which date field gets focus.
             Select Case ex.HResult

@@ -414,7 +414,7 @@ Partial Public Class frmInvoice
 
     Try
 
-      ' Every write from here to CommitTransaction belongs to one transaction. Only quasaVan is
+      ' Every write from here to CommitTransaction belongs to one transaction. Only gbException is
       ' caught.
       MyCompany.Database.BeginTransaction()
 
@@ -566,7 +566,7 @@ Partial Public Class frmInvoice
       cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
       AfterSaveTask()
 
-    Catch ex As quasaVan
+    Catch ex As gbException
       manager.MsgBox(ex.Message, MsgBoxStyle.OkOnly, "")
     End Try
   End Sub
@@ -766,7 +766,7 @@ Partial Public Class frmInvoice
       VC.Delete(MyCompany.Database)
       cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
       Me.Close()
-    Catch ex As quasaVan
+    Catch ex As gbException
       manager.MsgBox(ex.Message, MsgBoxStyle.Critical, "")
     End Try
   End Sub

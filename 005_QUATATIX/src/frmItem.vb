@@ -174,12 +174,12 @@ Public Class frmItem
 
         Try
             ' A successful save raises SendToDBCompleted, which writes the log entry before the
-            ' parent grid is refreshed. Only quasaVan is caught here; any other error
+            ' parent grid is refreshed. Only gbException is caught here; any other error
             ' propagates.
             Itm.SendToDB(MyCompany.Database)
             cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
             AfterSaveTask()
-        Catch ex As quasaVan
+        Catch ex As gbException
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -310,7 +310,7 @@ Public Class frmItem
                     Itm.Delete(MyCompany.Database)
                     cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
                     Me.Close()
-                Catch ex As quasaVan
+                Catch ex As gbException
                     ' The failure is logged with the item's current Stat, and the form stays open.
                     MyCompany.log.AddEvent(Name, MyCompany.User.id, Itm.Stat, Itm.title & ":" & ex.Message, Itm.PkId)
                     MsgBox(ex.Message, MsgBoxStyle.Critical)

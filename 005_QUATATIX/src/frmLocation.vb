@@ -44,13 +44,13 @@ Public Class frmLocation
             Exit Sub
         End If
         LOC.Title = txtLocation.Text
-        ' Only quasaVan is caught; the dialog then stays open with the entered text so the user
+        ' Only gbException is caught; the dialog then stays open with the entered text so the user
         ' can retry.
         Try
             LOC.SendToDB(MyCompany.Database)
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
-        Catch gbEx As quasaVan
+        Catch gbEx As gbException
             manager.MsgBox(gbEx.Message)
         End Try
     End Sub
@@ -85,13 +85,13 @@ Public Class frmLocation
         If LOC.Stat = RowState.Update Then
             If manager.MsgBox("Are you sure to delete?", MsgBoxStyle.YesNo) = DialogResult.Yes Then
                 Try
-                    ' Stat is set to Delete before the call and restored to Update on quasaVan,
+                    ' Stat is set to Delete before the call and restored to Update on gbException,
                     ' so a later Save or Delete sees the loaded state again.
                     LOC.Stat = RowState.Delete
                     LOC.Delete(MyCompany.Database)
                     Me.DialogResult = Windows.Forms.DialogResult.OK
                     Me.Close()
-                Catch gbEx As quasaVan
+                Catch gbEx As gbException
                     manager.MsgBox(gbEx.Message)
                     LOC.Stat = RowState.Update
                 End Try

@@ -68,7 +68,7 @@ Public Class frmMsrForm
             frm.SendToDB(MyCompany.Database)
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
-        Catch ex As quasaVan
+        Catch ex As gbException
             manager.MsgBox(ex.Message, MsgBoxStyle.OkOnly, "")
         End Try
     End Sub
@@ -121,7 +121,7 @@ Public Class frmMsrForm
                 frm.Delete(MyCompany.Database)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
-            Catch ex As quasaVan
+            Catch ex As gbException
                 ' A failed delete is still logged, with the error text after the title.
                 MyCompany.log.AddEvent(Me.Name, MyCompany.User.id, gbLogItem.ActionENum.Deleted, frm.title & ":" & ex.Message, frm.id)
                 manager.MsgBox(ex.Message, MsgBoxStyle.Critical, "")

@@ -410,7 +410,7 @@ Public Class frmPayment
                 VC.Delete(MyCompany.Database)
                 cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
                 Close()
-            Catch ex As quasaVan
+            Catch ex As gbException
                 manager.MsgBox(ex.Message, MsgBoxStyle.OkOnly, "")
 
             End Try

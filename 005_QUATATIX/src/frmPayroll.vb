@@ -285,7 +285,7 @@ Public Class frmPayroll
                 MyCompany.Database.CommitTransaction()
                 cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
                 Me.Close()
-            Catch e As quasaVan
+            Catch e As gbException
                 MsgBox(e.Message)
             End Try
         End If

@@ -94,8 +94,8 @@ Public Class frmProcess
                     Me.DialogResult = Windows.Forms.DialogResult.OK
                     Me.Close()
                 End If
-            Catch ex As quasaVan
-                ' Only quasaVan is caught here; any other exception propagates.
+            Catch ex As gbException
+                ' Only gbException is caught here; any other exception propagates.
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
         End If

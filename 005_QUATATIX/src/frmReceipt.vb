@@ -409,7 +409,7 @@ Public Class frmReceipt
                 VC.Delete(MyCompany.Database)
                 cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
                 Me.Close()
-            Catch ex As quasaVan
+            Catch ex As gbException
                 MsgBox(ex.Message, MsgBoxStyle.OkOnly, "")
             End Try
         End If

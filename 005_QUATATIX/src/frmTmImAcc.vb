@@ -136,13 +136,13 @@ Public Class frmTmImAcc
             Case ""
             Case "male", "m" : cust.gender = GenderEnum.Male
             Case "female", "f" : cust.gender = GenderEnum.Female
-            Case Else : Throw New quasaVan(String.Format("gender '{0}' is not Male or Female.", s), "gender")
+            Case Else : Throw New gbException(String.Format("gender '{0}' is not Male or Female.", s), "gender")
         End Select
 
         s = Value(r, "dob")
         If s <> "" Then
             Dim d As Date
-            If Not Date.TryParse(s, CultureInfo.CurrentCulture, DateTimeStyles.None, d) Then Throw New quasaVan(String.Format("dob '{0}' is not a date.", s), "dob")
+            If Not Date.TryParse(s, CultureInfo.CurrentCulture, DateTimeStyles.None, d) Then Throw New gbException(String.Format("dob '{0}' is not a date.", s), "dob")
             cust.dob = d
         End If
 
@@ -151,13 +151,13 @@ Public Class frmTmImAcc
         Select Case s.ToLower
             Case "", "dr" : amtType = AmountEnum.Dr
             Case "cr" : amtType = AmountEnum.Cr
-            Case Else : Throw New quasaVan(String.Format("balancetype '{0}' is not Dr or Cr.", s), "balancetype")
+            Case Else : Throw New gbException(String.Format("balancetype '{0}' is not Dr or Cr.", s), "balancetype")
         End Select
         s = Value(r, "openingbalance")
         If s <> "" Then
             Dim amt As Decimal
             If Not Decimal.TryParse(s, NumberStyles.Number, CultureInfo.CurrentCulture, amt) OrElse amt < 0 Then
-                Throw New quasaVan(String.Format("openingbalance '{0}' is not an amount of zero or more.", s), "openingbalance")
+                Throw New gbException(String.Format("openingbalance '{0}' is not an amount of zero or more.", s), "openingbalance")
             End If
             ' AmtType before TmpAmt: TmpAmt is put on the side AmtType names.
             cust.OpBalPost.AmtType = amtType

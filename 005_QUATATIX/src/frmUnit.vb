@@ -61,7 +61,7 @@ Public Class frmUnit
                 U.Delete(MyCompany.Database)
                 DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
-            Catch ex As quasaVan
+            Catch ex As gbException
                 MyCompany.log.AddEvent(Me.Name, MyCompany.User.id, U.Stat, U.title & ":" & ex.Message, U.id)
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try

@@ -67,7 +67,7 @@ Public Class frmUser
             If Usr.id = MyCompany.User.id Then MyCompany.User.Load(MyCompany.Database)
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
-        Catch ex As quasaVan
+        Catch ex As gbException
             manager.MsgBox(ex.Message, MsgBoxStyle.OkOnly, "")
         End Try
     End Sub

@@ -154,7 +154,7 @@ Public Class frmWorker
             DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
 
-        Catch ex As quasaVan
+        Catch ex As gbException
             manager.MsgBox(ex.Message, MsgBoxStyle.OkOnly, "")
         End Try
     End Sub
@@ -237,7 +237,7 @@ Public Class frmWorker
             Wrkr.Delete(MyCompany.Database)
             DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
-        Catch ex As quasaVan
+        Catch ex As gbException
             ' The failure is logged with the row state and id before the user is told.
             MyCompany.log.AddEvent(Me.Name, MyCompany.User.id, Wrkr.Stat, Wrkr.title & ":" & ex.Message, Wrkr.PkId)
             manager.MsgBox(ex.Message, MsgBoxStyle.Critical, "")

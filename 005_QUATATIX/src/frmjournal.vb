@@ -414,7 +414,7 @@ Public Class frmJournal
 
                 Me.Close()
                 Exit Sub
-            Catch ex As quasaVan
+            Catch ex As gbException
                 MsgBox(ex.Message, MsgBoxStyle.OkOnly, "")
                 Exit Sub
             End Try

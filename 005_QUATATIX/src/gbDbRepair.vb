@@ -90,7 +90,7 @@ Public Class gbDbRepair
                 Return False
             End If
 
-        Catch ex As quasaVan
+        Catch ex As gbException
             manager.MsgBox(ex.Message, MsgBoxStyle.OkOnly, "")
             End
         End Try
@@ -115,7 +115,7 @@ Public Class gbDbRepair
     End Function
 
     Public Function E(ByVal S As String) As String
-        If S = "" Then Throw New quasaVan("Invalid license file! Contact QUATATIX Support.", 0)
+        If S = "" Then Throw New gbException("Invalid license file! Contact QUATATIX Support.", 0)
 
         Dim MD As MD5CryptoServiceProvider
         Dim TD As TripleDESCryptoServiceProvider
@@ -142,7 +142,7 @@ Public Class gbDbRepair
 
     Public Function G(ByVal s As String) As String
 
-        If s = "" Then Throw New quasaVan("Invalid license file! Contact QUATATIX Support.", 0)
+        If s = "" Then Throw New gbException("Invalid license file! Contact QUATATIX Support.", 0)
 
         If s = "" Then Return ""
         Dim MD As MD5CryptoServiceProvider

@@ -71,7 +71,7 @@ Public Class DataLayerTests
     <Test>
     Public Sub DuplicateAccountCodeIsRefusedWithItsFieldName()
         Dim acc As New account With {.title = "Second cash", .code = "cash", .acctype = AccTypesEnum.CashinHand}
-        Dim ex = Assert.Throws(Of quasaVan)(Sub() acc.SendToDB(Db))
+        Dim ex = Assert.Throws(Of gbException)(Sub() acc.SendToDB(Db))
         Assert.That(ex.Message, Iz.EqualTo("Account Code must've a unique value!"))
     End Sub
 End Class

@@ -193,11 +193,11 @@ Public Class MastersTests
         Assert.That(fy.FyEndDate, Iz.EqualTo(New Date(2027, 3, 31)))
         fy.Validate()
         fy.FyStartDate = New Date(2014, 4, 1)
-        Dim ex = Assert.Throws(Of quasaVan)(Sub() fy.Validate())
+        Dim ex = Assert.Throws(Of gbException)(Sub() fy.Validate())
         Assert.That(ex.HResult, Iz.EqualTo(CInt(gbError.FyPeriodShortYears)))
         fy.FyStartDate = New Date(2026, 4, 1)
         fy.FyEndDate = New Date(2026, 3, 1)
-        ex = Assert.Throws(Of quasaVan)(Sub() fy.Validate())
+        ex = Assert.Throws(Of gbException)(Sub() fy.Validate())
         Assert.That(ex.HResult, Iz.EqualTo(CInt(gbError.FyPeriodLessThenOneYear)))
     End Sub
 

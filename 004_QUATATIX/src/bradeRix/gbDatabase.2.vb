@@ -91,7 +91,7 @@ Partial Public Class gbDatabase
             cmd.ExecuteNonQuery()
             cmd.Dispose()
         Catch ex As Exception
-            Throw New quasaVan("Unable to execute this action!", "")
+            Throw New gbException("Unable to execute this action!", "")
         End Try
 
     End Sub
@@ -152,7 +152,7 @@ Partial Public Class gbDatabase
                 usr.Stat = RowState.RowEdited
             End If
         Catch ex As Exception
-            Throw New quasaVan(ex.Message, "")
+            Throw New gbException(ex.Message, "")
         End Try
 
 
@@ -445,7 +445,7 @@ Select * from VoucherItemAttachment where VoucherLineId=@VoucherLineId
 
         Catch ex As SQLiteException
             cmd.Dispose()
-            Throw New quasaVan(ex.Message, "")
+            Throw New gbException(ex.Message, "")
         End Try
 
 

@@ -57,9 +57,9 @@ Namespace bradeRix
 
 
             Catch ex As Exception
-                ' The driver exception is rethrown as quasaVan, keeping its message and
+                ' The driver exception is rethrown as gbException, keeping its message and
                 ' HResult.
-                Throw New quasaVan(ex.Message, ex.HResult)
+                Throw New gbException(ex.Message, ex.HResult)
 
             End Try
             objCmd.Dispose()
@@ -301,7 +301,7 @@ Namespace bradeRix
             Catch ex As Exception
                 ' Any failure, such as a row still referenced elsewhere, is reported with this
                 ' generic message. The original exception is not kept.
-                Throw New quasaVan("Unable to execute this action!", "")
+                Throw New gbException("Unable to execute this action!", "")
             End Try
         End Sub
 
@@ -420,7 +420,7 @@ Namespace bradeRix
             Catch ex As Exception
                 ' Any failure is reported with this generic message. The original exception is not
                 ' kept.
-                Throw New quasaVan("Unable to execute this action!", "")
+                Throw New gbException("Unable to execute this action!", "")
             End Try
         End Sub
 

@@ -286,7 +286,7 @@ where itemid=@itemid order by itemProcess.sr
     End Function
 
     ''' <summary>
-    ''' Any failure is rethrown as a generic quasaVan, and the original exception is not passed on.
+    ''' Any failure is rethrown as a generic gbException, and the original exception is not passed on.
     ''' </summary>
     Sub ItemDeleteByID(ByRef PKID As Integer)
         Try
@@ -297,7 +297,7 @@ where itemid=@itemid order by itemProcess.sr
             c.ExecuteNonQuery()
             c.Dispose()
         Catch ex As Exception
-            Throw New quasaVan("Unable to execute this action!", "")
+            Throw New gbException("Unable to execute this action!", "")
         End Try
 
 
@@ -361,9 +361,9 @@ where PkId=@PkId
             ' Every constraint violation, not only a duplicate code, is reported with the
             ' unique-code message.
             If EC = SQLiteErrorCode.Constraint Then
-                Throw New quasaVan("Code must be a unique value!", "")
+                Throw New gbException("Code must be a unique value!", "")
             Else
-                Throw New quasaVan(ex.Message, "")
+                Throw New gbException(ex.Message, "")
             End If
         Finally
             c.Dispose()
@@ -378,7 +378,7 @@ where PkId=@PkId
 
     ''' <summary>
     ''' This deletes the form row first and then every question carrying its id. A failure in either
-    ''' step becomes a generic quasaVan.
+    ''' step becomes a generic gbException.
     ''' </summary>
     Sub msrfrmsDelete(ByVal Id As Integer)
         Try
@@ -392,7 +392,7 @@ where PkId=@PkId
             c.ExecuteNonQuery()
             c.Dispose()
         Catch ex As Exception
-            Throw New quasaVan("Unable to execute this action!", "")
+            Throw New gbException("Unable to execute this action!", "")
         End Try
 
     End Sub
@@ -422,7 +422,7 @@ where PkId=@PkId
             t.Commit()
         Catch ex As SQLiteException
             t.Rollback()
-            Throw New quasaVan("Unable to update!", ex)
+            Throw New gbException("Unable to update!", ex)
         Finally
             t.Dispose()
             c.Dispose()
@@ -463,7 +463,7 @@ where PkId=@PkId
             Next
             t.Commit()
         Catch ex As SQLiteException
-            Throw New quasaVan("Unable to update!", ex.InnerException)
+            Throw New gbException("Unable to update!", ex.InnerException)
         End Try
         t.Dispose()
         c.Dispose()

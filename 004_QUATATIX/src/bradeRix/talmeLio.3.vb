@@ -14,7 +14,7 @@ Namespace bradeRix
                 SQLITEcmd.ExecuteNonQuery()
                 SQLITEcmd.Dispose()
             Catch ex As Exception
-                Throw New quasaVan("Unable to execute this action!", "")
+                Throw New gbException("Unable to execute this action!", "")
             End Try
 
         End Sub

@@ -46,7 +46,7 @@ left join TaxClass on account.TaxClassID = TaxClass.id where  acctype in (@accty
     End Function
     Public Sub AccountDeleteByID(pkid As Long)
         ' Both deletes run one after the other. Any failure in either one is rethrown as a
-        ' quasaVan with a fixed message, and the original exception is not passed on.
+        ' gbException with a fixed message, and the original exception is not passed on.
         Try
             Dim xelem = <c> delete from  account where pkid=@pkid</c>
             Dim csql As String = xelem.Value
@@ -62,7 +62,7 @@ left join TaxClass on account.TaxClassID = TaxClass.id where  acctype in (@accty
             SqlCommand.ExecuteNonQuery()
             SqlCommand.Dispose()
         Catch ex As Exception
-            Throw New quasaVan("Unable to execute this action!", "")
+            Throw New gbException("Unable to execute this action!", "")
         End Try
     End Sub
     ''' <summary>
@@ -186,14 +186,14 @@ TaxClassID=@TaxClassID,isDefault=@isDefault,GroupNature=@GroupNature,ReadOnly=@R
             End Select
 
         Catch ex As SQLiteException
-            ' SQLite errors are turned into a quasaVan whose message uses these readable field
+            ' SQLite errors are turned into a gbException whose message uses these readable field
             ' names in place of the column names.
             Dim ed = New ErrorDetailDiscription
             ed.Fields.Add("code", "Account Code")
             ed.Fields.Add("title", "Account title")
             ed.Fields.Add("StatusTag", "Account Status")
             ed.GetSqliteExceptionDetails(ex)
-            Throw New quasaVan(ed.ErrorMessage, ex.HResult, ex.ErrorCode)
+            Throw New gbException(ed.ErrorMessage, ex.HResult, ex.ErrorCode)
         Finally
             ' The command is disposed whether the statement succeeded or failed.
             SqlCommand.Dispose()
