@@ -50,9 +50,9 @@ Public Class frmDelRecp
         txtReceiptAccount.DisplayMember = "title"
         txtReceiptAccount.ValueMember = "pkid"
         txtReceiptAccount.DataSource = MyCompany.Database.AccountSelectAll(False)
-        ' The value 2 is used only when no DefaultReceiptAccount setting exists under "Genral".
+        ' The cash account is used only when no DefaultReceiptAccount setting exists under "Genral".
         ' Reads and writes of this setting must use the same section name.
-        txtReceiptAccount.SelectedValue = GetSetting(Application.ProductName, "Genral", "DefaultReceiptAccount", 2)
+        txtReceiptAccount.SelectedValue = GetSetting(Application.ProductName, "Genral", "DefaultReceiptAccount", AccountsEnum.Cash)
 
     End Sub
 
@@ -201,12 +201,12 @@ Public Class frmDelRecp
         ' undelivered line is marked, and every other line shows its own message box.
         For Each item As DataGridViewRow In dgItems.Rows
 
-            ' A value of 2 is treated here as completed or delivered. The formatting handler
-            ' treats 1 as in progress or not delivered.
-            If item.DataBoundItem("isCompleted") = 2 Then
+            ' Finished and Deliverd are tested here. The formatting handler shows Under process
+            ' and Not deliverd for the other values.
+            If item.DataBoundItem("isCompleted") = ProcessStatusEnum.Finished Then
 
 
-                If item.DataBoundItem("isDelivered") = 2 Then
+                If item.DataBoundItem("isDelivered") = DeliveryStatusEnum.Deliverd Then
                     Dim xmsg As New XElement("c")
                     xmsg.Add("Inv {0} Sr {1} Item '{2}' is already delivered.")
                     msg = xmsg
@@ -219,7 +219,7 @@ Public Class frmDelRecp
                 Else
                     MyCompany.Database.VoucherItemMarkAsDelivered(item.DataBoundItem("VoucherLineID"), MyCompany.Company.CurrentDate)
                     ' The row shows what was stored, as a new look-up would read it.
-                    item.DataBoundItem("isDelivered") = 2
+                    item.DataBoundItem("isDelivered") = DeliveryStatusEnum.Deliverd
                     item.DataBoundItem("DeliveredDate") = gbData.gbDatabase.SqliteDateFormat(MyCompany.Company.CurrentDate)
                 End If
             Else

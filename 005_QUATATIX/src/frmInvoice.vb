@@ -1013,9 +1013,9 @@ Partial Public Class frmInvoice
   End Sub
 
   Private Sub frmInvoice_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-    ' Falls back to 2 when nothing has been stored before.
+    ' Falls back to the cash account when nothing has been stored before.
     If VC.Stat = RowState.NewRow Then
-      txtReceiptAccount.SelectedValue = GetSetting(Application.ProductName, "Genral", "DefaultReceiptAccount", 2)
+      txtReceiptAccount.SelectedValue = GetSetting(Application.ProductName, "Genral", "DefaultReceiptAccount", AccountsEnum.Cash)
     End If
     Call SetupSMS()
   End Sub

@@ -131,7 +131,7 @@ Public Class frmJobReg
         ' Each cell of a priority 2 row takes the colours as it is formatted. Under Mono the rows
         ' made for a report run again can share one row style, and a row style set here reached
         ' the other rows.
-        If dgRecords.Grid.Rows(e.RowIndex).DataBoundItem("priority") = 2 Then
+        If dgRecords.Grid.Rows(e.RowIndex).DataBoundItem("priority") = priorityEnum.Urgent Then
             e.CellStyle.BackColor = Drawing.Color.FromArgb(255, 204, 204)
             e.CellStyle.ForeColor = Drawing.Color.FromArgb(102, 51, 0)
         End If
@@ -558,13 +558,13 @@ Public Class frmJobReg
         lblRecords.Text = "Record # " & (BS.IndexOf(R) + 1) & " of " & BS.Count
         lblAllotmentDate.Text = "Assign  Date : " & R.Item("AssignDate")
         lblCompleted.Text = "Completed  Date : " & R.Item("CompletedDate")
-        ' Only TrialDone = 1 shows as done. Any other value, including 2, shows as not done.
-        If R.Item("TrialDone") = 1 Then
+        ' Only Yes shows as done. Any other value, No included, shows as not done.
+        If R.Item("TrialDone") = YesNoEnum.Yes Then
             lblTrialStatus.Text = "Trial : Done"
         Else
             lblTrialStatus.Text = "Trial : Not done"
         End If
-        If R.Item("isDelivered") = 2 Then
+        If R.Item("isDelivered") = DeliveryStatusEnum.Deliverd Then
             lblFinalDelDate.Text = "Delivered Date : " & R.Item("DeliveredDate")
         Else
             lblFinalDelDate.Text = "Not Delivered"
