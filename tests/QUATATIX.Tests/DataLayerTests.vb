@@ -54,6 +54,9 @@ Public Class DataLayerTests
         Dim fy As New FinancialYear With {.FyStartDate = New Date(2026, 4, 1), .FyEndDate = New Date(2027, 3, 31),
             .Status = LockEnum.Unlocked, .BookName = "2026-27"}
         Db.FyInsert(fy)
+        Db.ActiveFyIDUpdate(fy.id)
+        Db.CompanySelect(back)
+        Assert.That(back.ActiveFyID, Iz.EqualTo(fy.id))
         Dim fyBack As New FinancialYear With {.id = fy.id}
         fyBack.Load(Db)
         Assert.That(fyBack.FyEndDate, Iz.EqualTo(New Date(2027, 3, 31)))

@@ -184,7 +184,7 @@ Namespace bradeRix
         End Sub
         Public Sub ActiveFyIDUpdate(ByVal FY As Integer)
 
-            Dim objCmd As New SQLiteCommand("Update company set ActiveFyID=@ActiveFyID where id=1", dbConnection)
+            Dim objCmd As New SQLiteCommand("Update company set ActiveFyID=@ActiveFyID where pkid=1", dbConnection)
             objCmd.Parameters.Add("ActiveFyID", DbType.Int32).Value = FY
 
             objCmd.ExecuteNonQuery()
