@@ -20,9 +20,10 @@ Public Class ErrorDetailDiscription
 
     End Sub
     Private Sub GetConstrainDetails(msg As String)
-        ' The second line of the message (index 1) must read "<constraint text>: <table>.<field>".
-        ' A one-line message throws IndexOutOfRangeException here.
+        ' The second line of the message (index 1) reads "<constraint text>: <table>.<field>".
+        ' A message without that line, as a foreign key failure gives, is shown as it is.
         Dim div As String() = msg.Split(ControlChars.Lf)
+        If div.Length < 2 OrElse Not div(1).Contains(":") Then ErrorMessage = msg : Exit Sub
         Dim cm As String = div(1).Split(":")(1).Trim
         Dim constm As String = div(1).Split(":")(0).Trim
         Me.constraint = GetConstraintCode(constm)

@@ -76,5 +76,10 @@ Public Class DataLayerTests
         Dim acc As New account With {.title = "Second cash", .code = "cash", .acctype = AccTypesEnum.CashinHand}
         Dim ex = Assert.Throws(Of gbException)(Sub() acc.SendToDB(Db))
         Assert.That(ex.Message, Iz.EqualTo("Account Code must've a unique value!"))
+        ' A failure that names no field, as a foreign key one, keeps the driver's message.
+        Dim fk = Assert.Throws(Of System.Data.SQLite.SQLiteException)(Sub() Db.ExecuteSql("insert into VoucherPosting (VcId) values (999)"))
+        Dim ed As New ErrorDetailDiscription
+        ed.GetSqliteExceptionDetails(fk)
+        Assert.That(ed.ErrorMessage, Iz.EqualTo(fk.Message))
     End Sub
 End Class
