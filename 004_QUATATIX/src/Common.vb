@@ -504,9 +504,10 @@ Public Class gbReport
         ' Any other value leaves both dates unchanged.
         Select Case rptPeriod
             Case 1 'TODAY
-                ' This case reads MC, which only the ActvieCompany constructor assigns.
-                startdate = MC.Company.CurrentDate
-                EndDate = MC.Company.CurrentDate
+                ' The company's date; a report made from the year alone has no company and takes
+                ' the system date.
+                startdate = If(MC.Company Is Nothing, Today, MC.Company.CurrentDate)
+                EndDate = startdate
             Case 2 ' MTD
                 ' Month to date is taken from the current StartDate, not the company date, so it
                 ' depends on whatever StartDate holds when the period is set.

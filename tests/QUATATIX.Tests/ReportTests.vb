@@ -299,6 +299,10 @@ Public Class ReportTests
         Assert.That({r.StartDate, r.EndDate}, Iz.EqualTo({Day1.AddMonths(9), Day1.AddMonths(12).AddDays(-1)}))
         r.ReportPeriod = ReportPeriodEnum.FinancialYear
         Assert.That({r.StartDate, r.EndDate}, Iz.EqualTo({MyCompany.ActiveFY.FyStartDate, MyCompany.ActiveFY.FyEndDate}))
+        ' Made from the year alone, a report has no company date and takes the system date.
+        r = New gbReport(MyCompany.ActiveFY)
+        r.SetDefault()
+        Assert.That({r.StartDate, r.EndDate}, Iz.EqualTo({Today, Today}))
     End Sub
 
     <Test>
