@@ -69,6 +69,9 @@ Public Class frmCompany
         ' treated as new choices that would reset the saved currency and date fields.
         PrvCnt = CMP.cntID
         PrvCult = CMP.Culture
+        ' Loading the record set the country and culture, whose handlers replaced the saved
+        ' currency names and symbol with their defaults; a second load puts them back.
+        MyCompany.Database.CompanySelect(CMP)
         picLogo.Image = GetImageFromPath(MyCompany.Database.GetWorkSpace("Quatatix Data\Assets\CMPLOGO96X96.JPG"))
         ShowDialog()
         Return Me.DialogResult

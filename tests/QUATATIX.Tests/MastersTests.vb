@@ -115,9 +115,11 @@ Public Class MastersTests
             b.Save(png, Drawing.Imaging.ImageFormat.Png)
         End Using
         Dim Symbol As String = Nothing
+        ' Currency names and symbol that differ from the country's and culture's own stay as saved.
+        MyCompany.Database.ExecuteSql("update company set currencySymbol='Rs', currencyFormalName='Rupees', currencyDecimalPortion='Paise'")
         Ui.WhenShown(Of frmCompany)(
             Sub(f)
-                Symbol = f.txtCurrencySymbol.Text.Trim
+                Symbol = String.Join("|", f.txtCurrencySymbol.Text, f.txtCurrencyFormalName.Text, f.txtcurrencyDecimalPortion.Text)
                 AnswerFile(f.DlgOpen, png)
                 ClickLink(f.LinkLabel1)
                 f.txtTitle.Text = ""
@@ -126,7 +128,7 @@ Public Class MastersTests
                 Ui.Click(f.cmdSave)
             End Sub)
         Shortcut("master_company")
-        Assert.That(Symbol, Iz.EqualTo("£"))
+        Assert.That(Symbol, Iz.EqualTo("Rs|Rupees|Paise"))
         Assert.That(Ui.Messages, Iz.EqualTo({"Company title is required!"}))
         Assert.That(MyCompany.Company.Title, Iz.EqualTo("Stitch Better"))
         Assert.That(Dash.CompanyInfo1.CompanyTitle, Iz.EqualTo("Stitch Better"))
