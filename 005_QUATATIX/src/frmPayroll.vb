@@ -132,7 +132,7 @@ Public Class frmPayroll
                                     .ItemID = row("ItemID"), _
                                     .Qty = row("qty")}).GroupBy(Function(p) New With {Key .ItemID = p.ItemID, Key .ItemName = p.ItemName}, _
                                                                 Function(k, g) New With {.ItemID = k.ItemID, .ItemName = k.ItemName, _
-                                                                                         .QntCount = g.Count(Function(i) i.Qty)}).Select(Function(p) New With {.ItemID = p.ItemID, .QntCount = p.QntCount, .ItemName = p.ItemName})
+                                                                                         .QntCount = g.Sum(Function(i) CDec(i.Qty))}).Select(Function(p) New With {.ItemID = p.ItemID, .QntCount = p.QntCount, .ItemName = p.ItemName})
 
         For Each Item In RES
             dt.Rows.Add(Item.ItemName, Item.QntCount)

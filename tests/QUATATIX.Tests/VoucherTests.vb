@@ -378,6 +378,8 @@ Public Class VoucherTests
         pr.txtWorker.SelectedValue = CInt(worker.PkId)
         pr.txtWagesAcc.SelectedValue = CInt(AccountsEnum.WagesPaid)
         Ui.Click(pr.cmdGenReport)
+        ' The summary counts the pieces of each item, not its jobs.
+        Assert.That(CType(pr.dgSummary.DataSource, DataTable).Rows(0)("QNT"), Iz.EqualTo(2D))
         Ui.Click(pr.cmdSave)
         pr.Dispose()
         pr = New frmPayroll
