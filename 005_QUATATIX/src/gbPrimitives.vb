@@ -160,16 +160,17 @@ Public Class SmsConnection
                 ' Username, Password and Other are handled alike: their fixed Value is sent as
                 ' configured.
                 Case ConnectionParameter.ParamterTypeEnum.Other, ConnectionParameter.ParamterTypeEnum.Password, ConnectionParameter.ParamterTypeEnum.Username
-                    ' Each pair is followed by "&&", so the result always ends with it. Example:
-                    ' base "gw", user=a, to=123 gives "gw?user=a&&to=123&&".
-                    r &= p.Name & "=" & p.Value & "&&"
+                    ' Each value is URL-encoded and each pair is followed by "&&", so the result
+                    ' always ends with it. Example: base "gw", user=a, to=123 gives
+                    ' "gw?user=a&&to=123&&".
+                    r &= p.Name & "=" & Uri.EscapeDataString(If(p.Value, "")) & "&&"
                 Case ConnectionParameter.ParamterTypeEnum.Receipent
                     ' The recipient also comes from the message, not from this parameter's Value.
-                    r &= p.Name & "=" & m.Receipent & "&&"
+                    r &= p.Name & "=" & Uri.EscapeDataString(If(m.Receipent, "")) & "&&"
                 Case ConnectionParameter.ParamterTypeEnum.Message
                     ' The parameter's own Value is not read here. The text comes from the rendered
                     ' template of the message being sent.
-                    r &= p.Name & "=" & m.TextMessage & "&&"
+                    r &= p.Name & "=" & Uri.EscapeDataString(If(m.TextMessage, "")) & "&&"
             End Select
         Next
         Return r

@@ -146,8 +146,7 @@ namespace Gateway
             Reply(context, 200, "OK: message " + id.ToString(CultureInfo.InvariantCulture) + " accepted for " + to);
         }
 
-        // The program joins parameters with "&&" and does not encode values, so a single "&"
-        // inside a text is kept when the query uses "&&".
+        // The program joins parameters with "&&" and URL-encodes their values.
         private static List<KeyValuePair<string, string>> ParseQuery(string raw)
         {
             var result = new List<KeyValuePair<string, string>>();

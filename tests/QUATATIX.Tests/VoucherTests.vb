@@ -478,6 +478,7 @@ Public Class VoucherTests
             Sub(f)
                 Dim cfg As InvoiceConfiguration = f.pgConfig.SelectedObject
                 cfg.SmsAfterCreate = True
+                cfg.SMSTemplate = cfg.SMSTemplate.Replace("Thanks for visit us", "Thanks & see you")
                 cfg.AFTERSAVETASK = gbLocalConfiguration.AfterSaveTaskEnum.PrintPreview
                 Ui.Click(f.cmdSave)
             End Sub)
@@ -499,7 +500,7 @@ Public Class VoucherTests
                 Application.DoEvents()
                 If received.IsCompleted Then
                     Dim ctx = gateway.EndGetContext(received)
-                    queries.Add(Uri.UnescapeDataString(ctx.Request.Url.Query))
+                    queries.Add("to=" & ctx.Request.QueryString.GetValues("to")(0) & "&&text=" & ctx.Request.QueryString.GetValues("text")(0))
                     ctx.Response.Close()
                     received = gateway.BeginGetContext(Nothing, Nothing)
                 End If
@@ -510,6 +511,8 @@ Public Class VoucherTests
         For n = 1 To 3
             Assert.That(queries, Has.Exactly(1).Contains("to=9000000001&&text=Hi Asha, Inv. INV0000" & n & " is genrated. Of Amount Rs 1000"))
         Next
+        ' An "&" in the text reaches the gateway as part of the text.
+        Assert.That(queries, Has.Exactly(2).EndWith("Thanks & see you."))
     End Sub
 
     ''' <summary>
