@@ -97,9 +97,9 @@ Public Class BookmarkBL
                 Dim tc As ComponentModel.PropertyDescriptorCollection
                 tc = ComponentModel.TypeDescriptor.GetProperties(itm.GetType)
                 ' Only enum, Integer and String properties are read, and each needs an attribute
-                ' with the same name. The enum is stored as its integer value.
+                ' with the same name. The enums are stored as their integer values.
                 For Each pd As PropertyDescriptor In tc
-                    If pd.PropertyType Is GetType(modBookmark.FormTypeEnum) Then
+                    If pd.PropertyType Is GetType(modBookmark.FormTypeEnum) OrElse pd.PropertyType Is GetType(Keys) Then
                         pd.SetValue(itm, CInt(xNode.Attributes(pd.Name).Value))
                     End If
                     If pd.PropertyType Is GetType(Integer) Then

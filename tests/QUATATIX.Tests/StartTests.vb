@@ -109,6 +109,12 @@ Public Class StartTests
         Dim reloaded As New BookmarkBL With {.FilePath = MyBookmarks.FilePath}
         reloaded.Load()
         Assert.That(reloaded.Select(Function(b) b.Title), Iz.EqualTo({"Customers"}))
+        ' Shortcut keys are saved and read back.
+        reloaded(0).ShortcutKeys = Keys.Control Or Keys.U
+        reloaded.Save()
+        Dim again As New BookmarkBL With {.FilePath = MyBookmarks.FilePath}
+        again.Load()
+        Assert.That(again(0).ShortcutKeys, Iz.EqualTo(Keys.Control Or Keys.U))
 
         dash.Bookmarks1.lstBookmarks.SelectedIndex = 0
         Ui.Raise(dash.Bookmarks1.lstBookmarks, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
