@@ -243,7 +243,8 @@ Public Class frmPayment
 
 
         ' Empty is checked before balance, because an empty list also has a zero balance.
-        If (VC.SundryPostings.Count = 0) Then
+        ' A single line balances only at zero, so it counts as no posting too.
+        If (VC.SundryPostings.Count < 2 And AmtType = 0) Then
             manager.MsgBox("No posting to voucher!", MsgBoxStyle.Critical, "")
             Exit Sub
         End If
@@ -264,8 +265,7 @@ Public Class frmPayment
         ' inside the same transaction.
         VC.SendToDB(MyCompany.Database)
 
-        ' This reads index 1, so it assumes the voucher has at least two lines. The checks above
-        ' only rule out an empty or unbalanced list.
+        ' This reads index 1; the checks above leave at least two lines.
         Dim TOPaymentAc As Integer = VC.SundryPostings(0).AccId
         Dim FROMPaymentAc As Integer = VC.SundryPostings(1).AccId
 

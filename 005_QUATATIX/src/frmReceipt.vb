@@ -234,7 +234,8 @@ Public Class frmReceipt
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         'No Postings
         Dim gDif As Decimal = VC.SundryPostingsAmountCount
-        If VC.SundryPostings.Count = 0 Then
+        ' A single line balances only at zero, so it counts as no posting too.
+        If VC.SundryPostings.Count < 2 And gDif = 0 Then
             MsgBox("No posting to voucher!", MsgBoxStyle.Critical, "")
             Exit Sub
         End If

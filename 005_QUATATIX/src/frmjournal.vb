@@ -240,7 +240,8 @@ Public Class frmJournal
         Dim gAmt As Decimal
         gAmt = VC.SundryPostingsAmountCount
 
-        If VC.SundryPostings.Count = 0 Then
+        ' A single line balances only at zero, so it counts as no posting too.
+        If VC.SundryPostings.Count < 2 And gAmt = 0 Then
             MsgBox("No posting to voucher!", MsgBoxStyle.Critical, "")
             Exit Sub
         End If

@@ -249,8 +249,8 @@ Public Class VoucherTests
     End Sub
 
     ''' <summary>
-    ''' Receipt, payment and journal: one posting is refused as unbalanced, two that balance are
-    ''' saved, opened again, saved again and previewed.
+    ''' Receipt, payment and journal: a single posting of nothing is no posting, one posting is
+    ''' refused as unbalanced, two that balance are saved, opened again, saved again and previewed.
     ''' </summary>
     <Test>
     Public Sub ReceiptPaymentJournalBalanceReopenAndPrint()
@@ -259,6 +259,10 @@ Public Class VoucherTests
         Dim sides = {AmountEnum.Dr, AmountEnum.Cr, AmountEnum.Dr}
         For n = 0 To 2
             Dim v As Object = FromShortcut(Of Form)(tags(n))
+            AddPosting(Ctl(v, "GbButton1"), AccountsEnum.Cash, sides(n), 0)
+            Ui.Click(Ctl(v, "cmdSave"))
+            v.Dispose()
+            v = FromShortcut(Of Form)(tags(n))
             AddPosting(Ctl(v, "GbButton1"), AccountsEnum.Cash, sides(n), 500)
             Ui.Click(Ctl(v, "cmdSave"))
             AddPosting(Ctl(v, "GbButton1"), Customer1, 3 - sides(n), 500)
@@ -276,7 +280,7 @@ Public Class VoucherTests
             Dim report = preview.GetType().GetField("report", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(preview)
             Assert.That(report.GlobalizationManager.Culture.Name, Iz.EqualTo("en-GB"), titles(n))
         Next
-        Assert.That(Ui.Messages, Iz.EqualTo(Enumerable.Repeat("Debits must equal credits!", 3)))
+        Assert.That(Ui.Messages, Iz.EqualTo(Enumerable.Repeat({"No posting to voucher!", "Debits must equal credits!"}, 3).SelectMany(Function(x) x)))
     End Sub
 
     ''' <summary>
