@@ -470,12 +470,12 @@ Public Class frmPayment
                     cmdPrint.PerformClick()
                 Case gbLocalConfiguration.AfterSaveTaskEnum.PrintThenCloseForm
                     PrintReport(False)
-                    Dispose()
+                    Close()
 
                 Case gbLocalConfiguration.AfterSaveTaskEnum.PrintThenNew
                     PrintReport(False)
                     cLinker.NotifyLinker(gbLinker.gbTask.OpenNewForm, Nothing)
-                    Dispose()
+                    Close()
 
 
             End Select

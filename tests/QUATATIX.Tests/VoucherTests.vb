@@ -284,6 +284,26 @@ Public Class VoucherTests
     End Sub
 
     ''' <summary>
+    ''' A new payment set to print and close after its save leaves the dashboard's open forms.
+    ''' </summary>
+    <Test>
+    Public Sub PaymentPrintedAndClosedAfterSaveLeavesTheDashboard()
+        Dim v = FromShortcut(Of frmPayment)("new_pay")
+        Ui.WhenShown(Of frmFormConfig)(
+            Sub(f)
+                CType(f.pgConfig.SelectedObject, PaymentConfiguration).AfterSaveTask = gbLocalConfiguration.AfterSaveTaskEnum.PrintThenCloseForm
+                Ui.Click(f.cmdSave)
+            End Sub)
+        Ui.Click(v.cmdConfig)
+        AddPosting(v.GbButton1, AccountsEnum.Cash, AmountEnum.Cr, 500)
+        AddPosting(v.GbButton1, Customer1, AmountEnum.Dr, 500)
+        Ui.Click(v.cmdSave)
+        Assert.That(v.IsDisposed, Iz.True)
+        Dim open = Global.QUATATIX.My.MyProject.Forms.frmDashboard.pLinker.ChildLinkers.Cast(Of ChildLinker)
+        Assert.That(open.Any(Function(c) c.Form Is v), Iz.False)
+    End Sub
+
+    ''' <summary>
     ''' Receipt, payment and journal: with the first posting removed and another added, the posting
     ''' now first still refers to the other account, not to its own.
     ''' </summary>
