@@ -112,16 +112,22 @@ Public Class JobAllotmentBL
     End Sub
     Public Sub BulkAllotmentUpdateBatch(ByRef DB As gbData.gbDatabase)
         DB.BeginTransaction()
+        Try
         For Each Jobj As JobAllotment In Items
             DB.VoucherItemProcessUpdateAllotment(Jobj.ProcessID, Jobj.WorkerID,
                                                  Jobj.wages, Jobj.rate, Jobj.AssignDate, Jobj.WorkerDelDate)
         Next
         DB.CommitTransaction()
+        Catch
+            DB.RollbackTransaction()
+            Throw
+        End Try
         ' Set only once the commit line is reached.
         isAlloted = True
     End Sub
     Public Sub BulkProcessFinish(ByRef DB As gbData.gbDatabase, ByVal LocID As Integer)
         DB.BeginTransaction()
+        Try
         For Each jobj As JobAllotment In Items
             ' A status of Nothing does not equal 1, so unmarked jobs are skipped.
             If jobj.status = 1 Then
@@ -132,6 +138,10 @@ Public Class JobAllotmentBL
             End If
         Next
         DB.CommitTransaction()
+        Catch
+            DB.RollbackTransaction()
+            Throw
+        End Try
 
     End Sub
     Public Function isProcessExsits(ByVal JobID As Integer) As Boolean

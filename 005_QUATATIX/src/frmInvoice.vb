@@ -414,8 +414,8 @@ Partial Public Class frmInvoice
 
     Try
 
-      ' Every write from here to CommitTransaction belongs to one transaction. Only gbException is
-      ' caught.
+      ' Every write from here to CommitTransaction belongs to one transaction, rolled back on any
+      ' failure. Only gbException is reported here.
       MyCompany.Database.BeginTransaction()
 
       VC.VcType = VoucherEnum.Invoice
@@ -567,7 +567,11 @@ Partial Public Class frmInvoice
       AfterSaveTask()
 
     Catch ex As gbException
+      MyCompany.Database.RollbackTransaction()
       manager.MsgBox(ex.Message, MsgBoxStyle.OkOnly, "")
+    Catch
+      MyCompany.Database.RollbackTransaction()
+      Throw
     End Try
   End Sub
 

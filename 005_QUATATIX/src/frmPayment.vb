@@ -254,6 +254,7 @@ Public Class frmPayment
         End If
 
         MyCompany.Database.BeginTransaction()
+        Try
 
         VC.A_AccID = GetFirstAccID()
         ' For a balanced voucher the debit total equals the credit total, so either one is the
@@ -300,6 +301,11 @@ Public Class frmPayment
 
 
         MyCompany.Database.CommitTransaction()
+        Catch
+            ' A failure rolls back every write of this save.
+            MyCompany.Database.RollbackTransaction()
+            Throw
+        End Try
         cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
         AfterSaveTask()
     End Sub

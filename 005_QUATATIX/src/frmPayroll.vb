@@ -268,10 +268,10 @@ Public Class frmPayroll
         If MsgBox("Are you sure to delete this voucher?", MsgBoxStyle.YesNo) = Windows.Forms.DialogResult.Yes Then
             Try
 
+                ' The voucher goes in the same transaction as its jobs, so both change or neither.
+                MyCompany.Database.BeginTransaction()
                 VC.Delete(MyCompany.Database)
                 cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
-
-                MyCompany.Database.BeginTransaction()
 
                 ' Jobs holds the items Edit loaded for this PayrollID. Each one is written back
                 ' with isPaid No.
@@ -286,7 +286,11 @@ Public Class frmPayroll
                 cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
                 Me.Close()
             Catch e As gbException
+                MyCompany.Database.RollbackTransaction()
                 MsgBox(e.Message)
+            Catch
+                MyCompany.Database.RollbackTransaction()
+                Throw
             End Try
         End If
     End Sub
@@ -392,6 +396,7 @@ Public Class frmPayroll
             cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
             AfterSaveTask()
         Catch ex As Exception
+            MyCompany.Database.RollbackTransaction()
             MsgBox(ex.Message)
         End Try
 

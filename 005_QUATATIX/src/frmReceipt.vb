@@ -252,6 +252,7 @@ Public Class frmReceipt
         VC.gtotal = VC.SundryPostingsDebitCount
 
         MyCompany.Database.BeginTransaction()
+        Try
 
         VC.SendToDB(MyCompany.Database)
 
@@ -288,8 +289,12 @@ Public Class frmReceipt
             P.SendToDB(MyCompany.Database)
         Next
 
-        ' The parent grid is notified only after the commit.
+        ' The parent grid is notified only after the commit; a failure rolls back every write.
         MyCompany.Database.CommitTransaction()
+        Catch
+            MyCompany.Database.RollbackTransaction()
+            Throw
+        End Try
         cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
         AfterSaveTask()
 

@@ -254,6 +254,7 @@ Public Class frmJournal
         ' The voucher total is the debit side, which equals the credit side once balanced.
         VC.gtotal = VC.SundryPostingsDebitCount
         MyCompany.Database.BeginTransaction()
+        Try
         ' The header is sent first because the lines need VC.PkID.
         VC.SendToDB(MyCompany.Database)
         Dim EdrAccID, ErAccID As Integer
@@ -286,6 +287,11 @@ Public Class frmJournal
             trashedSP.SendToDB(MyCompany.Database)
         Next
         MyCompany.Database.CommitTransaction()
+        Catch
+            ' A failure rolls back every write of this save.
+            MyCompany.Database.RollbackTransaction()
+            Throw
+        End Try
         ' The parent grid is refreshed only after the commit.
         cLinker.NotifyLinker(gbLinker.gbTask.UpdateParentDG, Nothing)
         AfterSaveTask()

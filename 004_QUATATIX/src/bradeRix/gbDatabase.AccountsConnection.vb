@@ -312,6 +312,15 @@ where account.acctype=26 order by account.title
         Tran.Dispose()
     End Sub
     ''' <summary>
+    ''' Undoes the writes since BeginTransaction when a save fails; once committed there is nothing
+    ''' left to undo.
+    ''' </summary>
+    Public Sub RollbackTransaction()
+        If dbConnection.AutoCommit Then Exit Sub
+        Tran.Rollback()
+        Tran.Dispose()
+    End Sub
+    ''' <summary>
     ''' The caller supplies the complete SQL text. No parameters are bound.
     ''' </summary>
     Public Function ExecuteSql(ByVal sql As String) As DataTable

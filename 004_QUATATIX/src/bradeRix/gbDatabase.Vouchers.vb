@@ -88,7 +88,7 @@ Namespace bradeRix
                 If VC.Stat = RowState.rsNewRow Then VC.PkID = Me.dbConnection.LastInsertRowId
                 VC.Stat = RowState.rsUpdateRow
             Catch ex As Exception
-
+                Throw New gbException("Unable to execute this action!", "")
             End Try
         End Sub
         'Voucher By Id

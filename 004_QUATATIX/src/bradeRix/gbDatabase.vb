@@ -404,10 +404,10 @@ Namespace bradeRix
 
         Public Sub ProcessDelete(ByVal ProcessId As Integer)
 
+            ' The delete runs inside a transaction on this connection and is committed only
+            ' after it succeeds; on a failure, disposing it rolls it back.
+            Dim Tr As SQLiteTransaction = dbConnection.BeginTransaction
             Try
-                ' The delete runs inside a transaction on this connection and is committed only
-                ' after it succeeds.
-                Dim Tr As SQLiteTransaction = dbConnection.BeginTransaction
                 Dim SQLMsg As String
                 SQLMsg = <c> delete from  process where pkid=@ProcessId</c>.Value
                 Dim objCmd As New SQLiteCommand(SQLMsg, dbConnection)
@@ -420,6 +420,7 @@ Namespace bradeRix
             Catch ex As Exception
                 ' Any failure is reported with this generic message. The original exception is not
                 ' kept.
+                Tr.Dispose()
                 Throw New gbException("Unable to execute this action!", "")
             End Try
         End Sub
