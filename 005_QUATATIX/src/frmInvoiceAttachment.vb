@@ -66,7 +66,8 @@ Public Class frmInvoiceAttachment
             Dim img As Image
             Try
                 Using fs As Stream = File.OpenRead(path)
-                    img = Image.FromStream(fs)
+                    ' A copy, because an image read from a stream needs it open for its whole life.
+                    img = New Bitmap(Image.FromStream(fs))
 
                 End Using
                 picPreview.Image = img
