@@ -188,8 +188,8 @@ Public Class frmItem
         ' leaves the form open.
         If Itm.PriviousStat = RowState.NewRow Then
             Select Case MyConfig.AfterSaveTask
-                ' AddNewRecord just closes this form. BreakLink first asks the linker to open a
-                ' fresh form, then closes.
+                ' CloseForm just closes this form. NewForm first asks the linker to open a fresh
+                ' form, then closes.
                 Case gbLocalConfiguration.AfterSaveMasterTaskEnum.CloseForm
                     Me.Close()
                 Case gbLocalConfiguration.AfterSaveMasterTaskEnum.NewForm
