@@ -113,11 +113,11 @@ Public Class JobAllotmentBL
     Public Sub BulkAllotmentUpdateBatch(ByRef DB As gbData.gbDatabase)
         DB.BeginTransaction()
         Try
-        For Each Jobj As JobAllotment In Items
-            DB.VoucherItemProcessUpdateAllotment(Jobj.ProcessID, Jobj.WorkerID,
-                                                 Jobj.wages, Jobj.rate, Jobj.AssignDate, Jobj.WorkerDelDate)
-        Next
-        DB.CommitTransaction()
+            For Each Jobj As JobAllotment In Items
+                DB.VoucherItemProcessUpdateAllotment(Jobj.ProcessID, Jobj.WorkerID,
+                                                     Jobj.wages, Jobj.rate, Jobj.AssignDate, Jobj.WorkerDelDate)
+            Next
+            DB.CommitTransaction()
         Catch
             DB.RollbackTransaction()
             Throw
@@ -128,16 +128,16 @@ Public Class JobAllotmentBL
     Public Sub BulkProcessFinish(ByRef DB As gbData.gbDatabase, ByVal LocID As Integer)
         DB.BeginTransaction()
         Try
-        For Each jobj As JobAllotment In Items
-            ' A status of Nothing does not equal 1, so unmarked jobs are skipped.
-            If jobj.status = 1 Then
-                DB.VoucherItemProcessUpdateFinish(jobj.ProcessID, jobj.rate, jobj.wages, jobj.CompletedDate, LocID)
-                ' Runs after the finish update so the check sees this process as done.
-                DB.InvProcessColAllProcessCompletedByInvLineIdAutoDone(jobj.JobID)
+            For Each jobj As JobAllotment In Items
+                ' A status of Nothing does not equal 1, so unmarked jobs are skipped.
+                If jobj.status = 1 Then
+                    DB.VoucherItemProcessUpdateFinish(jobj.ProcessID, jobj.rate, jobj.wages, jobj.CompletedDate, LocID)
+                    ' Runs after the finish update so the check sees this process as done.
+                    DB.InvProcessColAllProcessCompletedByInvLineIdAutoDone(jobj.JobID)
 
-            End If
-        Next
-        DB.CommitTransaction()
+                End If
+            Next
+            DB.CommitTransaction()
         Catch
             DB.RollbackTransaction()
             Throw

@@ -256,51 +256,51 @@ Public Class frmPayment
         MyCompany.Database.BeginTransaction()
         Try
 
-        VC.A_AccID = GetFirstAccID()
-        ' For a balanced voucher the debit total equals the credit total, so either one is the
-        ' voucher total.
-        VC.gtotal = VC.SundryPostingsDebitCount
+            VC.A_AccID = GetFirstAccID()
+            ' For a balanced voucher the debit total equals the credit total, so either one is the
+            ' voucher total.
+            VC.gtotal = VC.SundryPostingsDebitCount
 
-        ' SendToDB runs before the postings are written so that a new voucher has its PkID for
-        ' vpost.VcId below. It also raises SendToDBCompleted, so the number counter advances
-        ' inside the same transaction.
-        VC.SendToDB(MyCompany.Database)
+            ' SendToDB runs before the postings are written so that a new voucher has its PkID for
+            ' vpost.VcId below. It also raises SendToDBCompleted, so the number counter advances
+            ' inside the same transaction.
+            VC.SendToDB(MyCompany.Database)
 
-        ' This reads index 1; the checks above leave at least two lines.
-        Dim TOPaymentAc As Integer = VC.SundryPostings(0).AccId
-        Dim FROMPaymentAc As Integer = VC.SundryPostings(1).AccId
+            ' This reads index 1; the checks above leave at least two lines.
+            Dim TOPaymentAc As Integer = VC.SundryPostings(0).AccId
+            Dim FROMPaymentAc As Integer = VC.SundryPostings(1).AccId
 
-        For Each vpost As VoucherPosting In VC.SundryPostings
+            For Each vpost As VoucherPosting In VC.SundryPostings
 
-            ' The first line points to the second line's account, and every other line points
-            ' to the first line's account. Example: lines Cash(sr 1), Rent(sr 2), Fees(sr 3) give
-            ' Cash→Rent, Rent→Cash, Fees→Cash.
-            If vpost Is VC.SundryPostings(0) Then
-                vpost.RefAccID = FROMPaymentAc
-            Else
-                vpost.RefAccID = TOPaymentAc
-            End If
-
-
-            vpost.VcId = VC.PkID
-            vpost.VcType = VC.VcType
-            vpost.VcDate = VC.VcDate
-            vpost.FyID = CType(VC.FyID, Integer)
-            ' Lines are added as PaymentPostings but stored as Payment. Edit and PrintReport both
-            ' select lines by PostEnum.Payment.
-            vpost.PostType = gbData.Common.Common.PostEnum.Payment
-            vpost.SendToDB(MyCompany.Database)
-
-        Next
-        ' Removed lines are kept in TrashedItems, and marking them DeletedRow here makes SendToDB
-        ' drop their stored rows.
-        For Each vp As VoucherPosting In VC.SundryPostings.TrashedItems
-            vp.Stat = gbData.Common.Common.RowState.DeletedRow
-            vp.SendToDB(MyCompany.Database)
-        Next
+                ' The first line points to the second line's account, and every other line points
+                ' to the first line's account. Example: lines Cash(sr 1), Rent(sr 2), Fees(sr 3) give
+                ' Cash→Rent, Rent→Cash, Fees→Cash.
+                If vpost Is VC.SundryPostings(0) Then
+                    vpost.RefAccID = FROMPaymentAc
+                Else
+                    vpost.RefAccID = TOPaymentAc
+                End If
 
 
-        MyCompany.Database.CommitTransaction()
+                vpost.VcId = VC.PkID
+                vpost.VcType = VC.VcType
+                vpost.VcDate = VC.VcDate
+                vpost.FyID = CType(VC.FyID, Integer)
+                ' Lines are added as PaymentPostings but stored as Payment. Edit and PrintReport both
+                ' select lines by PostEnum.Payment.
+                vpost.PostType = gbData.Common.Common.PostEnum.Payment
+                vpost.SendToDB(MyCompany.Database)
+
+            Next
+            ' Removed lines are kept in TrashedItems, and marking them DeletedRow here makes SendToDB
+            ' drop their stored rows.
+            For Each vp As VoucherPosting In VC.SundryPostings.TrashedItems
+                vp.Stat = gbData.Common.Common.RowState.DeletedRow
+                vp.SendToDB(MyCompany.Database)
+            Next
+
+
+            MyCompany.Database.CommitTransaction()
         Catch
             ' A failure rolls back every write of this save.
             MyCompany.Database.RollbackTransaction()

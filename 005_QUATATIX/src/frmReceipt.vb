@@ -254,43 +254,43 @@ Public Class frmReceipt
         MyCompany.Database.BeginTransaction()
         Try
 
-        VC.SendToDB(MyCompany.Database)
+            VC.SendToDB(MyCompany.Database)
 
-        Dim AccCash, AccBank As Integer
-        ' The first two postings supply the reference accounts used in the loop below.
-        AccCash = VC.SundryPostings.Item(0).AccId
-        AccBank = VC.SundryPostings.Item(1).AccId
+            Dim AccCash, AccBank As Integer
+            ' The first two postings supply the reference accounts used in the loop below.
+            AccCash = VC.SundryPostings.Item(0).AccId
+            AccBank = VC.SundryPostings.Item(1).AccId
 
-        ' The first posting (sr 1) takes the second posting's account as its reference account,
-        ' and every other posting takes the first posting's account.
-        Dim SrNo As Integer = 0
-        For Each P As VoucherPosting In VC.SundryPostings
-            SrNo += 1
-            P.sr = SrNo
-            If P.sr = 1 Then
-                P.RefAccID = AccBank
-            Else
-                P.RefAccID = AccCash
-            End If
+            ' The first posting (sr 1) takes the second posting's account as its reference account,
+            ' and every other posting takes the first posting's account.
+            Dim SrNo As Integer = 0
+            For Each P As VoucherPosting In VC.SundryPostings
+                SrNo += 1
+                P.sr = SrNo
+                If P.sr = 1 Then
+                    P.RefAccID = AccBank
+                Else
+                    P.RefAccID = AccCash
+                End If
 
-            P.VcId = VC.PkID
-            P.VcType = VC.VcType
-            P.VcDate = VC.VcDate
-            P.FyID = VC.FyID
-            ' Every posting is stored as VCPostSundry, which replaces the VCPostReceipt type set
-            ' when it was added.
-            P.PostType = PostEnum.VCPostSundry
-            P.SendToDB(MyCompany.Database)
-        Next
-        ' Removed postings are sent with state Removed inside the same transaction, so their rows
-        ' are deleted together with the voucher update.
-        For Each P As VoucherPosting In VC.SundryPostings.TrashedItems
-            P.Stat = RowState.Removed
-            P.SendToDB(MyCompany.Database)
-        Next
+                P.VcId = VC.PkID
+                P.VcType = VC.VcType
+                P.VcDate = VC.VcDate
+                P.FyID = VC.FyID
+                ' Every posting is stored as VCPostSundry, which replaces the VCPostReceipt type set
+                ' when it was added.
+                P.PostType = PostEnum.VCPostSundry
+                P.SendToDB(MyCompany.Database)
+            Next
+            ' Removed postings are sent with state Removed inside the same transaction, so their rows
+            ' are deleted together with the voucher update.
+            For Each P As VoucherPosting In VC.SundryPostings.TrashedItems
+                P.Stat = RowState.Removed
+                P.SendToDB(MyCompany.Database)
+            Next
 
-        ' The parent grid is notified only after the commit; a failure rolls back every write.
-        MyCompany.Database.CommitTransaction()
+            ' The parent grid is notified only after the commit; a failure rolls back every write.
+            MyCompany.Database.CommitTransaction()
         Catch
             MyCompany.Database.RollbackTransaction()
             Throw

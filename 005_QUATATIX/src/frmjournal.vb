@@ -255,38 +255,38 @@ Public Class frmJournal
         VC.gtotal = VC.SundryPostingsDebitCount
         MyCompany.Database.BeginTransaction()
         Try
-        ' The header is sent first because the lines need VC.PkID.
-        VC.SendToDB(MyCompany.Database)
-        Dim EdrAccID, ErAccID As Integer
-        ' Each line's RefAccID names a counterpart. The first line points to the second line's account,
-        ' and every other line points to the first line's.
-        EdrAccID = VC.SundryPostings(0).AccId
-        ErAccID = VC.SundryPostings(1).AccId
+            ' The header is sent first because the lines need VC.PkID.
+            VC.SendToDB(MyCompany.Database)
+            Dim EdrAccID, ErAccID As Integer
+            ' Each line's RefAccID names a counterpart. The first line points to the second line's account,
+            ' and every other line points to the first line's.
+            EdrAccID = VC.SundryPostings(0).AccId
+            ErAccID = VC.SundryPostings(1).AccId
 
-        Dim sp As VoucherPosting
-        For Each sp In VC.SundryPostings
-            If sp Is VC.SundryPostings(0) Then
-                sp.RefAccID = ErAccID
-            Else
-                sp.RefAccID = EdrAccID
-            End If
+            Dim sp As VoucherPosting
+            For Each sp In VC.SundryPostings
+                If sp Is VC.SundryPostings(0) Then
+                    sp.RefAccID = ErAccID
+                Else
+                    sp.RefAccID = EdrAccID
+                End If
 
-            sp.VcId = VC.PkID
-            sp.VcType = VC.VcType
-            sp.VcDate = VC.VcDate
-            sp.FyID = VC.FyID
-            sp.PostType = PostEnum.VcSP
-            sp.SendToDB(MyCompany.Database)
-        Next
+                sp.VcId = VC.PkID
+                sp.VcType = VC.VcType
+                sp.VcDate = VC.VcDate
+                sp.FyID = VC.FyID
+                sp.PostType = PostEnum.VcSP
+                sp.SendToDB(MyCompany.Database)
+            Next
 
-        Dim trashedSP As VoucherPosting
-        ' Lines removed with cmdRemove are deleted from the database here, inside the same
-        ' transaction.
-        For Each trashedSP In VC.SundryPostings.TrashedItems
-            trashedSP.Stat = RowState.Deleted
-            trashedSP.SendToDB(MyCompany.Database)
-        Next
-        MyCompany.Database.CommitTransaction()
+            Dim trashedSP As VoucherPosting
+            ' Lines removed with cmdRemove are deleted from the database here, inside the same
+            ' transaction.
+            For Each trashedSP In VC.SundryPostings.TrashedItems
+                trashedSP.Stat = RowState.Deleted
+                trashedSP.SendToDB(MyCompany.Database)
+            Next
+            MyCompany.Database.CommitTransaction()
         Catch
             ' A failure rolls back every write of this save.
             MyCompany.Database.RollbackTransaction()
